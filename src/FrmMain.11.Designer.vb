@@ -1,0 +1,57 @@
+Partial Class FrmMain
+    Inherits DevComponents.DotNetBar.Office2007RibbonForm
+
+    Friend WithEvents IntRunTimesRecord As DevComponents.Editors.IntegerInput
+    Friend WithEvents LabelX10 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX11 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents IntTimeInternalRecord As DevComponents.Editors.IntegerInput
+    Friend WithEvents LabelX12 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents RibbonRecord As DevComponents.DotNetBar.RibbonBar
+    Friend WithEvents BtnStartRecord As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents BtnSaveRecord As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents BtnRecord As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents BtnRunRecordFile As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem21 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents deleteIPResource As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents DeleteArea As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ModifiedArea As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents AddCross As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem25 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents SliderItem1 As DevComponents.DotNetBar.SliderItem
+    Friend WithEvents ButtonItem26 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents SliderItem2 As DevComponents.DotNetBar.SliderItem
+    Friend WithEvents ButtonItem27 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ComboBoxItem1 As DevComponents.DotNetBar.ComboBoxItem
+    Friend WithEvents ButtonItem28 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem29 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem30 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem31 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents SliderItem3 As DevComponents.DotNetBar.SliderItem
+    Private WithEvents BaudRateSet As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem32 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem33 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem34 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem35 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents Slider1 As DevComponents.DotNetBar.Controls.Slider
+    Friend WithEvents ButtonItem36 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem37 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem38 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem39 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem40 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem41 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents BtnEditArea As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents BtnDeleArea As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents RibDPHD As DevComponents.DotNetBar.RibbonBar
+    Friend WithEvents BtnSelectHD As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents BtnReHD As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents BtnExternalMenu As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem42 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ComboBoxItem2 As DevComponents.DotNetBar.ComboBoxItem
+    Private WithEvents ColumnHeader1 As DevComponents.AdvTree.ColumnHeader
+    Friend WithEvents BtnDLP As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents Timer2 As System.Windows.Forms.Timer
+    Friend WithEvents TimingOnOff As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX3 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents TimingSet As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents DeleteTiming As DevComponents.DotNetBar.ButtonItem
+End Class

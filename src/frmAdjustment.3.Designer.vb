@@ -1,0 +1,4 @@
+Partial Class frmAdjustment
+    Inherits System.Windows.Forms.Form
+
+End Class
