@@ -314,7 +314,7 @@ Partial Public Class FrmMain
 
                         ' mPollThread is indexed by WindowID. An exception from any window ends
                         ' the loop silently, so later windows get no poll.
-                        mPollThread(mWin.WindowID) = New System.Threading.Thread(AddressOf MainThreadProc)
+                        mPollThread(mWin.WindowID) = New System.Threading.Thread(AddressOf ProcessPoll)
                         StartPoll(mWin.WindowID)
 
                     End If

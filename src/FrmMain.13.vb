@@ -9,15 +9,6 @@ Partial Public Class FrmMain
     Inherits DevComponents.DotNetBar.Office2007RibbonForm
 
     ''' <summary>
-    ''' Declarations for the native preview library. PreviewConfig returning 0 is treated as
-    ''' success; the preview mode is 0, 1, 2 or 3 for 1, 4, 9 or 16 feeds, and the strings are
-    ''' passed as pointers to ANSI copies.
-    ''' </summary>
-    Declare Function PreviewConfig Lib "HikDvrPreviewConfigLib.dll" (ByVal ip As IntPtr, ByVal previewMode As Integer, ByVal channel() As Integer, ByVal userName As IntPtr, ByVal password As IntPtr, ByVal port As UInt16) As Integer
-    Declare Function StartNetPreview Lib "HikDvrPreviewConfigLib.dll" (ByVal handle As IntPtr, ByVal previewMode As Integer, ByVal ip As IntPtr, ByVal channel() As Integer, ByVal userName As IntPtr, ByVal password As IntPtr, ByVal port As UInt16) As Integer
-    Declare Function StopNetPreview Lib "HikDvrPreviewConfigLib.dll" (ByVal handle As IntPtr) As Integer
-
-    ''' <summary>
     ''' One handler for all split buttons, keyed on each button's Tag. Tags 0 to 4 choose a layout
     ''' of 1, 4, 9, 16 or 8 feeds, and tags 5 to 8 hand off to the window's own maximize, restore
     ''' and close actions. A Tag that is not numeric makes CLng throw.

@@ -89,9 +89,9 @@ Partial Public Class FrmMain
             If w Is sender Then Exit For
         Next
 
-        ' A new thread for this window's alpha_change is created on each click, replacing the
+        ' A new thread for this window's ProcessAlpha is created on each click, replacing the
         ' stored reference, before StartAlpha runs.
-        mAlphaThread(w.WindowID) = New System.Threading.Thread(AddressOf exalpha(w.WindowID).alpha_change)
+        mAlphaThread(w.WindowID) = New System.Threading.Thread(AddressOf ProcessAlpha)
 
         StartAlpha(w.WindowID)
 
@@ -335,7 +335,7 @@ Partial Public Class FrmMain
                         strConfig = "open," & INDEX & "," & mChannelIndex & ",0," & AdvTreeIPResource.SelectedNode.DataKeyString
                         '得到当前IP解码器
                         CurIPPort.GetDecodeIPAddress(mWindow.InputIndex \ 4, DeviceIP)
-                        If RalnebexDecoding(DeviceIP, strConfig) Then
+                        If OdinDecoding(DeviceIP, strConfig) Then
 
 
                             ' currentindex stays 0 when the window reports no decode channel list.
@@ -346,7 +346,7 @@ Partial Public Class FrmMain
                             ' strPlay is only written to the debug window, and only when that
                             ' window is visible.
                             strPlay = "1" & " " & currentindex & " " & AdvTreeIPResource.SelectedNode.DataKeyString
-                            mWindow.Item(mChannelIndex) = AdvTreeIPResource.SelectedNode.Text
+                            mWindow.IPName(mChannelIndex) = AdvTreeIPResource.SelectedNode.Text
                             If FrmDebug.Visible Then
                                 FrmDebug.TextUDP.AppendText(mWindow.InputIndex & "->" & strPlay & vbCrLf)
                             End If

@@ -588,9 +588,9 @@ Partial Public Class FrmMain
                                     cmd = "4 " & decodeindex(k) & " " & controlCam & " " & k
                                     CurIPPort.SendIPCameraData(temp.InputIndex, cmd)
                                 End If
-                                ' DeviceURL rows are per group of four inputs; InputIndex 6 uses
+                                ' DecodeChannelName rows are per group of four inputs; InputIndex 6 uses
                                 ' row 6 \ 4 = 1.
-                                CurIPPort.DeviceURL(temp.InputIndex \ 4, decodeindex(k)) = temp(k)
+                                CurIPPort.DecodeChannelName(temp.InputIndex \ 4, decodeindex(k)) = temp(k)
                                 If FrmDebug.Visible Then FrmDebug.TextUDP.AppendText(temp.InputIndex + 1 & "->" & cmd & vbCrLf)
                                 temp.GetIPCommand(k, cmd)
                                 ' Commands of 10 characters or fewer are not sent as stream URLs.

@@ -476,6 +476,18 @@ Partial Public Class FrmMain
             End If
         Next
     End Sub
+    ''' <summary>
+    ''' 客户端连接状态改变时由接收线程调用，sender为mClient
+    ''' </summary>
+    Private Sub ClientStatus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        SetEnable()
+    End Sub
+    ''' <summary>
+    ''' USR网口连接状态改变时由接收线程调用，sender为USRSocket.Connected
+    ''' </summary>
+    Private Sub setButtonConnected(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        SetEnable()
+    End Sub
     Private Sub SetEnable()
         Dim p As Boolean
         Dim x As Boolean

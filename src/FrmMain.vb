@@ -11,6 +11,9 @@ Imports System.Drawing.Imaging
 <Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class FrmMain
     Inherits DevComponents.DotNetBar.Office2007RibbonForm
+    Public Shadows Function BeginInvoke(ByVal method As [Delegate], ByVal ParamArray args() As Object) As IAsyncResult
+        Return MyBase.BeginInvoke(method, EventHandlerArgs(method, args))
+    End Function
 
     ''' <summary>
     ''' Nothing until the designer's initialization creates it, so any disposal code has to check it
@@ -166,13 +169,13 @@ Partial Public Class FrmMain
     ''' alive for the duration of the call. port is a 16-bit unsigned value, limited to 0 through
     ''' 65535.
     ''' </summary>
-    Public Declare Function PreviewConfig Lib "HikDvrPreviewConfigLib.dll" (ByVal ip As IntPtr, ByVal previewMode As Integer, ByVal channel() As Integer, ByVal userName As IntPtr, ByVal password As IntPtr, ByVal port As UShort) As Integer
+    Public Overloads Declare Function PreviewConfig Lib "HikDvrPreviewConfigLib.dll" (ByVal ip As IntPtr, ByVal previewMode As Integer, ByVal channel() As Integer, ByVal userName As IntPtr, ByVal password As IntPtr, ByVal port As UShort) As Integer
 
     ''' <summary>
     ''' The string arguments follow the same IntPtr rule as PreviewConfig, and port has the same 0
     ''' to 65535 range.
     ''' </summary>
-    Public Declare Function StartNetPreview Lib "HikDvrPreviewConfigLib.dll" (ByVal handle As IntPtr, ByVal previewMode As Integer, ByVal ip As IntPtr, ByVal channel() As Integer, ByVal userName As IntPtr, ByVal password As IntPtr, ByVal port As UShort) As Integer
+    Public Overloads Declare Function StartNetPreview Lib "HikDvrPreviewConfigLib.dll" (ByVal handle As IntPtr, ByVal previewMode As Integer, ByVal ip As IntPtr, ByVal channel() As Integer, ByVal userName As IntPtr, ByVal password As IntPtr, ByVal port As UShort) As Integer
 
     Public Declare Function StopNetPreview Lib "HikDvrPreviewConfigLib.dll" (ByVal handle As IntPtr) As Integer
 

@@ -1,4 +1,7 @@
 Partial Public Class FrmManufactor
+    Public Shadows Function BeginInvoke(ByVal method As [Delegate], ByVal ParamArray args() As Object) As IAsyncResult
+        Return MyBase.BeginInvoke(method, EventHandlerArgs(method, args))
+    End Function
     Dim m_TestThread As System.Threading.Thread
     Dim strLine As String
     Dim mTestStart As Integer

@@ -188,6 +188,7 @@ Module ModuleGlobal
     Public mPIPData(20) As Byte
     Public mClient As Boolean
     Public SendSocket As Socket
+    Public Const MAXCLIENTSOCKET As Integer = 255
     Public NextClientSocket(255) As Socket
     Public UDPSender As UdpClient
     Public WarningUDP As UdpClient
@@ -588,5 +589,16 @@ Module ModuleGlobal
             FileClose(1)
             Return True
         End If
+    End Function
+
+    ''' <summary>
+    ''' Windows Forms hands the single argument of BeginInvoke(New EventHandler(...), x) to the
+    ''' handler as sender; Mono runs such a call only with both arguments, so they are given here.
+    ''' </summary>
+    Public Function EventHandlerArgs(ByVal method As [Delegate], ByVal args() As Object) As Object()
+        If TypeOf method Is EventHandler AndAlso args IsNot Nothing AndAlso args.Length = 1 Then
+            Return New Object() {args(0), EventArgs.Empty}
+        End If
+        Return args
     End Function
 End Module

@@ -26,4 +26,9 @@ Public Enum enumArrayType
     ''' kinds.
     ''' </summary>
     ArrayAll = 3
+
+    ''' <summary>
+    ''' 当前载入的矩阵协议，ClassArray只载入和保存此项
+    ''' </summary>
+    ArrayLighting = 4
 End Enum

@@ -52,4 +52,10 @@ Public Enum enumIPDecodeType
     ''' </summary>
     ''' <remarks></remarks>
     AsClose
+
+    ''' <summary>
+    ''' 此枚举描述IP解码类型为Ralnebex解码器
+    ''' </summary>
+    ''' <remarks></remarks>
+    AsRalnebex
 End Enum

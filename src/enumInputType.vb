@@ -35,10 +35,20 @@ Public Enum enumInputType As Byte
     AsSVIDEO = 4
 
     ''' <summary>
+    ''' 此枚举描述需要网络预览的第一种类型，与AsSVIDEO同值
+    ''' </summary>
+    AsBNC = 4
+
+    ''' <summary>
     ''' 此枚举描述类型IP摄像头画面0
     ''' </summary>
     ''' <remarks></remarks>
     AsIPCamera1 = 5
+
+    ''' <summary>
+    ''' 此枚举描述第一种IP接收类型，与AsIPCamera1同值，其后的类型都是IP端口
+    ''' </summary>
+    AsIPRx = 5
 
     ''' <summary>
     ''' 此枚举描述类型IP摄像头画面1
