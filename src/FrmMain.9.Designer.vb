@@ -22,7 +22,7 @@ Partial Class FrmMain
     Friend WithEvents TabControlPanel5 As DevComponents.DotNetBar.TabControlPanel
     Friend WithEvents TabItem5 As DevComponents.DotNetBar.TabItem
     Friend WithEvents ExpandablePanel2 As DevComponents.DotNetBar.ExpandablePanel
-    Private WithEvents AdvTreeBatch As DevComponents.AdvTree.AdvTree
+    Friend WithEvents AdvTreeBatch As DevComponents.AdvTree.AdvTree
     Friend WithEvents NodeConnector1 As DevComponents.AdvTree.NodeConnector
     Friend WithEvents ElementStyle7 As DevComponents.DotNetBar.ElementStyle
     Friend WithEvents ElementStyle8 As DevComponents.DotNetBar.ElementStyle

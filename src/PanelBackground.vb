@@ -54,7 +54,7 @@ Public Class PanelBackground
     ''' <summary>
     ''' Indexed by window ID. A slot holds its own ID when free and 255 when taken.
     ''' </summary>
-    Public mWindowIDs() As Byte                     '窗口ID池
+    Public mWindowIDs(254) As Byte                  '窗口ID池
     Private mSerdesSupport As Boolean               '是否支持外置分享器
     Private mSubSource As Integer                   '子窗口的信号源来源
     Private mSubSourceIndex As Integer              '子窗口的信号源在信号索引中的值

@@ -6,9 +6,9 @@ cd "$(dirname "$0")/.."
 dotnet build tests/MagicTunning.Tests.vbproj -nologo -v q
 out=tests/bin/Debug
 runner=$(ls -d ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48)
-cp -f "$runner"/* "$out"/
+cp -f "$runner"/* src/bin/Debug/lib*.so "$out"/
 rm -f "$out/Configure.mdb" && sqlite3 -bail "$out/Configure.mdb" < src/Configure.sql
 cd "$out"
-export MONO_IOMAP=all
+export MONO_IOMAP=all LD_PRELOAD="$PWD/libptyshim.so"
 run() { if [ -n "${DISPLAY:-}" ]; then "$@"; else xvfb-run -a -s "-screen 0 1280x1024x24" "$@"; fi; }
 run mono xunit.console.exe MagicTunning.Tests.dll -noshadow -parallel none

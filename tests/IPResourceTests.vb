@@ -1,0 +1,173 @@
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Reflection
+Imports System.Text
+Imports DevComponents.AdvTree
+Imports MagicTunning
+
+''' <summary>
+''' The IP resource tree and the IP decoders (J42, J46, J47, IP测试): FrmAddNode, FrmAddResource,
+''' FrmIPCamera, FrmWarning and FrmIPSourceTest driven through their controls. The decoder is a UDP
+''' socket of the test on 127.0.0.1:8002, where ClassIPArrayOccupy sends to its first decoder.
+''' </summary>
+Public Class IPResourceTests
+    Private ReadOnly Main As FrmMain = Global.MagicTunning.My.MyProject.Forms.FrmMain
+    Private ReadOnly Tree As AdvTree = Main.AdvTreeIPResource
+
+    Public Sub New()
+        CurIPPort = New ClassIPArrayOccupy With {.DevicdeDecodeType = enumIPDecodeType.AsBoSaiDongLinux}
+        CurIPResouece = New ClassIPResource
+    End Sub
+
+    ''' <summary>Builds the tree again from IPResource, as FrmMain_Load does at start.</summary>
+    Private Sub Restart()
+        Tree.Nodes.Clear()
+        Main.NodeRoot.Nodes.Clear()
+        Tree.Nodes.Add(Main.NodeRoot)
+        CurIPResouece.FillResource(Main.NodeRoot)
+    End Sub
+
+    ''' <summary>添加设备 on a node, as BtnAddDevice_Click opens the dialog.</summary>
+    Private Sub AddDevice(ByVal parent As Node, ByVal name As String, ByVal ip As String, ByVal channels As Integer)
+        Dim f As New FrmAddResource
+        f.EdidAction = EditType.AsAdd
+        f.NodeParentID = parent.Name
+        f.ComSupplier.SelectedIndex = 1
+        f.Show()
+        f.TxtName.Text = name
+        f.IpAdrEncode.Value = ip
+        f.IntDecodePort.Text = "8000"
+        f.TxtUserName.Text = "admin"
+        f.TxtPassword.Text = "pw"
+        f.IntPortNum.Text = CStr(channels)
+        f.BtnOK.PerformClick()
+    End Sub
+
+    ''' <summary>更改设备信息 on the selected node, as ModifiedArea_Click opens the dialog.</summary>
+    Private Sub Modify(ByVal name As String, ByVal ip As String)
+        Dim f As New FrmAddResource
+        f.EdidAction = EditType.AsModify
+        f.NodeParentID = Tree.SelectedNode.Name
+        f.Text = "更改设备信息"
+        f.Show()
+        f.TxtName.Text = name
+        f.IpAdrEncode.Value = ip
+        f.IntDecodePort.Text = "8001"
+        f.TxtUserName.Text = "admin"
+        f.TxtPassword.Text = "pw"
+        f.ComSupplier.SelectedIndex = 1
+        f.BtnOK.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub AreaDeviceAndChannelAddedAndRenamedComeBackFromTheTable()
+        Dim add As New FrmAddNode
+        add.Show()
+        add.TextBoxX1.Text = "一楼"
+        add.BtnOK.PerformClick()
+        AddDevice(Tree.FindNodeByName("一楼"), "DVR1", "127.0.0.21", 2)
+
+        Tree.SelectedNode = Tree.FindNodeByName("一楼")
+        Dim rename As New FrmAddNode With {.Text = "修改域名"}
+        rename.Show()
+        rename.TextBoxX1.Text = "二楼"
+        rename.BtnOK.PerformClick()
+        Tree.SelectedNode = Tree.FindNodeByName("二楼").Nodes(0)
+        Modify("DVR2", "127.0.0.22")
+        Tree.SelectedNode = Tree.FindNodeByName("二楼").Nodes(0).Nodes(0)
+        Modify("门口", "127.0.0.22")
+
+        Restart()
+        Dim area As Node = Tree.FindNodeByName("二楼")
+        Assert.Equal(0, area.Level)
+        Dim device As Node = Assert.Single(area.Nodes)
+        Assert.Equal("DVR2", device.Text)
+        Assert.Equal({"门口", "通道2"}, device.Nodes.Select(Function(n) n.Text).ToArray())
+        Assert.Equal("rtsp,127.0.0.22,,8001,1,admin,pw,," & vbCrLf, device.Nodes(1).DataKeyString)
+        Assert.Null(Tree.FindNodeByName("一楼"))
+    End Sub
+
+    <Fact>
+    Public Sub DecoderSettingsSavedInFrmIPCameraAreUsedAtTheNextStart()
+        File.Delete(Application.StartupPath & "\IPFile.cfg")
+        Using f As New FrmIPCamera
+            f.Show()
+            f.ComDecodeType.SelectedIndex = enumIPDecodeType.AsBoSaiDongLinux
+            f.IntDecodeChannels.Value = 16
+            f.CheVOD.Checked = True
+            f.IpVOD.Value = "127.0.0.1"
+            f.TxtDecodeIP.Text = "127.0.0.1" & vbCrLf
+            f.BtnOK.PerformClick()
+        End Using
+
+        CurIPPort = New ClassIPArrayOccupy
+        Using decoder As New UdpClient(New IPEndPoint(IPAddress.Loopback, 8002))
+            decoder.Client.ReceiveTimeout = 3000
+            Assert.True(CType(GetType(FrmMain).GetMethod("InitalizeIPCamera", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Main, {True}), Boolean))
+            Assert.Equal(enumIPDecodeType.AsBoSaiDongLinux, CurIPPort.DevicdeDecodeType)
+            Assert.Equal(16, CurIPPort.DecodeChannels)
+            Assert.True(CurIPPort.IPFromVOD)
+            Assert.Equal("127.0.0.1", CurIPPort.VODIPAddress)
+            CurIPPort.IPPortConnectQty = 4
+            Assert.True(CurIPPort.SendIPCameraData(3, "0"))
+            Assert.Equal("0", Encoding.ASCII.GetString(decoder.Receive(Nothing)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AlarmDatagramIsListedInFrmWarningAndWarningLog()
+        AddDevice(Main.NodeRoot, "DVR-A", "127.0.0.31", 2)
+        Dim logFile As String = Application.StartupPath & "\Warning.log"
+        File.Delete(logFile)
+        Dim port As Integer
+        Using probe As New UdpClient(New IPEndPoint(IPAddress.Loopback, 0))
+            port = CType(probe.Client.LocalEndPoint, IPEndPoint).Port
+        End Using
+        SetPrivate("WarningIP", "127.0.0.1")
+        SetPrivate("WarningPort", CStr(port))
+        Dim handle As IntPtr = Main.Handle
+        Dim listener As New Threading.Thread(Sub() GetType(FrmMain).GetMethod("HandlerWarningUDP", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Main, Nothing))
+        listener.Start()
+        Dim warning As FrmWarning = Global.MagicTunning.My.MyProject.Forms.FrmWarning
+        Dim line As String = "Warning: DVR-A 通道2 信号丢失"
+        Using sender As New UdpClient
+            Dim data As Byte() = Encoding.ASCII.GetBytes("127.0.0.31 videolost 01")
+            Dim timeout As Date = Now.AddSeconds(5)
+            While Not warning.TextUDP.Text.Contains(line) AndAlso Now < timeout
+                sender.Send(data, data.Length, "127.0.0.1", port)
+                Threading.Thread.Sleep(100)
+                Application.DoEvents()
+            End While
+        End Using
+        SetPrivate("mClosed", True)
+        listener.Join(3000)
+        Assert.Equal(line & vbCrLf, warning.TextUDP.Text)
+        Assert.StartsWith(line & "   --", File.ReadAllText(logFile))
+        warning.Close()
+    End Sub
+
+    <Fact>
+    Public Sub IPTestSendsTheCameraToTheChosenDecoderChannel()
+        AddDevice(Main.NodeRoot, "DVR-T", "127.0.0.41", 1)
+        CurIPPort.DecodeIPCount = 1
+        CurIPPort.SetDecodeIPAddress(0, "127.0.0.1")
+        CurIPPort.IPPortConnectQty = 4
+        Using decoder As New UdpClient(New IPEndPoint(IPAddress.Loopback, 8002))
+            decoder.Client.ReceiveTimeout = 3000
+            Assert.True(CurIPPort.InitIPUDP())
+            Using f As New FrmIPSourceTest
+                f.Show()
+                f.ComCamera.SelectedIndex = f.ComCamera.Items.IndexOf("DVR-T / 通道1")
+                f.IntInput.Value = 1
+                f.IntChannel.Value = 5
+                f.BtnTest.PerformClick()
+            End Using
+            Dim got As String() = Enumerable.Range(0, 3).Select(Function(i) Encoding.ASCII.GetString(decoder.Receive(Nothing))).ToArray()
+            Assert.Equal({"3 1 1", "4 5 1 0", "1 5 rtsp,127.0.0.41,,8000,0,admin,pw,," & vbCrLf}, got)
+        End Using
+    End Sub
+
+    Private Sub SetPrivate(ByVal name As String, ByVal value As Object)
+        GetType(FrmMain).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(Main, value)
+    End Sub
+End Class
