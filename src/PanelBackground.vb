@@ -104,7 +104,7 @@ Public Class PanelBackground
     Private mIDStart As Integer     'ID池起始ID
     Private mIDEnd As Byte          'ID池截止ID
 
-    Private mHDID() As Byte         'HDID管理：0 正常画面 255 用于跳转
+    Private mHDID(254) As Byte      'HDID管理：0 正常画面 255 用于跳转
 
     Private mStartIndex As Integer  '使用前部多少画面序号是
 

@@ -286,6 +286,8 @@ Namespace DevComponents.AdvTree
         Private mSelected As Node
         Private mRebuildPending As Boolean
         Private mDoubleClicking As Boolean
+        Private mPressedNode As TreeNode
+        Private mPressedAt As Rectangle
 
         Public Event NodeClick As TreeNodeMouseEventHandler
         Public Event NodeDoubleClick As TreeNodeMouseEventHandler
@@ -307,10 +309,14 @@ Namespace DevComponents.AdvTree
             AddHandler mView.AfterCollapse, Sub(s, e) DirectCast(e.Node.Tag, Node).mExpanded = False
             AddHandler mView.BeforeExpand, AddressOf ViewBeforeToggle
             AddHandler mView.BeforeCollapse, AddressOf ViewBeforeToggle
-            AddHandler mView.MouseDown, Sub(s, e) mDoubleClicking = e.Clicks > 1
-            AddHandler mView.MouseUp, Sub() mDoubleClicking = False
+            AddHandler mView.MouseDown, AddressOf ViewMouseDown
+            AddHandler mView.MouseMove, AddressOf ViewMouseMove
+            AddHandler mView.MouseUp, Sub()
+                                          mDoubleClicking = False
+                                          mPressedNode = Nothing
+                                      End Sub
             AddHandler mView.Click, Sub(s, e) OnClick(e)
-            AddHandler mView.ItemDrag, AddressOf ViewItemDrag
+            AddHandler mView.ItemDrag, Sub(s, e) StartNodeDrag(TryCast(e.Item, TreeNode))
         End Sub
 
         Public ReadOnly Property Nodes As NodeCollection
@@ -417,13 +423,26 @@ Namespace DevComponents.AdvTree
             If mDoubleClicking AndAlso Not DoubleClickTogglesNode Then e.Cancel = True
         End Sub
 
+        Private Sub ViewMouseDown(sender As Object, e As MouseEventArgs)
+            mDoubleClicking = e.Clicks > 1
+            mPressedNode = mView.GetNodeAt(e.Location)
+            Dim d = SystemInformation.DragSize
+            mPressedAt = New Rectangle(e.X - d.Width \ 2, e.Y - d.Height \ 2, d.Width, d.Height)
+        End Sub
+
+        ''' <summary>Starts a node drag once the pressed mouse leaves the drag rectangle (where the TreeView raises no ItemDrag itself).</summary>
+        Private Sub ViewMouseMove(sender As Object, e As MouseEventArgs)
+            If mPressedNode IsNot Nothing AndAlso e.Button <> MouseButtons.None AndAlso Not mPressedAt.Contains(e.Location) Then StartNodeDrag(mPressedNode)
+        End Sub
+
         ''' <summary>
         ''' A node drag selects the node and raises BeforeNodeDragStart and NodeDragStart (whose handler may run a drag
         ''' of its own). If the button is still down after them, a drag with the Node as data follows. Cancel only
         ''' refuses the node as a drop within this tree, so the drag still reaches other controls.
         ''' </summary>
-        Private Sub ViewItemDrag(sender As Object, e As ItemDragEventArgs)
-            Dim n = TryCast(DirectCast(e.Item, TreeNode).Tag, Node)
+        Private Sub StartNodeDrag(view As TreeNode)
+            mPressedNode = Nothing
+            Dim n = TryCast(view?.Tag, Node)
             If n Is Nothing OrElse Not DragDropEnabled Then Return
             SelectedNode = n
             Dim args As New AdvTreeNodeCancelEventArgs(n)

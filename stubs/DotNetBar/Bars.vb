@@ -70,6 +70,16 @@ Namespace DevComponents.DotNetBar
 
         Public Sub New()
             Controls.Add(mTitle)
+            AddHandler Strip.Layout, Sub() FitWidth()
+        End Sub
+
+        ''' <summary>Widens the bar until all its visible items fit.</summary>
+        Private Sub FitWidth()
+            Dim w = Padding.Horizontal + Strip.Padding.Horizontal + 4
+            For Each v As ToolStripItem In Strip.Items
+                If v.Available Then w += v.GetPreferredSize(Size.Empty).Width + v.Margin.Horizontal
+            Next
+            If w > Width Then Width = w
         End Sub
 
         Protected Overrides Sub OnTextChanged(e As EventArgs)

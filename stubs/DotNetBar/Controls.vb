@@ -32,6 +32,17 @@ Namespace DevComponents.DotNetBar.Controls
             End Set
         End Property
 
+        ''' <summary>A radio-style box gets a round glyph over the square one.</summary>
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            MyBase.OnPaint(e)
+            If mCheckBoxStyle <> eCheckBoxStyle.RadioButton Then Return
+            Dim back = If(BackColor.A < 255 AndAlso Parent IsNot Nothing, Parent.BackColor, BackColor)
+            Using b As New SolidBrush(back)
+                e.Graphics.FillRectangle(b, 0, (Height - 17) \ 2, 17, 17)
+            End Using
+            RadioButtonRenderer.DrawRadioButton(e.Graphics, New Point(1, (Height - 13) \ 2), If(Checked, VisualStyles.RadioButtonState.CheckedNormal, VisualStyles.RadioButtonState.UncheckedNormal))
+        End Sub
+
         Protected Overrides Sub OnClick(e As EventArgs)
             If CheckBoxStyle = eCheckBoxStyle.RadioButton Then Checked = True
             MyBase.OnClick(e)
@@ -123,9 +134,10 @@ Namespace DevComponents.DotNetBar.Controls
         Private Class IntegerCell
             Inherits DataGridViewTextBoxCell
             Public Overrides Function ParseFormattedValue(formattedValue As Object, cellStyle As DataGridViewCellStyle, formattedValueTypeConverter As TypeConverter, valueTypeConverter As TypeConverter) As Object
-                Dim v = CInt(MyBase.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter))
+                Dim v = MyBase.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter)
                 Dim c = TryCast(OwningColumn, DataGridViewIntegerInputColumn)
-                Return If(c Is Nothing, v, Math.Max(c.MinValue, Math.Min(c.MaxValue, v)))
+                If c Is Nothing OrElse Not TypeOf v Is Integer Then Return v
+                Return Math.Max(c.MinValue, Math.Min(c.MaxValue, CInt(v)))
             End Function
         End Class
     End Class

@@ -159,6 +159,7 @@ Namespace DevComponents.DotNetBar
             View.Visible = mVisible
             View.Enabled = mEnabled
             View.ToolTipText = mTooltip
+            View.AutoToolTip = False
         End Sub
 
         ''' <summary>What a click on the item does; raises Click.</summary>
@@ -559,24 +560,38 @@ Namespace DevComponents.DotNetBar
         Public Property MinimumSize As Size
 
         Friend Overrides Function CreateView(inMenu As Boolean) As ToolStripItem
-            Dim vertical = LayoutOrientation = eOrientation.Vertical
             Dim strip = NewStrip()
             strip.AutoSize = False
             strip.CanOverflow = False
             strip.Padding = Padding.Empty
-            strip.LayoutStyle = If(vertical, ToolStripLayoutStyle.VerticalStackWithOverflow, ToolStripLayoutStyle.HorizontalStackWithOverflow)
-            Dim size As Size
+            strip.LayoutStyle = If(LayoutOrientation = eOrientation.Vertical, ToolStripLayoutStyle.VerticalStackWithOverflow, ToolStripLayoutStyle.HorizontalStackWithOverflow)
             For Each i In SubItems
                 Dim v = i.GetView(False)
-                If v Is Nothing Then Continue For
-                strip.Items.Add(v)
-                Dim s = v.GetPreferredSize(Drawing.Size.Empty) + v.Margin.Size
-                size = If(vertical, New Size(Math.Max(size.Width, s.Width), size.Height + s.Height), New Size(size.Width + s.Width, Math.Max(size.Height, s.Height)))
+                If v IsNot Nothing Then strip.Items.Add(v)
             Next
-            size += New Size(2, 2 * strip.Items.Count)
-            strip.Size = size
-            Return New ToolStripControlHost(strip) With {.AutoSize = False, .Size = size}
+            Return New ContainerHost(strip)
         End Function
+
+        ''' <summary>Sizes the inner strip to hold all its items, measured when the outer strip lays out.</summary>
+        Private Class ContainerHost
+            Inherits ToolStripControlHost
+            Public Sub New(strip As ToolStrip)
+                MyBase.New(strip)
+            End Sub
+
+            Public Overrides Function GetPreferredSize(constrainingSize As Size) As Size
+                Dim strip = DirectCast(Control, ToolStrip)
+                Dim vertical = strip.LayoutStyle = ToolStripLayoutStyle.VerticalStackWithOverflow
+                Dim size As Size
+                For Each v As ToolStripItem In strip.Items
+                    If Not v.Available Then Continue For
+                    Dim s = v.GetPreferredSize(Size.Empty) + v.Margin.Size + New Size(2, 2)
+                    size = If(vertical, New Size(Math.Max(size.Width, s.Width), size.Height + s.Height), New Size(size.Width + s.Width, Math.Max(size.Height, s.Height)))
+                Next
+                strip.Size = size
+                Return size
+            End Function
+        End Class
     End Class
 
     Public Class SliderItem

@@ -78,7 +78,11 @@ Namespace DevComponents.DotNetBar
             MyBase.OnCreateControl()
             Build()
             Dim sel = Items.OfType(Of ButtonItem)().FirstOrDefault(Function(b) b.Checked)
-            If sel IsNot Nothing Then ItemChecked(sel)
+            If sel Is Nothing Then Return
+            For Each b In Items.OfType(Of ButtonItem)().Where(Function(x) x IsNot sel)
+                b.Checked = False
+            Next
+            ItemChecked(sel)
         End Sub
 
         Private Sub Build()
