@@ -11,4 +11,7 @@ rm -f "$out/Configure.mdb" && sqlite3 -bail "$out/Configure.mdb" < src/Configure
 cd "$out"
 export MONO_IOMAP=all LD_PRELOAD="$PWD/libptyshim.so"
 run() { if [ -n "${DISPLAY:-}" ]; then "$@"; else xvfb-run -a -s "-screen 0 1280x1024x24" "$@"; fi; }
-run mono xunit.console.exe MagicTunning.Tests.dll -noshadow -parallel none
+rc=0
+run mono xunit.console.exe MagicTunning.Tests.dll -noshadow -parallel none | tee xunit.log || rc=$?
+sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/echo "$((\1-\2-\3-\4)) passed, $((\2+\3)) failed, \4 skipped"/p' xunit.log | sh
+exit $rc
