@@ -1,0 +1,53 @@
+Imports System.IO.Ports
+Imports System.Reflection
+
+''' <summary>
+''' A socat pseudo-terminal pair: the program opens Port, the test holds the device end and reads
+''' what the program sends (Mono needs libptyshim.so in LD_PRELOAD, set by tests/run.sh).
+''' </summary>
+Friend Class PtyPair
+    Implements IDisposable
+    Public ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "pty-" & Guid.NewGuid().ToString("N"))
+    Public ReadOnly Port As String = Folder & "/port"
+    Private ReadOnly Socat As Process
+    Public ReadOnly Device As SerialPort
+
+    Public Sub New()
+        Directory.CreateDirectory(Folder)
+        Socat = Process.Start("socat", "pty,raw,echo=0,link=" & Port & " pty,raw,echo=0,link=" & Folder & "/device")
+        Dim Timeout As Date = Now.AddSeconds(5)
+        While Not (File.Exists(Port) AndAlso File.Exists(Folder & "/device")) AndAlso Now < Timeout
+            Threading.Thread.Sleep(20)
+        End While
+        Device = New SerialPort(Folder & "/device") With {.ReadTimeout = 3000}
+        Device.Open()
+    End Sub
+
+    ''' <summary>
+    ''' Reads exactly Count bytes from the device end (TimeoutException after 3 s of silence).
+    ''' </summary>
+    Public Function Receive(ByVal Count As Integer) As Byte()
+        Dim Data(Count - 1) As Byte
+        Dim Got As Integer = 0
+        While Got < Count
+            Got += Device.Read(Data, Got, Count - Got)
+        End While
+        Return Data
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Device.Close()
+        Socat.Kill()
+        Socat.WaitForExit()
+        Directory.Delete(Folder, True)
+    End Sub
+End Class
+
+Friend Module FormParts
+    ''' <summary>
+    ''' A control of a form that its designer declares Private WithEvents.
+    ''' </summary>
+    Public Function Part(Of T)(ByVal Owner As Object, ByVal Name As String) As T
+        Return CType(Owner.GetType().GetProperty(Name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(Owner), T)
+    End Function
+End Module
