@@ -148,9 +148,8 @@ Public Class ClassSystem
         Dim mResister As RegistryKey
         Dim lResister As RegistryKey
 
-        ' The key is opened for writing but not created, so saving returns False until the key
-        ' exists.
-        mResister = Registry.CurrentUser.OpenSubKey("Software\Ralnebex Technology\System", True)
+        ' The key is opened for writing, and made on the first save.
+        mResister = Registry.CurrentUser.CreateSubKey("Software\Ralnebex Technology\System")
         If mResister Is Nothing Then Return False
         lResister = mResister
         lResister.SetValue("WorkMode", mWorkMode, RegistryValueKind.DWord)

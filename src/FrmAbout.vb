@@ -1,8 +1,9 @@
 Public Class FrmAbout
 
     Private Sub FrmAbout_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        ' The form takes the image's size, and a missing Welcome.png throws here.
-        Me.BackgroundImage = Image.FromFile(Application.StartupPath & "\Welcome.png")
+        ' The form takes the image's size, and a missing Welcome.png throws here. The path is
+        ' combined, since the image library under Mono does not map a backslash.
+        Me.BackgroundImage = Image.FromFile(IO.Path.Combine(Application.StartupPath, "Welcome.png"))
         Me.Width = Me.BackgroundImage.Size.Width
         Me.Height = Me.BackgroundImage.Size.Height
         Me.Left = (Screen.PrimaryScreen.Bounds.Width - Me.Width) / 2

@@ -14,6 +14,8 @@ Public Class FrmDebug
         Dim iRow As Integer
         mSerialDebug = True
         mSerialHandle = Me.Handle
+        Dim mReceiveThread As New Thread(AddressOf ProcessSerialReceive) With {.IsBackground = True}
+        mReceiveThread.Start()
         mMessageIndex = 0   '默认显示串口所接收的内容
         For iRow = 0 To 255
             intData(iRow) = 0
@@ -45,15 +47,15 @@ Public Class FrmDebug
     Protected Overrides Sub DefWndProc(ByRef m As System.Windows.Forms.Message)
         Dim i As Integer
         Dim strHex As String
-        ' 1025 and 1026 equal WM_USER+1 and WM_USER+2. Every other message must still reach
-        ' MyBase.DefWndProc.
+        ' WM_USER_DATA (received bytes) and 1026 (WM_SENDDATA, a sent frame). Every other message
+        ' must still reach MyBase.DefWndProc.
         Select Case m.Msg
-            Case 1025
+            Case WM_USER_DATA
                 Dim HexValue As Byte
                 Dim Buffer() As Byte
                 Dim length As Integer
                 Dim str As String
-                ' mMessageIndex says how the next 1025 message is consumed. 0 shows the raw
+                ' mMessageIndex says how the next WM_USER_DATA message is consumed. 0 shows the raw
                 ' stream. 1 and 2 take exactly one byte as the reply to BtnRead, then fall back to
                 ' 0.
                 If mMessageIndex = 0 Then   '默认显示串口所接收的内容
@@ -364,6 +366,7 @@ Public Class FrmDebug
                 i = i + 1
                 strBefore = strBefore & str & " "
             End While
+            WritePortByte(0, Buffer, 0, i)
             ListReceive.Items.Add(strBefore)
         Else
             WritePortStr(0, Trim(TxtSend.Text))

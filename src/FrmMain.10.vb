@@ -121,6 +121,7 @@ Partial Public Class FrmMain
             WritePortByte(0, bDataSend1, 0, 3)
         End If
         SaveExternalDialog.InitialDirectory = Application.StartupPath & "\Scene"
+        SaveExternalDialog.FileName = "" ' Mono opens the folder of a file name left by an earlier save, not InitialDirectory
         SaveExternalDialog.Filter = "窗口文件|*.dat"
         Dim strname As String = Nothing
         If SaveExternalDialog.ShowDialog() = DialogResult.OK Then

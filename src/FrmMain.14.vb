@@ -185,7 +185,7 @@ Partial Public Class FrmMain
             ReDim TempDVRPorts(200)
             ReDim TempIPKeys(200)
 
-            MyconnectionString = "server=10.169.67.93,portnumber =3306; Database=newmatrix;User ID=matrix;Password=<password>"
+            MyconnectionString = "server=" & MySqlServerIP & ",portnumber =3306; Database=newmatrix;User ID=matrix;Password=<password>"
 
             Try
                 MyConnection.Open()
@@ -400,6 +400,7 @@ Partial Public Class FrmMain
             Exit Sub
         End If
         Me.SaveExternalDialog.InitialDirectory = Application.StartupPath + "\Record"
+        Me.SaveExternalDialog.FileName = "" ' as in BtnSaveExternal_Click: the dialog opens in Record
         Me.SaveExternalDialog.Filter = "记录文件|*.rec"
         If (Me.SaveExternalDialog.ShowDialog() = System.Windows.Forms.DialogResult.OK) Then
             fileName = Me.SaveExternalDialog.FileName

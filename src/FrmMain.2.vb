@@ -251,8 +251,8 @@ Partial Public Class FrmMain
         If CurBatch.BatchCount > 0 Then
             For i = 0 To CurBatch.BatchCount - 1
                 iNode = New Node
-                ' The text is 1-based for display. Tag holds the zero-based index that the cycle
-                ' passes to ProcessBatch.
+                ' The text is 1-based for display. Tag holds the zero-based index, which the cycle
+                ' and the menu pass to ProcessBatch plus one.
                 iNode.Text = i + 1
                 iNode.Tag = i
                 AdvTreeScene.Nodes.Add(iNode)
@@ -651,10 +651,10 @@ wrong:
                 End If
                 For i = 0 To AdvTreeScene.Nodes.Count - 1
                     If AdvTreeScene.Nodes.Item(i).Checked = True Then
-                        ' The Tag is the zero-based batch index that InitalizeTree set, not the
-                        ' 1-based number shown.
+                        ' The Tag is the zero-based batch index that InitalizeTree set; the preset
+                        ' is recalled as 调入该预案 does, by its 1-based number.
                         mSceneNo = AdvTreeScene.Nodes.Item(i).Tag
-                        ProcessBatch(False, mSceneNo)
+                        ProcessBatch(True, mSceneNo + 1)
                         j = mRecycleTimeInternal
                         While j <> 0
                             System.Threading.Thread.Sleep(1000)

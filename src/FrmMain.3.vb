@@ -430,15 +430,16 @@ Partial Public Class FrmMain
             Try
                 If SendSocket.Poll(-1, SelectMode.SelectRead) And mClient Then
                     If Not SendSocket.Connected Then Return
-                    i = SendSocket.Receive(Receivedbytes)
+                    i = SendSocket.Receive(Receivedbytes, 2, SocketFlags.None) ' one frame at a time; byte 1 is its length
                     If i = 0 Then
                         SendSocket.Close()
                         mClient = False
                         BeginInvoke(New EventHandler(AddressOf ClientStatus), mClient)
                         Return
                     End If
+                    If Receivedbytes(1) > 2 Then i += SendSocket.Receive(Receivedbytes, 2, Receivedbytes(1) - 2, SocketFlags.None)
+                    Invoke(New EventHandler(AddressOf ExecuteRemoteCommand), i, EventArgs.Empty) ' waits, as Receivedbytes is shared
                 End If
-                BeginInvoke(New EventHandler(AddressOf ExecuteRemoteCommand), i)
             Catch ex As Exception
                 Exit While
             End Try

@@ -207,7 +207,7 @@ Partial Public Class FrmMain
                     Next
                     If mConnected = True Then WritePortByte(2, Receivedbytes, 3, RecvLen - 3)
                 ElseIf Receivedbytes(2) = 1 Then
-                    If Receivedbytes(1) = 8 And Receivedbytes(3) = &H3B And Receivedbytes(4) = &H5 And Receivedbytes(5) = &H0 And Receivedbytes(6) = &H0 And Receivedbytes(7) = &HC0 Then
+                    If Receivedbytes(1) = 8 AndAlso Receivedbytes(3) = &H3B AndAlso Receivedbytes(4) = &H5 AndAlso Receivedbytes(5) = &H0 AndAlso Receivedbytes(6) = &H0 AndAlso Receivedbytes(7) = &HC0 Then
                         If mConnected = True Then CloseAll()
                         If mClient = True Then
                             For k As Integer = 0 To CurGroup.GroupCount - 1

@@ -248,6 +248,7 @@ Partial Public Class FrmMain
                 ' Each panel cell reserves 4 IDs, so a 3 by 2 group takes 24 and the next group's
                 ' IDStart is 24 higher.
                 ID = ID + mPanelBack(i).Cols * mPanelBack(i).Rows * 4
+                mPanelBack(i).IDEnd = Math.Min(ID - 1, 254)
 
                 If (curUser.enumUser = enumUserType.AsFactory) Then
                     mPanelBack(i).SubDisplayInfo = True
@@ -307,6 +308,7 @@ Partial Public Class FrmMain
     ''' </summary>
     Private Sub FrmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If mLoadFinished = False Then Exit Sub
+        mLoadFinished = False ' Mono's Application.Exit below raises FormClosing again; that call returns here
         FrmWarning.Dispose()
         IntervalClose = True
         bSerialStart2 = False

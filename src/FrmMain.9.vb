@@ -328,6 +328,7 @@ Partial Public Class FrmMain
             SetEnable()
         Else
             If USRSocket.Connected Then
+                USRSocket.Shutdown(Net.Sockets.SocketShutdown.Both) ' Close alone waits under Mono while HandleMessageUSRTCP polls
                 USRSocket.Close()
             End If
             mPortOpened = USRSocket.Connected Or mClient

@@ -95,6 +95,7 @@ Partial Public Class FrmManufactor
         ' mTestStart is the run flag polled by the worker loops and by SetMessage.
         mTestStart = 1
         m_TestThread = New System.Threading.Thread(AddressOf ProcessTest)
+        m_TestThread.Start()
 
     End Sub
 

@@ -13,7 +13,8 @@ Imports System.Net.Sockets
 
 Module ModuleGlobal
     Public Const WM_USER_PORTCLOSED As Integer = &H400
-    Public Const WM_USER_DATA As Integer = &H400 + 1
+    ' Not WM_USER+1: Mono's Windows Forms takes 0x401 for itself (mouse enter) before DefWndProc.
+    Public Const WM_USER_DATA As Integer = &H400 + 16
     Public Const WM_SENDDATA As Integer = &H400 + 2
     Public Const MAX_WINDOW_QTY As Integer = 4
     Public Const WINDOW_FREE_ID As Byte = &HFF
@@ -251,6 +252,17 @@ Module ModuleGlobal
         End If
     End Sub
 
+    ''' <summary>
+    ''' Mono never raises SerialPort.DataReceived, so while FrmDebug is open (mSerialDebug) this
+    ''' thread raises the handler above whenever bytes wait on port 1.
+    ''' </summary>
+    Public Sub ProcessSerialReceive()
+        While mSerialDebug
+            If mSerial1 IsNot Nothing AndAlso mSerial1.IsOpen AndAlso mSerial1.BytesToRead > 0 Then mSerial1_DataReceived(mSerial1, Nothing)
+            Thread.Sleep(50)
+        End While
+    End Sub
+
     Public Function WritePortStr(ByVal Index As Integer, ByVal str As String) As Boolean
         Dim i As Integer
         Dim mBufferArray(255) As Byte
@@ -328,7 +340,7 @@ Module ModuleGlobal
             ElseIf Index = 2 Then
                 If mSerial2.IsOpen Then
                     If mRecordStatus Then
-                        strByte = "0:1:500" & strByte & vbCrLf
+                        strByte = "1:1:500" & strByte & vbCrLf
                         mRecordList &= strByte
                     End If
                     mSerial2.Write(DataSend, Start, Length)
@@ -397,7 +409,7 @@ Module ModuleGlobal
                     If mSerial2 IsNot Nothing Then
                         If mSerial2.IsOpen Then
                             If mRecordStatus Then
-                                strByte = "0:1:500" & strByte & vbCrLf
+                                strByte = "1:1:500" & strByte & vbCrLf
                                 mRecordList &= strByte
                             End If
                             mSerial2.Write(DataSend, Start, Length)

@@ -127,7 +127,7 @@ Public Class classPreset
             bDataSend2(1) = 5
             bDataSend2(2) = SN
             bDataSend2(3) = 6
-            For i = 0 To 4
+            For i = 0 To 3
                 data = data + bDataSend2(i)
             Next
             data = data And &HFF
@@ -153,7 +153,7 @@ Public Class classPreset
             bDataSend2(1) = 5
             bDataSend2(2) = SN
             bDataSend2(3) = 5
-            For i = 0 To 4
+            For i = 0 To 3
                 data = data + bDataSend2(i)
             Next
             data = data And &HFF

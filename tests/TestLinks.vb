@@ -51,3 +51,31 @@ Friend Module FormParts
         Return CType(Owner.GetType().GetProperty(Name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(Owner), T)
     End Function
 End Module
+
+''' <summary>
+''' FrmMain as the program starts it (FrmMain_Load), once for the whole run: the two ports of the
+''' Serial table are pseudo-terminals whose device ends the tests hold. The form is hidden again
+''' afterwards, as it is before the login.
+''' </summary>
+Friend Module Program
+    Public Splicer, Matrix As PtyPair
+    Public StartFrame As Byte()
+
+    Public Function Started() As FrmMain
+        Dim Main As FrmMain = Global.MagicTunning.My.MyProject.Forms.FrmMain
+        If Splicer Is Nothing Then
+            Splicer = New PtyPair
+            Matrix = New PtyPair
+            ModuleGlobal.CurSerial = New ClassSerial
+            ModuleGlobal.CurSerial.LoadSerial()
+            ModuleGlobal.CurSerial.Serial(0).strName = Splicer.Port
+            ModuleGlobal.CurSerial.Serial(1).strName = Matrix.Port
+            ModuleGlobal.CurSerial.SaveSerial()
+            Main.Show()
+            Application.DoEvents()
+            StartFrame = Splicer.Receive(5)
+            Main.Hide()
+        End If
+        Return Main
+    End Function
+End Module

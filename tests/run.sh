@@ -10,11 +10,27 @@ cp -f "$runner"/* src/bin/Debug/lib*.so src/USR.ini src/DVRSetting.ini "$out"/
 rm -f "$out/Configure.mdb" && sqlite3 -bail "$out/Configure.mdb" < src/Configure.sql
 cd "$out"
 export MONO_IOMAP=all LD_PRELOAD="$PWD/libptyshim.so"
-run() { if [ -n "${DISPLAY:-}" ]; then "$@"; else xvfb-run -a -s "-screen 0 1280x1024x24" "$@"; fi; }
-# Mono's WinForms may crash in its finalizers after the last test, so the summary decides.
-run timeout 1800 mono xunit.console.exe MagicTunning.Tests.dll -noshadow -noappdomain -parallel none | tee xunit.log || true
-summary=$(sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/\1 \2 \3 \4/p' xunit.log)
-[ -n "$summary" ] || { echo "0 passed, 1 failed (no test summary)"; exit 1; }
-read -r total errors failed skipped <<< "$summary"
-echo "$((total - errors - failed - skipped)) passed, $((errors + failed)) failed, $skipped skipped"
-[ "$((errors + failed))" -eq 0 ]
+if [ -z "${DISPLAY:-}" ]; then
+  n=90; while [ -e /tmp/.X11-unix/X$n ] || [ -e /tmp/.X$n-lock ]; do n=$((n + 1)); done
+  Xvfb :$n -screen 0 1280x1024x24 -nolisten tcp >/dev/null 2>&1 & xvfb=$!
+  trap 'kill $xvfb 2>/dev/null || true' EXIT
+  export DISPLAY=:$n; sleep 1
+fi
+# Each test class runs in a process of its own, because the program keeps its state in modules and
+# default form instances. The program's foreground threads outlive the last test and Mono's WinForms
+# may crash in its finalizers, so each runner is stopped once it has printed its summary.
+total=0; bad=0; skipped=0
+for class in $(sed -n 's/^Public Class \([A-Za-z]*Tests\)$/\1/p' ../../*.vb); do
+  timeout 900 mono xunit.console.exe MagicTunning.Tests.dll -noshadow -noappdomain -parallel none \
+    -class "MagicTunning.Tests.$class" > "$class.log" 2>&1 & runner=$!
+  while kill -0 $runner 2>/dev/null && ! grep -q 'Total: [0-9]*, Errors' "$class.log"; do sleep 1; done
+  sleep 1; kill $runner 2>/dev/null || true
+  summary=$(sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/\1 \2 \3 \4/p' "$class.log")
+  if [ -z "$summary" ]; then cat "$class.log"; echo "$class: no test summary"; summary="1 1 0 0"; fi
+  read -r t e f s <<< "$summary"
+  [ $((e + f)) -eq 0 ] || sed -n '/\[FAIL\]/,/Finished:/p' "$class.log"
+  echo "$class: $((t - e - f - s)) passed, $((e + f)) failed"
+  total=$((total + t)); bad=$((bad + e + f)); skipped=$((skipped + s))
+done
+echo "$((total - bad - skipped)) passed, $bad failed, $skipped skipped"
+[ "$bad" -eq 0 ]

@@ -1,0 +1,118 @@
+Imports System.Reflection
+Imports DevComponents.AdvTree
+Imports DevComponents.DotNetBar
+Imports MagicTunning
+
+''' <summary>
+''' Presets, scenes and macros (J23-J29) through FrmMain as the program starts it; the file dialogs
+''' and name boxes are answered as a user answers them (WallParts.Answer).
+''' </summary>
+Public Class PresetTests
+    Private ReadOnly Main As FrmMain = OnCleanWall()
+
+    <Fact>
+    Public Sub PresetFile_SavedThenRecalledRebuildsTheSameWindows()
+        Draw(10, 10, 200, 150)
+        Draw(330, 200, 600, 340)
+        Dim Saved = Windows()
+        File.Delete(Application.StartupPath & "/Scene/wall.dat") ' no question to replace it
+        Answer("wall.dat")
+        Part(Of ButtonItem)(Main, "BtnSaveExternal").PerformClick()
+        Part(Of ButtonItem)(Main, "BtnCloseAll").PerformClick()
+        Drain()
+        ' The node's name is the dialog's path cut after the Scene folder.
+        Main.AdvTreeBatch.SelectedNode = Main.AdvTreeBatch.Nodes.Cast(Of Node).First(Function(n) n.Cells(1).Text = "wall.dat")
+        Part(Of ButtonItem)(Main, "BtnRunBatch").PerformClick()
+        Assert.Equal(Saved, Windows())
+        Assert.Equal(New Byte() {&H3B, 5, 0, 0, &HC0}, Frame(Splicer))
+        Assert.Equal({0, 1}, {Frame(Splicer), Frame(Splicer)}.Select(Function(f) CInt(f(2))).OrderBy(Function(i) i))
+        Assert.Equal(0, Frame(Matrix).Sum(Function(b) CInt(b)) Mod 256)
+    End Sub
+
+    <Fact>
+    Public Sub DevicePreset_SavedRecalledAndRenamed()
+        Dim Tree = Part(Of AdvTree)(Main, "AdvTreeScene")
+        Tree.SelectedNode = Tree.Nodes(4)
+        CurBatch.HasExist(4) = False
+        Answer("evening")
+        Part(Of ButtonItem)(Main, "BtnSaveBatch").PerformClick()
+        Assert.Equal(New Byte() {&HD5, &HD8, &H11, &HFF, 5, &H3D}, Splicer.Receive(6))
+        Part(Of ButtonItem)(Main, "BtnWriteBatch").PerformClick()
+        Assert.Equal(New Byte() {&HD5, &HD9, &H11, &HFF, 5, &H3C}, Splicer.Receive(6))
+        Answer("night")
+        Part(Of ButtonItem)(Main, "BtnChangeScenoName").PerformClick()
+        Dim Back As New ClassBatch
+        Back.LoadBatch()
+        Assert.Equal("night", Back.Description(4))
+        Assert.True(Back.HasExist(4))
+    End Sub
+
+    <Fact>
+    Public Sub PresetCycle_RecallsEachCheckedDevicePreset()
+        Dim Tree = Part(Of AdvTree)(Main, "AdvTreeScene")
+        For i As Integer = 0 To Tree.Nodes.Count - 1
+            Tree.Nodes(i).Checked = i < 2
+        Next
+        Main.IntTimeInternalInternal.Value = 1
+        Main.IntRunTimesInternal.Value = 1
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Main.BtnStartInternalRecycle, {EventArgs.Empty})
+        Assert.Equal(New Byte() {&HD5, &HD9, &H11, &HFF, 1, &H40}, Splicer.Receive(6))
+        Assert.Equal(New Byte() {&HD5, &HD9, &H11, &HFF, 2, &H3F}, Splicer.Receive(6))
+        Tree.Nodes(0).Checked = False
+        Tree.Nodes(1).Checked = False
+    End Sub
+
+    <Fact>
+    Public Sub Macro_RecordedThenReplayedOnTheSamePorts()
+        Main.BtnStartRecord.PerformClick()
+        Draw(10, 10, 200, 150)
+        Drain()
+        Main.BtnStartRecord.PerformClick()
+        Main.SaveExternalDialog.FileName = Application.StartupPath & "/Scene/wall.dat" ' as a preset save leaves it
+        For Each Folder In {"/Record/", "/Scene/"} ' no question to replace it, wherever the dialog opens
+            File.Delete(Application.StartupPath & Folder & "wall.rec")
+        Next
+        Answer("wall.rec")
+        Main.BtnSaveRecord.PerformClick()
+        Dim Tree = Part(Of AdvTree)(Main, "AdvTreeRecord")
+        Tree.SelectedNode = Tree.Nodes.Cast(Of Node).First(Function(n) n.Cells(1).Text = "wall.rec")
+        Main.BtnRunRecordFile.PerformClick()
+        Assert.Equal(New Byte() {&HFF, 7, 0, 3}, Frame(Matrix).Take(4))
+        Assert.Equal(New Byte() {&H3A, 11, 0, &HD0, &H11, &H11}, Frame(Splicer).Take(6))
+    End Sub
+
+    <Fact>
+    Public Sub SceneFile_SavedCommandsOpenAgain()
+        Dim Scene As New FrmScene
+        Scene.Show()
+        Scene.ComCmd.SelectedIndex = 3 ' power, screens 1-4, parameter 1, 500 ms
+        Scene.NumEnd.Value = 4
+        Scene.NumParameter.Value = 1
+        Scene.NumDelay.Value = 500
+        Part(Of Button)(Scene, "BtnAddCmd").PerformClick()
+        File.Delete(Application.StartupPath & "/Scene/power.Sce")
+        Answer("power.Sce")
+        Part(Of Button)(Scene, "BtnSave").PerformClick()
+        Scene.ListCmd.Items.Clear()
+        Answer("power.Sce")
+        Part(Of Button)(Scene, "BtnOpen").PerformClick()
+        Assert.StartsWith("3 10 1 4 1 1F4", CStr(Assert.Single(Scene.ListCmd.Items)))
+        Scene.Close()
+    End Sub
+
+    <Fact>
+    Public Sub PresetFrame_ChecksumCoversItsOwnFourBytes()
+        CurPreset.mPreset(3).SN = 3
+        bDataSend2(4) = &H77 ' left by an earlier frame
+        CurPreset.ExecutePreset(True, 3)
+        Splicer.Receive(6)
+        Assert.Equal(New Byte() {&HFF, 5, 3, 6, &HF3}, Matrix.Receive(5))
+    End Sub
+
+    ''' <summary>
+    ''' The windows on the wall: ID, bounds and input of each.
+    ''' </summary>
+    Private Function Windows() As String
+        Return String.Join(";", Main.mPanelBack(0).Controls.OfType(Of UserWindow).OrderBy(Function(w) w.WindowID).Select(Function(w) w.WindowID & w.Bounds.ToString() & w.InputIndex))
+    End Function
+End Class

@@ -1,0 +1,175 @@
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Reflection
+Imports System.Threading
+Imports MagicTunning
+
+''' <summary>
+''' J8 server mode and J7 client mode of the remote control: FrmMain, started as the program starts
+''' it (TestLinks.Started), serves or joins a link on 127.0.0.1 whose other end the test holds; the
+''' device ends of its two ports are the test's pseudo-terminals (port 1 Splicer, port 2 Matrix).
+''' </summary>
+Public Class RemoteControlTests
+    Private Const Hidden As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+
+    ''' <summary>
+    ''' Lets the UI thread run what the link threads hand it until Done holds (5 s at most).
+    ''' </summary>
+    Private Shared Function Until(ByVal Done As Func(Of Boolean)) As Boolean
+        Dim Timeout As Date = Now.AddSeconds(5)
+        While Not Done() AndAlso Now < Timeout
+            Application.DoEvents()
+            Thread.Sleep(10)
+        End While
+        Return Done()
+    End Function
+
+    Private Shared Function Window(ByVal Main As FrmMain, ByVal ID As Byte) As UserWindow
+        Return Main.mPanelBack(0).Controls.OfType(Of UserWindow)().FirstOrDefault(Function(w) w.WindowID = ID)
+    End Function
+
+    Private Shared Function Read(ByVal Link As Socket, ByVal Count As Integer) As Byte()
+        Dim Data(Count - 1) As Byte
+        Dim Got As Integer = 0
+        Link.ReceiveTimeout = 5000
+        While Got < Count
+            Got += Link.Receive(Data, Got, Count - Got, SocketFlags.None)
+        End While
+        Return Data
+    End Function
+
+    Private Shared Function Field(ByVal Main As FrmMain, ByVal Name As String) As Object
+        Return GetType(FrmMain).GetField(Name, Hidden).GetValue(Main)
+    End Function
+
+    ''' <summary>
+    ''' The settings FrmSystem saves, pointed at this machine; a free port when Port is 0.
+    ''' </summary>
+    Private Shared Sub Settle(ByVal Mode As enumWorkMode, ByVal Control As enumRemoteControlMode, Optional ByVal Port As Integer = 0)
+        If Port = 0 Then
+            Dim Probe As New TcpListener(IPAddress.Loopback, 0)
+            Probe.Start()
+            Port = CType(Probe.LocalEndpoint, IPEndPoint).Port
+            Probe.Stop()
+        End If
+        CurSystem.WorkMode = Mode
+        CurSystem.ControlMode = Control
+        CurSystem.IPAddress = "127.0.0.1"
+        CurSystem.IPPort = Port
+    End Sub
+
+    ''' <summary>
+    ''' A server as FrmMain_Load starts it when WorkMode is Server: the listener of the control mode.
+    ''' </summary>
+    Private Shared Function Serve(ByVal Main As FrmMain, ByVal Listener As String) As Thread
+        GetType(FrmMain).GetField("mConnected", Hidden).SetValue(Main, True)
+        Dim Run As New Thread(Sub() GetType(FrmMain).GetMethod(Listener, Hidden).Invoke(Main, Nothing))
+        Run.Start()
+        Return Run
+    End Function
+
+    Private Shared Sub Reset(ByVal Main As FrmMain)
+        GetType(FrmMain).GetField("mConnected", Hidden).SetValue(Main, False)
+        Settle(enumWorkMode.AsSingle, enumRemoteControlMode.AsTCPIP, 6000)
+        Main.mPanelBack(0).CloseAll()
+        Splicer.Device.DiscardInBuffer()
+        Matrix.Device.DiscardInBuffer()
+    End Sub
+
+    <Fact>
+    Public Sub ServerRunsAClientsFramesAndRelaysThemToTheOtherClients()
+        Dim Main = Started()
+        Reset(Main)
+        Settle(enumWorkMode.AsServer, enumRemoteControlMode.AsTCPIP)
+        Dim Accepted As Integer = CInt(Field(Main, "threadnum"))
+        Dim Listener = Serve(Main, "HandleMessageTCP")
+        Dim A As New Socket(AddressFamily.InterNetwork, SocketType.Stream, ProtocolType.Tcp)
+        Dim B As New Socket(AddressFamily.InterNetwork, SocketType.Stream, ProtocolType.Tcp)
+        Try
+            Assert.True(Until(Function()
+                                  Try
+                                      A.Connect(IPAddress.Loopback, CurSystem.IPPort)
+                                  Catch ex As SocketException
+                                  End Try
+                                  Return A.Connected
+                              End Function))
+            B.Connect(IPAddress.Loopback, CurSystem.IPPort)
+            Assert.True(Until(Function() CInt(Field(Main, "threadnum")) = Accepted + 2))
+
+            ' Client A opens window 5 of input 1 on the top-left screen: its 3A frame wrapped as 11 .. 01.
+            Dim Frame As Byte() = {&H11, &HE, 1, &H3A, &HB, 5, &HD0, &H11, &H11, 0, 0, 100, 100, 0}
+            A.Send(Frame)
+            Assert.True(Until(Function() Window(Main, 5) IsNot Nothing))
+            Assert.Equal(Frame.Skip(3).ToArray(), Matrix.Receive(11))
+            Assert.Equal(Frame, Read(B, Frame.Length))
+
+            ' 12 03, close all, runs on the server; B hears of it as the device frame, not as 12.
+            A.Send(New Byte() {&H12, 3, 3})
+            Assert.True(Until(Function() Window(Main, 5) Is Nothing))
+            Assert.Equal(New Byte() {&H3B, 5, 0, 0, &HC0}, Splicer.Receive(5))
+            Assert.Equal(New Byte() {&H11, 8, 1, &H3B, 5, 0, 0, &HC0}, Read(B, 8))
+        Finally
+            A.Close()
+            B.Close()
+            CType(Field(Main, "m_Socket"), Socket).Close()
+            Listener.Join(5000)
+            Reset(Main)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub UdpServerPassesAShortFrameToPortTwo()
+        Dim Main = Started()
+        Reset(Main)
+        Settle(enumWorkMode.AsServer, enumRemoteControlMode.AsUDP)
+        Dim Listener = Serve(Main, "HandlerMessageUDP")
+        Using Sender As New UdpClient()
+            Try
+                Sender.Connect(IPAddress.Loopback, CurSystem.IPPort)
+                Assert.True(Until(Function() Field(Main, "UDPListener") IsNot Nothing))
+                ' 3B 03 C2 (read the window state) is shorter than the close-all frame it is checked against.
+                Sender.Send(New Byte() {&H11, 6, 1, &H3B, 3, &HC2}, 6)
+                Assert.True(Until(Function() Matrix.Device.BytesToRead >= 3))
+                Assert.Equal(New Byte() {&H3B, 3, &HC2}, Matrix.Receive(3))
+            Finally
+                ' A status packet (state 2, disconnected) ends the listener.
+                Sender.Send(New Byte() {0, 0, 0, 0, 0, 0, 0, 2}, 8)
+                Listener.Join(5000)
+                Reset(Main)
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ClientShowsTheServersWindowsAndSendsItsDeviceFramesWrapped()
+        Dim Main = Started()
+        Reset(Main)
+        Dim Server As New TcpListener(IPAddress.Loopback, 0)
+        Server.Start()
+        Settle(enumWorkMode.AsClient, enumRemoteControlMode.AsTCPIP, CType(Server.LocalEndpoint, IPEndPoint).Port)
+        Dim Link As Socket = Nothing
+        Try
+            ' 全局控制 › 连接
+            Main.BtnConnect.PerformClick()
+            Assert.True(mClient)
+            Link = Server.AcceptSocket()
+            ' What ResponseClient pushes for an open window, here in one piece: the route frame
+            ' (input 2), then the 3A frame of window 3.
+            Link.Send(New Byte() {&H11, 10, 2, &HFF, 7, 0, 3, 2, 0, &HF5, _
+                                  &H11, &HE, 1, &H3A, &HB, 3, &HD0, &H11, &H11, 20, 51, 72, 71, 0})
+            Assert.True(Until(Function() Window(Main, 3) IsNot Nothing))
+            Assert.Equal(2, Window(Main, 3).InputIndex)
+
+            ' 全局控制 › 电源 › 关闭电源: the device frames go to the server wrapped as 11 .. 01.
+            Main.BtnPowerOffAllDevice.PerformClick()
+            Assert.Equal(New Byte() {&H11, 9, 1, &HD5, &H10, 1, &HFF, 0, &H1A}, Read(Link, 9))
+            Assert.Equal(New Byte() {&H11, 6, 1, &H3B, 3, &HC2}, Read(Link, 6))
+            Assert.Equal(0, Splicer.Device.BytesToRead)
+        Finally
+            If mClient Then Main.BtnConnect.PerformClick()
+            If Link IsNot Nothing Then Link.Close()
+            Server.Stop()
+            Reset(Main)
+        End Try
+    End Sub
+End Class

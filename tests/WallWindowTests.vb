@@ -1,0 +1,233 @@
+Imports System.Reflection
+Imports DevComponents.DotNetBar
+Imports MagicTunning
+
+''' <summary>
+''' Windows on the wall (J13-J22) through FrmMain as the program starts it: windows are drawn with
+''' the mouse on the wall's own handlers, and the frames are read on the pseudo-terminals of the
+''' splicer port (Splicer) and the matrix port (Matrix).
+''' </summary>
+Public Class WallWindowTests
+    Private ReadOnly Main As FrmMain = OnCleanWall()
+
+    <Fact>
+    Public Sub HdZone_SelectedCellsAreSavedAsDPSplitAndCleared()
+        Mouse(Wall, "MouseDown", 10, 10) ' the top row selected outside window mode
+        Mouse(Wall, "MouseMove", 500, 100)
+        Mouse(Wall, "MouseUp", 500, 100)
+        Main.BtnSelectHD.PerformClick()
+        Assert.Equal({255, 255}, DPSplit())
+        Main.BtnReHD.PerformClick()
+        Assert.Equal({1, 1}, DPSplit())
+    End Sub
+
+    <Fact>
+    Public Sub NewWindows_GetTheirOwnIdsAndAreRoutedAndPlaced()
+        Dim First = Draw(10, 10, 200, 150)
+        Dim Second = Draw(330, 200, 600, 340)
+        Assert.Equal(New Byte() {&H3A, 11, 0, &HD0, &H11, &H11}, Frame(Splicer).Take(6))
+        Assert.Equal(New Byte() {&H3A, 11, 1, &HD0, &H22, &H22}, Frame(Splicer).Take(6))
+        Dim Route = Frame(Matrix)
+        Assert.Equal(New Byte() {&HFF, 7, 0, 3, First.InputIndex, 0}, Route.Take(6))
+        Assert.Equal(0, Route.Sum(Function(b) b) Mod 256)
+        Assert.Equal(1, Second.WindowID)
+    End Sub
+
+    <Fact>
+    Public Sub IdPool_HoldsFourIdsForEachCellOfTheGroup()
+        Assert.Equal(Enumerable.Range(0, 16), Enumerable.Range(0, 16).Select(Function(i) CInt(Wall.GetValidID())))
+    End Sub
+
+    <Fact>
+    Public Sub WindowMaximisedRestoredAndClosed_SendsEachNewPlace()
+        Dim Win = Draw(10, 10, 200, 150)
+        Drain()
+        Win.PicMax_Click(Win, EventArgs.Empty)
+        Assert.Equal(New Byte() {&H3A, 11, 0, &HD0, &H11, &H22, 0, 0, 100, 100, 0}, Frame(Splicer))
+        Win.PicRestore_Click(Win, EventArgs.Empty)
+        Assert.Equal(New Byte() {&H3A, 11, 0, &HD0, &H11, &H11}, Frame(Splicer).Take(6))
+        Win.PicClose_Click(Win, EventArgs.Empty)
+        Assert.Equal(New Byte() {0, 0}, Frame(Splicer).Skip(8).Take(2))
+        Assert.Empty(Wall.Controls)
+    End Sub
+
+    <Fact>
+    Public Sub InputChangedFromTheMenu_RoutesTheNewInput()
+        Main.one_win = Draw(10, 10, 200, 150) ' as pressing the window does
+        Drain()
+        Dim Combo = Part(Of ComboBoxItem)(Main, "ComExternalInput")
+        Combo.SelectedIndex = -1
+        Combo.SelectedIndex = 1 ' "n:description" of input n
+        Dim Route = Frame(Matrix)
+        Assert.Equal(New Byte() {&HFF, 7, 0, 3, CInt(Split(Combo.Text, ":")(0)) - 1, 0}, Route.Take(6))
+        Assert.Equal(0, Route.Sum(Function(b) b) Mod 256)
+    End Sub
+
+    <Fact>
+    Public Sub WindowSentToTheBottom_ResendsTheWindowsAboveIt()
+        Draw(10, 10, 200, 150)
+        Dim Top = Draw(330, 200, 600, 340)
+        Drain()
+        Part(Of ButtonItem)(Main, "BtnWindowBottom").PerformClick()
+        Assert.Equal(New Byte() {&H3A, 11, 0, &HD0, &H11, &H11}, Frame(Splicer).Take(6))
+        Assert.Same(Top, Wall.Controls(Wall.Controls.Count - 1))
+    End Sub
+
+    <Fact>
+    Public Sub CloseAll_ClearsTheWallAndTheDevice()
+        Draw(10, 10, 200, 150)
+        Drain()
+        Part(Of ButtonItem)(Main, "BtnCloseAll").PerformClick()
+        Assert.Equal(New Byte() {&H3B, 5, 0, 0, &HC0}, Frame(Splicer))
+        Dim ClosePip = Frame(Splicer)
+        Assert.Equal(New Byte() {&HE0, 12, &HE0, &HD0}, ClosePip.Take(4))
+        Assert.Equal(0, ClosePip.Sum(Function(b) b) Mod 256)
+        Assert.Empty(Wall.Controls)
+    End Sub
+
+    <Fact>
+    Public Sub TransparencyAndFade_SendTheAlphaOfTheWindowsCell()
+        Main.one_win = Draw(10, 10, 200, 150)
+        Drain()
+        Main.SliderItem1.Value = 40
+        GetType(FrmMain).GetMethod("SliderItem1_MouseLeave", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Main, {Main.SliderItem1, EventArgs.Empty})
+        Assert.Equal(New Byte() {&H3A, 8, &HA, &H72, 0, &H87, 153, 0}, Frame(Splicer))
+        Main.SliderItem3.Value = 1 ' one second a step, then 开始淡入淡出
+        Main.ButtonItem30.PerformClick()
+        Assert.Equal(New Byte() {&H3A, 8, &HA, &H72, 0, &H87, 255, 0}, Frame(Splicer))
+        Main.ButtonItem31.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub WindowPolling_SwitchesThroughTheSetInputsUntilStopped()
+        Main.one_win = Draw(10, 10, 200, 150)
+        Drain()
+        Main.ButtonItem28.PerformClick() ' 设置: one second, inputs 3 and 5
+        Dim Settings = Global.MagicTunning.My.MyProject.Forms.FrmSwitchSet
+        Settings.TextBoxX1.Text = "1"
+        Settings.TextBoxX2.Text = "3%5%"
+        Settings.ButtonX1.PerformClick()
+        Main.ButtonItem27.PerformClick()
+        Assert.Equal(New Byte() {&HFF, 7, 0, 3, 3}, Frame(Matrix).Take(5))
+        Assert.Equal(New Byte() {&HFF, 7, 0, 3, 5}, Frame(Matrix).Take(5))
+        Main.ButtonItem33.PerformClick()
+        Threading.Thread.Sleep(1500)
+        Assert.Equal(0, Matrix.Device.BytesToRead)
+    End Sub
+
+    <Fact>
+    Public Sub LedWindow_SetAndNormalSendTheChannelMaskOfItsInput()
+        Dim Win = Draw(10, 10, 200, 150)
+        Main.one_win = Win
+        Drain()
+        Main.BtnWindowAsLED.PerformClick()
+        Assert.Equal(New Byte() {&H3A, 9, Win.InputIndex \ 4 + 1, 0, &H70, 0, &H88, 1 << (Win.InputIndex Mod 4), 0}, Frame(Splicer))
+        Main.BtnWindowAsNormal.PerformClick()
+        Assert.Equal(0, Frame(Splicer)(7))
+    End Sub
+
+    <Fact>
+    Public Sub MouseWheel_MovesTheCurrentWallUp()
+        Dim Top = Wall.Top
+        Wall.Top = 100
+        GetType(Control).GetMethod("OnMouseWheel", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Main, {New MouseEventArgs(MouseButtons.None, 0, 0, 0, 120)})
+        Assert.Equal(120, Wall.Top)
+        Wall.Top = Top
+    End Sub
+
+    Private ReadOnly Property Wall As PanelBackground
+        Get
+            Return Main.mPanelBack(0)
+        End Get
+    End Property
+
+    Private Function DPSplit() As Integer()
+        Dim Panels As New ClassPanel
+        Panels.LoadPanel()
+        Return Panels.mPanels.Take(2).Select(Function(p) p.DPSplit).ToArray()
+    End Function
+End Class
+
+''' <summary>
+''' The wall of the started FrmMain, driven as a user drives it, and the frames it sends.
+''' </summary>
+Friend Module WallParts
+    ''' <summary>
+    ''' FrmMain started, its wall drawn from the database and cleared, with nothing left unread on
+    ''' the ports. What other test classes change in the shared program is put back first: a bare
+    ''' panel on the wall, other ports, the frame sender stopped through mClosed.
+    ''' </summary>
+    Public Function OnCleanWall() As FrmMain
+        Dim Main = Started()
+        If Main.mPanelBack(0).Parent IsNot Main Then Main.DrawPanelBackGroud()
+        If ModuleGlobal.mSerial1.PortName <> Splicer.Port Then ModuleGlobal.mSerial1 = New IO.Ports.SerialPort(Splicer.Port)
+        If ModuleGlobal.mSerial2.PortName <> Matrix.Port Then ModuleGlobal.mSerial2 = New IO.Ports.SerialPort(Matrix.Port)
+        If Not ModuleGlobal.mSerial1.IsOpen Then ModuleGlobal.mSerial1.Open()
+        If Not ModuleGlobal.mSerial2.IsOpen Then ModuleGlobal.mSerial2.Open()
+        ModuleGlobal.USRMode = 0
+        Dim Field = Function(Name As String) GetType(FrmMain).GetField(Name, BindingFlags.NonPublic Or BindingFlags.Instance)
+        If Not CType(Field("m_ProcessSerialThread").GetValue(Main), Threading.Thread).IsAlive Then
+            Dim Sender As New Threading.Thread(Sub() GetType(FrmMain).GetMethod("ProcessPIPWrite", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Main, Nothing)) With {.IsBackground = True}
+            Field("m_ProcessSerialThread").SetValue(Main, Sender)
+            Sender.Start()
+        End If
+        Field("mPortOpened").SetValue(Main, True)
+        Main.mPanelBack(0).CloseAll()
+        Drain()
+        Return Main
+    End Function
+
+    ''' <summary>
+    ''' 新开窗口, then a rectangle dragged on the first wall; returns the new window.
+    ''' </summary>
+    Public Function Draw(ByVal X1 As Integer, ByVal Y1 As Integer, ByVal X2 As Integer, ByVal Y2 As Integer) As UserWindow
+        Dim Main = Started()
+        Dim NewWindow = Part(Of ButtonItem)(Main, "BtnNewExternal")
+        NewWindow.Checked = False
+        NewWindow.PerformClick()
+        Mouse(Main.mPanelBack(0), "MouseDown", X1, Y1)
+        Mouse(Main.mPanelBack(0), "MouseMove", X2, Y2)
+        Mouse(Main.mPanelBack(0), "MouseUp", X2, Y2)
+        Return Main.mPanelBack(0).GetActiveWindow()
+    End Function
+
+    Public Sub Mouse(ByVal Target As Control, ByVal EventName As String, ByVal X As Integer, ByVal Y As Integer)
+        GetType(Control).GetMethod("On" & EventName, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Target, {New MouseEventArgs(MouseButtons.Left, 1, X, Y, 0)})
+    End Sub
+
+    ''' <summary>
+    ''' The next frame from a port, by its length in byte 1; the 3B 03 C2 lock that the program
+    ''' sends a minute after an edit is passed over.
+    ''' </summary>
+    Public Function Frame(ByVal Port As PtyPair) As Byte()
+        Dim Head = Port.Receive(2)
+        If Head(0) = &H3B AndAlso Head(1) = 3 Then
+            Port.Receive(1)
+            Return Frame(Port)
+        End If
+        Return Head.Concat(Port.Receive(Head(1) - 2)).ToArray()
+    End Function
+
+    Public Sub Drain()
+        Threading.Thread.Sleep(300)
+        Application.DoEvents()
+        Splicer.Device.DiscardInBuffer()
+        Matrix.Device.DiscardInBuffer()
+    End Sub
+
+    ''' <summary>
+    ''' Answers the next modal dialog (a file dialog, an InputBox) as a user does: types Text into
+    ''' its entry box and presses its default button.
+    ''' </summary>
+    Public Sub Answer(ByVal Text As String)
+        Dim Wait As New Timer With {.Interval = 200}
+        AddHandler Wait.Tick, Sub()
+                                  Dim Dialog = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Modal)
+                                  If Dialog Is Nothing Then Return
+                                  Wait.Stop()
+                                  Dialog.Controls.OfType(Of Control).First(Function(c) c.GetType() Is GetType(TextBox) OrElse c.GetType() Is GetType(ComboBox) AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown).Text = Text
+                                  CType(Dialog.AcceptButton, Button).PerformClick()
+                              End Sub
+        Wait.Start()
+    End Sub
+End Module
