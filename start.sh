@@ -29,5 +29,6 @@ mono "$root/stubs/DeviceStub/bin/Debug/DeviceStub.exe" --serial0 "$run/dev1" --s
 echo "device stand-in output: $run/device.log"
 cd "$root/src/bin/Debug"
 fi
-export MONO_IOMAP=all LD_PRELOAD="$PWD/libptyshim.so"
+# Under zh_CN the text the program sends in GBK (VB Asc) takes code page 936, as on its home systems.
+export LANG=zh_CN.GBK MONO_IOMAP=all LD_PRELOAD="$PWD/libptyshim.so"
 if [ -n "${DISPLAY:-}" ]; then mono MagicTunning.exe "$@"; else xvfb-run -a -s "-screen 0 1600x1000x24" mono MagicTunning.exe "$@"; fi

@@ -51,6 +51,7 @@ Public Class FrmDebug
         ' must still reach MyBase.DefWndProc.
         Select Case m.Msg
             Case WM_USER_DATA
+                mDataPending = False
                 Dim HexValue As Byte
                 Dim Buffer() As Byte
                 Dim length As Integer

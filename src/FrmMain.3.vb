@@ -293,8 +293,8 @@ Partial Public Class FrmMain
         Dim iCnt As Integer
 
         Remote = CType(soket.RemoteEndPoint, IPEndPoint)
-        LabelStatus.Text = Remote.Address.ToString + "已经连接"
-        LabelStatus.BackColor = Color.Green
+        BeginInvoke(New MethodInvoker(Sub() LabelStatus.Text = Remote.Address.ToString + "已经连接")) ' on the UI thread: Mono lays the label out with GDI+ as it is set
+        BeginInvoke(New MethodInvoker(Sub() LabelStatus.BackColor = Color.Green))
 
         Dim CurWindow As UserWindow
         Dim WinCtrl As Object
@@ -347,8 +347,8 @@ Partial Public Class FrmMain
                     If Not soket.Connected Then Return
                     soketbyte = soket.Receive(Receivedbytes)
                     If soketbyte = 0 Then
-                        LabelStatus.Text = Remote.Address.ToString + "连接中断"
-                        LabelStatus.BackColor = Color.Red
+                        BeginInvoke(New MethodInvoker(Sub() LabelStatus.Text = Remote.Address.ToString + "连接中断"))
+                        BeginInvoke(New MethodInvoker(Sub() LabelStatus.BackColor = Color.Red))
                         soket.Close()
                         Return
 
@@ -371,8 +371,8 @@ Partial Public Class FrmMain
                     End If
                 End If
             Catch ee As SocketException
-                LabelStatus.Text = Remote.Address.ToString + "连接中断"
-                LabelStatus.BackColor = Color.Red
+                BeginInvoke(New MethodInvoker(Sub() LabelStatus.Text = Remote.Address.ToString + "连接中断"))
+                BeginInvoke(New MethodInvoker(Sub() LabelStatus.BackColor = Color.Red))
                 If ee.ErrorCode <> 10054 Then
                     mConnected = False
                 End If

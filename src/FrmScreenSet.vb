@@ -24,7 +24,7 @@ Public Class FrmScreenSet
         End If
         '初始化选择框内容
         Dim fsReader As IO.BinaryReader
-        For Each Path In My.Computer.FileSystem.GetFiles(File, FileIO.SearchOption.SearchTopLevelOnly, "*.Ary")
+        For Each Path In My.Computer.FileSystem.GetFiles(File, FileIO.SearchOption.SearchTopLevelOnly, "*.ary")
             ' Mid is 1-based, and Len(File)+1 is the backslash, so this yields the bare file name
             ' with its extension.
             FileName = Mid(Path, Len(File) + 2)

@@ -200,6 +200,7 @@ Module ModuleGlobal
     Public USRMode As Integer  'udp/tcp
     Public mSignalSourceVOD As Boolean
     Public mSerialDebug As Boolean
+    Public mDataPending As Boolean
     Public mSerialHandle As Integer
     Public mRecordStatus As Boolean
     Public mRecordList As String
@@ -254,11 +255,17 @@ Module ModuleGlobal
 
     ''' <summary>
     ''' Mono never raises SerialPort.DataReceived, so while FrmDebug is open (mSerialDebug) this
-    ''' thread raises the handler above whenever bytes wait on port 1.
+    ''' thread raises the handler above whenever bytes wait on port 1. SendMessage returns here
+    ''' before FrmDebug has read them, so one message at a time is outstanding: FrmDebug clears
+    ''' mDataPending when it takes it.
     ''' </summary>
     Public Sub ProcessSerialReceive()
+        mDataPending = False
         While mSerialDebug
-            If mSerial1 IsNot Nothing AndAlso mSerial1.IsOpen AndAlso mSerial1.BytesToRead > 0 Then mSerial1_DataReceived(mSerial1, Nothing)
+            If Not mDataPending AndAlso mSerial1 IsNot Nothing AndAlso mSerial1.IsOpen AndAlso mSerial1.BytesToRead > 0 Then
+                mDataPending = True
+                mSerial1_DataReceived(mSerial1, Nothing)
+            End If
             Thread.Sleep(50)
         End While
     End Sub

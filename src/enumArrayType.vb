@@ -28,7 +28,7 @@ Public Enum enumArrayType
     ArrayAll = 3
 
     ''' <summary>
-    ''' 当前载入的矩阵协议，ClassArray只载入和保存此项
+    ''' 当前载入的矩阵协议，ClassArray只载入和保存此项；与ArrayAll同为3，FrmArray、FillArray读写的ArrayInfo(3)
     ''' </summary>
-    ArrayLighting = 4
+    ArrayLighting = 3
 End Enum

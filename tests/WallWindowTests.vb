@@ -23,12 +23,12 @@ Public Class WallWindowTests
 
     <Fact>
     Public Sub NewWindows_GetTheirOwnIdsAndAreRoutedAndPlaced()
-        Dim First = Draw(10, 10, 200, 150)
+        Draw(10, 10, 200, 150)
         Dim Second = Draw(330, 200, 600, 340)
         Assert.Equal(New Byte() {&H3A, 11, 0, &HD0, &H11, &H11}, Frame(Splicer).Take(6))
         Assert.Equal(New Byte() {&H3A, 11, 1, &HD0, &H22, &H22}, Frame(Splicer).Take(6))
         Dim Route = Frame(Matrix)
-        Assert.Equal(New Byte() {&HFF, 7, 0, 3, First.InputIndex, 0}, Route.Take(6))
+        Assert.Equal(New Byte() {&HFF, 7, 0, 3, 0, 0}, Route.Take(6))
         Assert.Equal(0, Route.Sum(Function(b) b) Mod 256)
         Assert.Equal(1, Second.WindowID)
     End Sub
@@ -117,11 +117,10 @@ Public Class WallWindowTests
 
     <Fact>
     Public Sub LedWindow_SetAndNormalSendTheChannelMaskOfItsInput()
-        Dim Win = Draw(10, 10, 200, 150)
-        Main.one_win = Win
+        Main.one_win = Draw(10, 10, 200, 150)
         Drain()
         Main.BtnWindowAsLED.PerformClick()
-        Assert.Equal(New Byte() {&H3A, 9, Win.InputIndex \ 4 + 1, 0, &H70, 0, &H88, 1 << (Win.InputIndex Mod 4), 0}, Frame(Splicer))
+        Assert.Equal(New Byte() {&H3A, 9, 1, 0, &H70, 0, &H88, 1, 0}, Frame(Splicer)) ' input 1: card 1, channel bit 0
         Main.BtnWindowAsNormal.PerformClick()
         Assert.Equal(0, Frame(Splicer)(7))
     End Sub
@@ -153,25 +152,12 @@ End Class
 ''' </summary>
 Friend Module WallParts
     ''' <summary>
-    ''' FrmMain started, its wall drawn from the database and cleared, with nothing left unread on
-    ''' the ports. What other test classes change in the shared program is put back first: a bare
-    ''' panel on the wall, other ports, the frame sender stopped through mClosed.
+    ''' FrmMain started and its wall cleared, with nothing left unread on the ports. No decoder is
+    ''' set up, as without IPFile.cfg (which the IP resource tests leave in the same folder).
     ''' </summary>
     Public Function OnCleanWall() As FrmMain
         Dim Main = Started()
-        If Main.mPanelBack(0).Parent IsNot Main Then Main.DrawPanelBackGroud()
-        If ModuleGlobal.mSerial1.PortName <> Splicer.Port Then ModuleGlobal.mSerial1 = New IO.Ports.SerialPort(Splicer.Port)
-        If ModuleGlobal.mSerial2.PortName <> Matrix.Port Then ModuleGlobal.mSerial2 = New IO.Ports.SerialPort(Matrix.Port)
-        If Not ModuleGlobal.mSerial1.IsOpen Then ModuleGlobal.mSerial1.Open()
-        If Not ModuleGlobal.mSerial2.IsOpen Then ModuleGlobal.mSerial2.Open()
-        ModuleGlobal.USRMode = 0
-        Dim Field = Function(Name As String) GetType(FrmMain).GetField(Name, BindingFlags.NonPublic Or BindingFlags.Instance)
-        If Not CType(Field("m_ProcessSerialThread").GetValue(Main), Threading.Thread).IsAlive Then
-            Dim Sender As New Threading.Thread(Sub() GetType(FrmMain).GetMethod("ProcessPIPWrite", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Main, Nothing)) With {.IsBackground = True}
-            Field("m_ProcessSerialThread").SetValue(Main, Sender)
-            Sender.Start()
-        End If
-        Field("mPortOpened").SetValue(Main, True)
+        ModuleGlobal.CurIPPort = New ClassIPArrayOccupy With {.DevicdeDecodeType = enumIPDecodeType.AsClose}
         Main.mPanelBack(0).CloseAll()
         Drain()
         Return Main
@@ -222,7 +208,7 @@ Friend Module WallParts
     Public Sub Answer(ByVal Text As String)
         Dim Wait As New Timer With {.Interval = 200}
         AddHandler Wait.Tick, Sub()
-                                  Dim Dialog = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Modal)
+                                  Dim Dialog = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
                                   If Dialog Is Nothing Then Return
                                   Wait.Stop()
                                   Dialog.Controls.OfType(Of Control).First(Function(c) c.GetType() Is GetType(TextBox) OrElse c.GetType() Is GetType(ComboBox) AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown).Text = Text

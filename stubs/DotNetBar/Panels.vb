@@ -294,7 +294,9 @@ Namespace DevComponents.DotNetBar
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
 
+        ''' <summary>Designers attach the panels to the tabs after adding the tabs; only the selected one is shown.</summary>
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+            ShowSelected()
         End Sub
     End Class
 
