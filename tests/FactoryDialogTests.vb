@@ -8,43 +8,23 @@ Imports MagicTunning
 ''' </summary>
 Public Class FactoryDialogTests
 
+    ''' <summary>
+    ''' A pseudo-terminal pair whose program end is opened as mSerial1.
+    ''' </summary>
     Private Class PtyLink
-        Implements IDisposable
-        Private ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "factory-" & Guid.NewGuid().ToString("N"))
-        Private ReadOnly Socat As Process
-        Private ReadOnly Device As SerialPort
+        Inherits PtyPair
 
         Public Sub New()
-            Directory.CreateDirectory(Folder)
-            Socat = Process.Start("socat", "pty,raw,echo=0,link=" & Folder & "/port1 pty,raw,echo=0,link=" & Folder & "/device")
-            Dim Timeout As Date = Now.AddSeconds(5)
-            While Not (File.Exists(Folder & "/port1") AndAlso File.Exists(Folder & "/device")) AndAlso Now < Timeout
-                Threading.Thread.Sleep(20)
-            End While
-            Device = New SerialPort(Folder & "/device") With {.ReadTimeout = 3000}
-            Device.Open()
             ModuleGlobal.CurSystem = New ClassSystem
             ModuleGlobal.USRMode = 0
-            ModuleGlobal.mSerial1 = New SerialPort(Folder & "/port1")
+            ModuleGlobal.mSerial1 = New SerialPort(Port)
             ModuleGlobal.mSerial1.Open()
             ModuleGlobal.mSerial2 = New SerialPort()
         End Sub
 
-        Public Function Receive(ByVal Count As Integer) As Byte()
-            Dim Data(Count - 1) As Byte
-            Dim Got As Integer = 0
-            While Got < Count
-                Got += Device.Read(Data, Got, Count - Got)
-            End While
-            Return Data
-        End Function
-
-        Public Sub Dispose() Implements IDisposable.Dispose
+        Public Overrides Sub Dispose()
             ModuleGlobal.mSerial1.Close()
-            Device.Close()
-            Socat.Kill()
-            Socat.WaitForExit()
-            Directory.Delete(Folder, True)
+            MyBase.Dispose()
         End Sub
     End Class
 

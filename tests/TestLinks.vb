@@ -35,7 +35,7 @@ Friend Class PtyPair
         Return Data
     End Function
 
-    Public Sub Dispose() Implements IDisposable.Dispose
+    Public Overridable Sub Dispose() Implements IDisposable.Dispose
         Device.Close()
         Socat.Kill()
         Socat.WaitForExit()

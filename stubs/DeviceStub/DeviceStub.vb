@@ -319,7 +319,9 @@ Module DeviceStub
                     ElseIf cmd = &HF2 Then
                         Return D5Reply(cmd, If(f(4) = &HAA, 1, 0), 0, 0)   ' FrmManufactor handshake
                     ElseIf cmd = &H22 Then
-                        Return D5Reply(cmd, f(4), 0, 0)                    ' FrmManufactor input test
+                        ' FrmManufactor input test: ReadDC806Wait drops what comes within its first 100 ms.
+                        Thread.Sleep(200)
+                        Return D5Reply(cmd, f(4), 0, 0)
                     End If
                 Case "FF"
                     If f(2) <> &H10 Then Return Nothing
