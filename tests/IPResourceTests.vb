@@ -88,6 +88,43 @@ Public Class IPResourceTests
     End Sub
 
     <Fact>
+    Public Sub DeletionAsksForThePasswordAndRemovesChannelDeviceAndArea()
+        Dim add As New FrmAddNode
+        add.Show()
+        add.TextBoxX1.Text = "三楼"
+        add.BtnOK.PerformClick()
+        AddDevice(Tree.FindNodeByName("三楼"), "DVR-D", "127.0.0.51", 2)
+        AddDevice(Tree.FindNodeByName("三楼"), "DVR-E", "127.0.0.52", 1)
+        Dim channel = Function() Tree.FindNodeByName("三楼").Nodes(0).Nodes(0)
+
+        Tree.SelectedNode = channel()
+        Using AnswerBoxes({"1234", "OK"}, {Nothing, "OK"})
+            Main.DeleteArea.PerformClick()
+        End Using
+        Restart()
+        Assert.Equal(2, Tree.FindNodeByName("三楼").Nodes(0).Nodes.Count)
+
+        Tree.SelectedNode = channel()
+        Using AnswerBoxes({"<DELETE_PASSWORD>", "OK"})
+            Main.DeleteArea.PerformClick()
+        End Using
+        Tree.SelectedNode = Tree.FindNodeByName("三楼").Nodes(1)
+        Using AnswerBoxes({"<DELETE_PASSWORD>", "OK"})
+            Main.DeleteArea.PerformClick()
+        End Using
+        Restart()
+        Dim device As Node = Assert.Single(Tree.FindNodeByName("三楼").Nodes)
+        Assert.Equal({"通道2"}, device.Nodes.Select(Function(n) n.Text).ToArray())
+
+        Tree.SelectedNode = Tree.FindNodeByName("三楼")
+        Using AnswerBoxes({"DELETE_PASSWORD_PLACEHOLDER", "OK"})
+            Main.BtnDeleArea.PerformClick()
+        End Using
+        Restart()
+        Assert.Null(Tree.FindNodeByName("三楼"))
+    End Sub
+
+    <Fact>
     Public Sub DecoderSettingsSavedInFrmIPCameraAreUsedAtTheNextStart()
         File.Delete(Application.StartupPath & "\IPFile.cfg")
         Using f As New FrmIPCamera

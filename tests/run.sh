@@ -29,7 +29,7 @@ runclass() {
   sleep 1; kill -- -$runner 2>/dev/null || true
   summary=$(sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/\1 \2 \3 \4/p' "$1.log")
 }
-for class in $(sed -n 's/^Public Class \([A-Za-z]*Tests\)$/\1/p' ../../*.vb); do
+for class in ${ONLY:-$(sed -n 's/^Public Class \([A-Za-z]*Tests\)$/\1/p' ../../*.vb)}; do # ONLY="ATests BTests" runs those classes
   runclass "$class"
   # A runner that Mono ends before its summary (a crash in WinForms' finalizers) is run once more.
   [ -n "$summary" ] || { echo "$class: no test summary, run again"; runclass "$class"; }
