@@ -1,7 +1,8 @@
+Imports DevComponents.DotNetBar
 Imports MagicTunning
 
 ''' <summary>
-''' J2 log in and J3 edit users: FrmLogin and FrmUser against the Users table of the fresh
+''' J2 log in, 模式切换 and J3 edit users: FrmLogin and FrmUser against the Users table of the fresh
 ''' Configure.mdb (seeded manager admin/admin). The main form is not shown, as during start-up.
 ''' </summary>
 Public Class SessionTests
@@ -74,5 +75,38 @@ Public Class SessionTests
             Assert.Equal(Count, u.ListUser.Items.Count)
         End Using
         Assert.Equal(enumUserType.AsManager, LogIn("admin", "admin"))
+    End Sub
+    <Fact>
+    Public Sub SwitchingToAnOperatorDisablesTheSetupButtons()
+        Using u As New FrmUser
+            u.Show()
+            u.TxtName.Text = "op2"
+            u.TxtPassword.Text = "pw"
+            u.ComUserType.SelectedIndex = enumUserType.AsOperator
+            u.BtnAdd.PerformClick()
+        End Using
+        Dim Main As FrmMain = Program.Started()
+        Main.Show()
+        Try
+            For Each Who In {({"op2", "pw"}), ({"admin", "admin"})}
+                Using Clock As New Timer With {.Interval = 100}
+                    AddHandler Clock.Tick, Sub()
+                                               Dim f As FrmLogin = Global.MagicTunning.My.MyProject.Forms.FrmLogin
+                                               If Not f.Visible Then Return
+                                               f.TxtUserName.Text = Who(0)
+                                               f.TxtPassword.Text = Who(1)
+                                               f.BtnOK.PerformClick()
+                                           End Sub
+                    Clock.Start()
+                    Part(Of ButtonItem)(Main, "BtnSwitchUser").PerformClick()
+                End Using
+                Dim Setup As Boolean = Who(0) = "admin"
+                Assert.Equal(Setup, Part(Of ButtonItem)(Main, "BtnSystemSet").Enabled)
+                Assert.Equal(Setup, Part(Of ButtonItem)(Main, "BtnUserSet").Enabled)
+                Assert.Equal(Setup, Part(Of ButtonItem)(Main, "BtnScreenSet").Enabled)
+            Next
+        Finally
+            Main.Hide()
+        End Try
     End Sub
 End Class
