@@ -4,7 +4,7 @@ Imports DevComponents.DotNetBar
 Imports MagicTunning
 
 ''' <summary>
-''' Presets, scenes and macros (J23-J29) through FrmMain as the program starts it; the file dialogs
+''' Presets, scenes, schedules and macros (J23-J29) through FrmMain as the program starts it; the file dialogs
 ''' and name boxes are answered as a user answers them (WallParts.Answer).
 ''' </summary>
 Public Class PresetTests
@@ -27,6 +27,45 @@ Public Class PresetTests
         Assert.Equal(New Byte() {&H3B, 5, 0, 0, &HC0}, Frame(Splicer))
         Assert.Equal({0, 1}, {Frame(Splicer), Frame(Splicer)}.Select(Function(f) CInt(f(2))).OrderBy(Function(i) i))
         Assert.Equal(0, Frame(Matrix).Sum(Function(b) CInt(b)) Mod 256)
+    End Sub
+
+    <Fact>
+    Public Sub ScheduledPreset_RecalledByTimer2WhenDueWithTheUsrLinkUp()
+        Draw(40, 40, 300, 200)
+        Dim Saved = Windows()
+        File.Delete(Application.StartupPath & "/Scene/timed.dat")
+        Answer("timed.dat")
+        Part(Of ButtonItem)(Main, "BtnSaveExternal").PerformClick()
+        Part(Of ButtonItem)(Main, "BtnCloseAll").PerformClick()
+        Drain()
+        Main.AdvTreeBatch.SelectedNode = Main.AdvTreeBatch.Nodes.Cast(Of Node).First(Function(n) n.Cells(1).Text = "timed.dat")
+        TimingList.Clear()
+        Main.TimingMode = "添加"
+        Dim Due As Date = Now.AddSeconds(3)
+        Dim f As New PlanTiming
+        f.Show()
+        f.ComWeek.SelectedIndex = Due.DayOfWeek
+        f.NumHour.Value = Due.Hour : f.NumMinute.Value = Due.Minute : f.NumSecond.Value = Due.Second
+        f.BtnOK.PerformClick()
+
+        Dim UsrModule As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        UsrModule.Start()
+        USRSocket = New Net.Sockets.Socket(Net.Sockets.AddressFamily.InterNetwork, Net.Sockets.SocketType.Stream, Net.Sockets.ProtocolType.Tcp)
+        USRSocket.Connect(CType(UsrModule.LocalEndpoint, Net.IPEndPoint))
+        Dim TimingOnOff = Main.TimingOnOff
+        TimingOnOff.PerformClick() ' 开启定时预案
+        Try
+            While Windows() <> Saved AndAlso Now < Due.AddSeconds(6)
+                Application.DoEvents()
+                Threading.Thread.Sleep(50)
+            End While
+            Assert.Equal(Saved, Windows())
+            Assert.Equal(New Byte() {&H3B, 5, 0, 0, &HC0}, Frame(Splicer))
+        Finally
+            TimingOnOff.PerformClick()
+            USRSocket.Close()
+            UsrModule.Stop()
+        End Try
     End Sub
 
     <Fact>
