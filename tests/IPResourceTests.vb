@@ -3,6 +3,7 @@ Imports System.Net.Sockets
 Imports System.Reflection
 Imports System.Text
 Imports DevComponents.AdvTree
+Imports DevComponents.DotNetBar
 Imports MagicTunning
 
 ''' <summary>
@@ -206,5 +207,98 @@ Public Class IPResourceTests
 
     Private Sub SetPrivate(ByVal name As String, ByVal value As Object)
         GetType(FrmMain).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(Main, value)
+    End Sub
+End Class
+
+''' <summary>
+''' An IP camera window of the external splicer (J44, J24) on FrmMain as the program starts it, in a
+''' process of its own as it changes the 信号 tree; the decoder is a UDP socket of the test on
+''' 127.0.0.1:8002, where ClassIPArrayOccupy sends to its first decoder.
+''' </summary>
+Public Class IPWindowTests
+    Implements IDisposable
+    Private ReadOnly Main As FrmMain = OnCleanWall()
+    Private ReadOnly Inputs As String = New classExternal().FileName
+    Private ReadOnly Saved As Byte() = If(File.Exists(Inputs), File.ReadAllBytes(Inputs), Nothing)
+
+    ''' <summary>The external splicer's inputs are put back for the test classes that follow.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Saved Is Nothing Then File.Delete(Inputs) Else File.WriteAllBytes(Inputs, Saved)
+    End Sub
+
+    <Fact>
+    Public Sub CameraOnAnIPWindowIsSentAgainWhenItsPresetIsRecalled()
+        CurIPPort = New ClassIPArrayOccupy With {.DevicdeDecodeType = enumIPDecodeType.AsDaHua, .DecodeChannels = 16}
+        CurIPPort.DecodeIPCount = 1
+        CurIPPort.SetDecodeIPAddress(0, "127.0.0.1")
+        CurIPPort.IPPortConnectQty = 4
+        mSignalSourceVOD = False
+        CurIPResouece = New ClassIPResource
+        Using f As New FrmAddResource With {.EdidAction = EditType.AsAdd, .NodeParentID = Main.NodeRoot.Name}
+            f.Show()
+            f.ComSupplier.SelectedIndex = 1
+            f.TxtName.Text = "DVR-W" : f.IpAdrEncode.Value = "127.0.0.61" : f.IntDecodePort.Text = "8000"
+            f.TxtUserName.Text = "admin" : f.TxtPassword.Text = "pw" : f.IntPortNum.Text = "1"
+            f.BtnOK.PerformClick()
+        End Using
+        Dim Cameras = Main.AdvTreeIPResource
+        Cameras.Nodes.Clear() : Main.NodeRoot.Nodes.Clear() : Cameras.Nodes.Add(Main.NodeRoot)
+        CurIPResouece.FillResource(Main.NodeRoot)
+        Main.Show()
+        Using Decoder As New Net.Sockets.UdpClient(New Net.IPEndPoint(Net.IPAddress.Loopback, 8002))
+            Assert.True(CurIPPort.InitIPUDP())
+            Part(Of ButtonItem)(Main, "BtnNavExternal").PerformClick()
+            ' 外置拼接器 › 调整 › 设置: input 1 becomes a four-camera IP input; a click on it in the
+            ' 信号 tree, which the dialog's caller builds again, picks it.
+            Using Clock As New Timer With {.Interval = 100}
+                AddHandler Clock.Tick, Sub()
+                                           Dim f As FrmExternal = Global.MagicTunning.My.MyProject.Forms.FrmExternal
+                                           If Not f.Visible Then Return
+                                           f.GridInput.Rows(0).Cells(3).Value = True
+                                           f.GridInput.Rows(0).Cells(4).Value = "IP摄像头4画面"
+                                           f.BtnOK.PerformClick()
+                                       End Sub
+                Clock.Start()
+                Part(Of ButtonItem)(Main, "BtnExternalSet").PerformClick()
+            End Using
+            Drain() ' the trees show their new nodes
+            Dim Signals = Part(Of AdvTree)(Main, "AdvTreeExternal")
+            GetType(AdvTree).GetMethod("ViewNodeMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Signals, {Nothing, New TreeNodeMouseClickEventArgs(Signals.Nodes(0).View, MouseButtons.Left, 1, 5, 5)})
+            Dim Window As UserWindow = Draw(10, 10, 330, 250)
+            Assert.Equal(enumInputType.AsIPCamera4, Window.InputType)
+            ' The camera goes to the window's first region: a click there, then a double click on
+            ' the camera in the IP resource tree.
+            Mouse(Window, "MouseDown", 5, 5)
+            Main.TabControl3.SelectedTab = Main.TabItem6 ' 网络资源
+            Drain()
+            Cameras.SelectedNode = Main.NodeRoot.Nodes.Cast(Of Node).First(Function(n) n.Text = "DVR-W").Nodes(0)
+            Dim View = CType(GetType(AdvTree).GetField("mView", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Cameras), TreeView)
+            GetType(TreeView).GetMethod("OnNodeMouseDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(View, {New TreeNodeMouseClickEventArgs(Cameras.SelectedNode.View, MouseButtons.Left, 2, 5, 5)})
+            Dim Url As String = "rtsp://127.0.0.1/127.0.0.61:37777:dh:0:0:admin:admin/av_stream"
+            Decoder.Client.ReceiveTimeout = 1000
+            Dim Sent = Function()
+                           Dim Got As New List(Of String)
+                           Try
+                               Do
+                                   Got.Add(Text.Encoding.ASCII.GetString(Decoder.Receive(Nothing)))
+                               Loop
+                           Catch ex As Net.Sockets.SocketException
+                           End Try
+                           Return Got
+                       End Function
+            Assert.Contains("1 0 " & Url, Sent())
+
+            File.Delete(Application.StartupPath & "/Scene/ip.dat")
+            Answer("ip.dat")
+            Part(Of ButtonItem)(Main, "BtnSaveExternal").PerformClick()
+            Part(Of ButtonItem)(Main, "BtnCloseAll").PerformClick()
+            Main.AdvTreeBatch.SelectedNode = Main.AdvTreeBatch.Nodes.Cast(Of Node).First(Function(n) n.Cells(1).Text = "ip.dat")
+            Part(Of ButtonItem)(Main, "BtnRunBatch").PerformClick()
+            ' The decoder's channels are closed (2 n), then the window's layout, channel and camera
+            ' URL are sent again (LoadIPWindowResource).
+            Dim Recalled = Sent().SkipWhile(Function(c) c.StartsWith("2 "))
+            Assert.Equal({"3 1 2", "4 0 1 0", "1 0 " & Url, "4 1 1 1"}, Recalled.Take(4))
+            Assert.Equal("通道1", CurIPPort(0, 0))
+        End Using
     End Sub
 End Class
