@@ -20,30 +20,6 @@ Public Class IPResourceTests
         CurIPResouece = New ClassIPResource
     End Sub
 
-    ''' <summary>Builds the tree again from IPResource, as FrmMain_Load does at start.</summary>
-    Private Sub Restart()
-        Tree.Nodes.Clear()
-        Main.NodeRoot.Nodes.Clear()
-        Tree.Nodes.Add(Main.NodeRoot)
-        CurIPResouece.FillResource(Main.NodeRoot)
-    End Sub
-
-    ''' <summary>添加设备 on a node, as BtnAddDevice_Click opens the dialog.</summary>
-    Private Sub AddDevice(ByVal parent As Node, ByVal name As String, ByVal ip As String, ByVal channels As Integer)
-        Dim f As New FrmAddResource
-        f.EdidAction = EditType.AsAdd
-        f.NodeParentID = parent.Name
-        f.ComSupplier.SelectedIndex = 1
-        f.Show()
-        f.TxtName.Text = name
-        f.IpAdrEncode.Value = ip
-        f.IntDecodePort.Text = "8000"
-        f.TxtUserName.Text = "admin"
-        f.TxtPassword.Text = "pw"
-        f.IntPortNum.Text = CStr(channels)
-        f.BtnOK.PerformClick()
-    End Sub
-
     ''' <summary>更改设备信息 on the selected node, as ModifiedArea_Click opens the dialog.</summary>
     Private Sub Modify(ByVal name As String, ByVal ip As String)
         Dim f As New FrmAddResource
@@ -211,6 +187,36 @@ Public Class IPResourceTests
 End Class
 
 ''' <summary>
+''' The IP resource tree of FrmMain's default instance, as the tests of the IP resources change it.
+''' </summary>
+Friend Module ResourceTree
+    ''' <summary>Builds the tree again from IPResource, as FrmMain_Load does at start.</summary>
+    Public Sub Restart()
+        Dim Main As FrmMain = Global.MagicTunning.My.MyProject.Forms.FrmMain
+        Main.AdvTreeIPResource.Nodes.Clear()
+        Main.NodeRoot.Nodes.Clear()
+        Main.AdvTreeIPResource.Nodes.Add(Main.NodeRoot)
+        CurIPResouece.FillResource(Main.NodeRoot)
+    End Sub
+
+    ''' <summary>添加设备 on a node, as BtnAddDevice_Click opens the dialog.</summary>
+    Public Sub AddDevice(ByVal parent As Node, ByVal name As String, ByVal ip As String, ByVal channels As Integer)
+        Dim f As New FrmAddResource
+        f.EdidAction = EditType.AsAdd
+        f.NodeParentID = parent.Name
+        f.ComSupplier.SelectedIndex = 1
+        f.Show()
+        f.TxtName.Text = name
+        f.IpAdrEncode.Value = ip
+        f.IntDecodePort.Text = "8000"
+        f.TxtUserName.Text = "admin"
+        f.TxtPassword.Text = "pw"
+        f.IntPortNum.Text = CStr(channels)
+        f.BtnOK.PerformClick()
+    End Sub
+End Module
+
+''' <summary>
 ''' An IP camera window of the external splicer (J44, J24) on FrmMain as the program starts it, in a
 ''' process of its own as it changes the 信号 tree; the decoder is a UDP socket of the test on
 ''' 127.0.0.1:8002, where ClassIPArrayOccupy sends to its first decoder.
@@ -234,16 +240,9 @@ Public Class IPWindowTests
         CurIPPort.IPPortConnectQty = 4
         mSignalSourceVOD = False
         CurIPResouece = New ClassIPResource
-        Using f As New FrmAddResource With {.EdidAction = EditType.AsAdd, .NodeParentID = Main.NodeRoot.Name}
-            f.Show()
-            f.ComSupplier.SelectedIndex = 1
-            f.TxtName.Text = "DVR-W" : f.IpAdrEncode.Value = "127.0.0.61" : f.IntDecodePort.Text = "8000"
-            f.TxtUserName.Text = "admin" : f.TxtPassword.Text = "pw" : f.IntPortNum.Text = "1"
-            f.BtnOK.PerformClick()
-        End Using
+        AddDevice(Main.NodeRoot, "DVR-W", "127.0.0.61", 1)
+        Restart()
         Dim Cameras = Main.AdvTreeIPResource
-        Cameras.Nodes.Clear() : Main.NodeRoot.Nodes.Clear() : Cameras.Nodes.Add(Main.NodeRoot)
-        CurIPResouece.FillResource(Main.NodeRoot)
         Main.Show()
         Using Decoder As New Net.Sockets.UdpClient(New Net.IPEndPoint(Net.IPAddress.Loopback, 8002))
             Assert.True(CurIPPort.InitIPUDP())
@@ -288,11 +287,7 @@ Public Class IPWindowTests
                        End Function
             Assert.Contains("1 0 " & Url, Sent())
 
-            File.Delete(Application.StartupPath & "/Scene/ip.dat")
-            Answer("ip.dat")
-            Part(Of ButtonItem)(Main, "BtnSaveExternal").PerformClick()
-            Part(Of ButtonItem)(Main, "BtnCloseAll").PerformClick()
-            Main.AdvTreeBatch.SelectedNode = Main.AdvTreeBatch.Nodes.Cast(Of Node).First(Function(n) n.Cells(1).Text = "ip.dat")
+            SavePresetAndCloseAll("ip.dat")
             Part(Of ButtonItem)(Main, "BtnRunBatch").PerformClick()
             ' The decoder's channels are closed (2 n), then the window's layout, channel and camera
             ' URL are sent again (LoadIPWindowResource).

@@ -55,10 +55,7 @@ Public Class MySqlTests
 
     ''' <summary>Builds the tree again from IPResource, as FrmMain_Load does at start: "device:channels".</summary>
     Private Function Restart() As String()
-        Main.AdvTreeIPResource.Nodes.Clear()
-        Main.NodeRoot.Nodes.Clear()
-        Main.AdvTreeIPResource.Nodes.Add(Main.NodeRoot)
-        CurIPResouece.FillResource(Main.NodeRoot)
+        ResourceTree.Restart()
         Return Main.NodeRoot.Nodes.Cast(Of Node).Select(Function(d) d.Text & ":" & String.Join(",", d.Nodes.Cast(Of Node).Select(Function(c) c.Text))).ToArray()
     End Function
 

@@ -15,13 +15,7 @@ Public Class PresetTests
         Draw(10, 10, 200, 150)
         Draw(330, 200, 600, 340)
         Dim Saved = Windows()
-        File.Delete(Application.StartupPath & "/Scene/wall.dat") ' no question to replace it
-        Answer("wall.dat")
-        Part(Of ButtonItem)(Main, "BtnSaveExternal").PerformClick()
-        Part(Of ButtonItem)(Main, "BtnCloseAll").PerformClick()
-        Drain()
-        ' The node's name is the dialog's path cut after the Scene folder.
-        Main.AdvTreeBatch.SelectedNode = Main.AdvTreeBatch.Nodes.Cast(Of Node).First(Function(n) n.Cells(1).Text = "wall.dat")
+        SavePresetAndCloseAll("wall.dat")
         Part(Of ButtonItem)(Main, "BtnRunBatch").PerformClick()
         Assert.Equal(Saved, Windows())
         Assert.Equal(New Byte() {&H3B, 5, 0, 0, &HC0}, Frame(Splicer))
@@ -33,12 +27,7 @@ Public Class PresetTests
     Public Sub ScheduledPreset_RecalledByTimer2WhenDueWithTheUsrLinkUp()
         Draw(40, 40, 300, 200)
         Dim Saved = Windows()
-        File.Delete(Application.StartupPath & "/Scene/timed.dat")
-        Answer("timed.dat")
-        Part(Of ButtonItem)(Main, "BtnSaveExternal").PerformClick()
-        Part(Of ButtonItem)(Main, "BtnCloseAll").PerformClick()
-        Drain()
-        Main.AdvTreeBatch.SelectedNode = Main.AdvTreeBatch.Nodes.Cast(Of Node).First(Function(n) n.Cells(1).Text = "timed.dat")
+        SavePresetAndCloseAll("timed.dat")
         TimingList.Clear()
         Main.TimingMode = "添加"
         Dim Due As Date = Now.AddSeconds(3)

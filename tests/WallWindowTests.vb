@@ -216,4 +216,19 @@ Friend Module WallParts
                               End Sub
         Wait.Start()
     End Sub
+
+    ''' <summary>
+    ''' 保存 the wall as the preset file Scene\Name (deleted first, so there is no question to replace
+    ''' it), 全部关闭, and select the file's node in the 预案文件 tree, named by the dialog's path cut
+    ''' after the Scene folder.
+    ''' </summary>
+    Public Sub SavePresetAndCloseAll(ByVal Name As String)
+        Dim Main = Started()
+        File.Delete(Application.StartupPath & "/Scene/" & Name)
+        Answer(Name)
+        Part(Of ButtonItem)(Main, "BtnSaveExternal").PerformClick()
+        Part(Of ButtonItem)(Main, "BtnCloseAll").PerformClick()
+        Drain()
+        Main.AdvTreeBatch.SelectedNode = Main.AdvTreeBatch.Nodes.Cast(Of DevComponents.AdvTree.Node).First(Function(n) n.Cells(1).Text = Name)
+    End Sub
 End Module
