@@ -66,6 +66,14 @@ Namespace DevComponents.DotNetBar.Controls
     Public Class ComboBoxEx
         Inherits ComboBox
         Public Property Style As eDotNetBarStyle
+
+        ''' <summary>The library draws owner-drawn rows itself (Mono leaves them to OnDrawItem): each row shows its item's text.</summary>
+        Protected Overrides Sub OnDrawItem(e As DrawItemEventArgs)
+            e.DrawBackground()
+            If e.Index >= 0 Then TextRenderer.DrawText(e.Graphics, GetItemText(Items(e.Index)), e.Font, e.Bounds, e.ForeColor, TextFormatFlags.VerticalCenter)
+            e.DrawFocusRectangle()
+            MyBase.OnDrawItem(e)
+        End Sub
     End Class
 
     ''' <summary>A track bar; ValueChanging comes before each change (while Value is still the old one) and may cancel it.</summary>

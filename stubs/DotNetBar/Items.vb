@@ -473,14 +473,8 @@ Namespace DevComponents.DotNetBar
             End Set
         End Property
 
+        ''' <summary>Only kept: rows take the font's height, as a plain list's do on Windows (Mono's list would cut them to this height and leave out text taller than that).</summary>
         Public Property ItemHeight As Integer
-            Get
-                Return mCombo.ComboBox.ItemHeight
-            End Get
-            Set(value As Integer)
-                mCombo.ComboBox.ItemHeight = value
-            End Set
-        End Property
 
         Friend Overrides Function CreateView(inMenu As Boolean) As ToolStripItem
             Return mCombo
