@@ -510,7 +510,7 @@ Partial Public Class FrmMain
                         System.Threading.Thread.Sleep(Steptimeinterval)
                         System.Windows.Forms.Application.DoEvents()
                     End If
-                Loop Until X <= 0
+                Loop Until X <= 0 OrElse IsSingle
 
             End If
         Loop Until TempStr Is Nothing

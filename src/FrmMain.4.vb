@@ -217,7 +217,7 @@ Partial Public Class FrmMain
                         End If
                         Exit Sub
                     End If
-                    If mConnected = True Then WritePortByte(2, Receivedbytes, 3, RecvLen - 3)
+                    If mConnected = True Then WritePortByte(3, Receivedbytes, 3, RecvLen - 3)
                     If Receivedbytes(1) = &HE And Receivedbytes(3) = &H3A Then 							'仅转发调节窗口指令
                         Dim win_Point As Point
                         win_Point = New Point(Receivedbytes(7), Receivedbytes(8))

@@ -235,7 +235,7 @@ Partial Public Class FrmMain
                         MyDataTwo(2) = CurUserWindow.TwinsID
                         ' These pauses space this write from the frames around it on the port.
                         Threading.Thread.Sleep(200)
-                        WritePortByte(1, MyDataTwo, 0, MyDataTwo(1))
+                        WritePortByte(0, MyDataTwo, 0, MyDataTwo(1))
                         Threading.Thread.Sleep(100)
                         If mSerialDebug Then
                             Dim sstr As String = ""
@@ -401,7 +401,7 @@ Partial Public Class FrmMain
                     MyDataTwo(i) = mPIPData(i)
                 Next
                 MyDataTwo(2) = CurUserWindow.TwinsID
-                WritePortByte(1, MyDataTwo, 0, MyDataTwo(1))
+                WritePortByte(0, MyDataTwo, 0, MyDataTwo(1))
                 Dim sstr As String = ""
                 If mSerialDebug Then
                     For i As Integer = 0 To MyDataTwo(1) - 1

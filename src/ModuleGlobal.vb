@@ -295,7 +295,7 @@ Module ModuleGlobal
                 UDPSender.Send(mBufferArray, mBufferArray(1))
             End If
         Else
-            sTempMsg = ""
+            sTempMsg = ":" & str
             If Index = 0 Then
                 If mSerial1.IsOpen Then
                     mSerial1.Write(str)
@@ -324,7 +324,7 @@ Module ModuleGlobal
         If USRMode <> 0 Then
             If USRSocket.Connected Then
                 Try
-                    USRSocket.Send(DataSend, Length, System.Net.Sockets.SocketFlags.None)
+                    USRSocket.Send(DataSend, Start, Length, System.Net.Sockets.SocketFlags.None)
                 Catch ex As Exception
                     Throw New Exception("网络连接失败")
                 End Try

@@ -94,6 +94,7 @@ Public Class PresetTests
     Public Sub Macro_RecordedThenReplayedOnTheSamePorts()
         Main.BtnStartRecord.PerformClick()
         Draw(10, 10, 200, 150)
+        WritePortStr(1, "1V2.") ' a text command, as a text matrix gets its switch
         Drain()
         Main.BtnStartRecord.PerformClick()
         Main.SaveExternalDialog.FileName = Application.StartupPath & "/Scene/wall.dat" ' as a preset save leaves it
@@ -107,6 +108,8 @@ Public Class PresetTests
         Main.BtnRunRecordFile.PerformClick()
         Assert.Equal(New Byte() {&HFF, 7, 0, 3}, Frame(Matrix).Take(4))
         Assert.Equal(New Byte() {&H3A, 11, 0, &HD0, &H11, &H11}, Frame(Splicer).Take(6))
+        Threading.Thread.Sleep(300)
+        Assert.Equal("1V2.", Text.Encoding.ASCII.GetString(Matrix.Receive(Matrix.Device.BytesToRead)))
     End Sub
 
     <Fact>

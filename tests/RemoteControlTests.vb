@@ -70,6 +70,7 @@ Public Class RemoteControlTests
 
     Private Shared Sub Reset(ByVal Main As FrmMain)
         GetType(FrmMain).GetField("mConnected", Hidden).SetValue(Main, False)
+        GetType(FrmMain).GetField("Receivedbytes", Hidden).SetValue(Main, New Byte(1024) {}) ' the UDP listener leaves its last datagram there
         Settle(enumWorkMode.AsSingle, enumRemoteControlMode.AsTCPIP, 6000)
         Main.mPanelBack(0).CloseAll()
         Splicer.Device.DiscardInBuffer()
@@ -96,11 +97,22 @@ Public Class RemoteControlTests
             B.Connect(IPAddress.Loopback, CurSystem.IPPort)
             Assert.True(Until(Function() CInt(Field(Main, "threadnum")) = Accepted + 2))
 
-            ' Client A opens window 5 of input 1 on the top-left screen: its 3A frame wrapped as 11 .. 01.
+            ' Client A opens window 5 of input 1 on the top-left screen: its 3A frame wrapped as 11 .. 01
+            ' goes to port 1 and, with the link in 网口 (USR) mode, whole to the USR module.
+            Dim UsrModule As New TcpListener(IPAddress.Loopback, 0)
+            UsrModule.Start()
+            USRSocket = New Socket(AddressFamily.InterNetwork, SocketType.Stream, ProtocolType.Tcp)
+            USRSocket.Connect(CType(UsrModule.LocalEndpoint, IPEndPoint))
+            Dim Usr As Socket = UsrModule.AcceptSocket()
+            USRMode = enumEthMode.AsNetwork
             Dim Frame As Byte() = {&H11, &HE, 1, &H3A, &HB, 5, &HD0, &H11, &H11, 0, 0, 100, 100, 0}
             A.Send(Frame)
             Assert.True(Until(Function() Window(Main, 5) IsNot Nothing))
-            Assert.Equal(Frame.Skip(3).ToArray(), Matrix.Receive(11))
+            Assert.Equal(Frame.Skip(3).ToArray(), Splicer.Receive(11))
+            Assert.Equal(Frame.Skip(3).ToArray(), Read(Usr, 11))
+            USRMode = enumEthMode.AsSerial
+            USRSocket.Close()
+            UsrModule.Stop()
             Assert.Equal(Frame, Read(B, Frame.Length))
 
             ' 12 03, close all, runs on the server; B hears of it as the device frame, not as 12.
@@ -118,7 +130,7 @@ Public Class RemoteControlTests
     End Sub
 
     <Fact>
-    Public Sub UdpServerPassesAShortFrameToPortTwo()
+    Public Sub UdpServerPassesAShortFrameToPortOne()
         Dim Main = Started()
         Reset(Main)
         Settle(enumWorkMode.AsServer, enumRemoteControlMode.AsUDP)
@@ -129,8 +141,8 @@ Public Class RemoteControlTests
                 Assert.True(Until(Function() Field(Main, "UDPListener") IsNot Nothing))
                 ' 3B 03 C2 (read the window state) is shorter than the close-all frame it is checked against.
                 Sender.Send(New Byte() {&H11, 6, 1, &H3B, 3, &HC2}, 6)
-                Assert.True(Until(Function() Matrix.Device.BytesToRead >= 3))
-                Assert.Equal(New Byte() {&H3B, 3, &HC2}, Matrix.Receive(3))
+                Assert.True(Until(Function() Splicer.Device.BytesToRead >= 3))
+                Assert.Equal(New Byte() {&H3B, 3, &HC2}, Splicer.Receive(3))
             Finally
                 ' A status packet (state 2, disconnected) ends the listener.
                 Sender.Send(New Byte() {0, 0, 0, 0, 0, 0, 0, 2}, 8)
