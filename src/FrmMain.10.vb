@@ -418,10 +418,8 @@ Partial Public Class FrmMain
             ' below.
             If mWin Is Nothing Then Exit Sub
             If mWin.WindowID = mWindowID Then
-                ' And binds tighter than Or, so this refuses any switch to a DP source. It also
-                ' refuses a switch from DP to another type.
                 If CurExternal.ExternalData(mWin.InputIndex).SourceType <> CurExternal.ExternalData(NewInput).SourceType AndAlso _
-                     CurExternal.ExternalData(mWin.InputIndex).SourceType = enumInputType.AsDP Or CurExternal.ExternalData(NewInput).SourceType = enumInputType.AsDP Then
+                     (CurExternal.ExternalData(mWin.InputIndex).SourceType = enumInputType.AsDP Or CurExternal.ExternalData(NewInput).SourceType = enumInputType.AsDP) Then
                     MsgBox("禁止普通信号窗口与DP信号窗口相互切换")
                     Exit Sub
                 End If
@@ -537,7 +535,7 @@ Partial Public Class FrmMain
                     End If
 
                     For L = 5 To k - 1
-                        bDataSend1(L) = (CurExternal.ExternalOut(bDataSend1(L) / 4).realindex - 1) * 4  '8个字节两两一组，0,1一组，2,3一组，所以除以4求得序号，下标从零开始，所以减1
+                        bDataSend1(L) = bDataSend1(L) Mod 4 + 4 * (CurExternal.ExternalOut(bDataSend1(L) \ 4).realindex - 1)
                     Next
 
                     '发信息

@@ -274,11 +274,8 @@ Partial Public Class FrmMain
                 ' mPanels is one flat list across all groups. j is the offset of this group's
                 ' first cell, so group i uses mPanels(j) to mPanels(j + CountX*CountY - 1).
                 For k = 0 To CurGroup.mGroup(i).CountX * CurGroup.mGroup(i).CountY - 1
-                    If CurPanel.mPanels(k + j).HorSplit > 1 Then
+                    If CurPanel.mPanels(k + j).HorSplit > 1 Or CurPanel.mPanels(k + j).VerSplit > 1 Then
                         mPanelBack(i).SetInputSubCol(k, CurPanel.mPanels(k + j).HorSplit)
-                        mPanelBack(i).Split = True
-                    End If
-                    If CurPanel.mPanels(k + j).VerSplit > 1 Then
                         mPanelBack(i).SetInputSubRow(k, CurPanel.mPanels(k + j).VerSplit)
                         mPanelBack(i).Split = True
                     End If

@@ -211,7 +211,7 @@ Partial Public Class FrmMain
                         FrmProperty.Top = e.Location.Y + mCurPanelBack.Top
                         FrmProperty.ShowDialog(Me)    'set the pip/pbp sizes
                         pANEL2.GetActiveWindow.SourceText = "信号源：" & "AV1"
-                        SetInputSource(InputSource)
+                        SetInputSource(enumSource.InputAV1)
                         pANEL2.PIPOn = True
                         FrmProperty.Refresh()
                     End If
@@ -239,7 +239,7 @@ Partial Public Class FrmMain
                         Else
                             System.Threading.Thread.Sleep(200)
                         End If
-                        WritePortByte(1, sendData, 0, sendData(1))
+                        WritePortByte(0, sendData, 0, sendData(1))
 
                         If AS_NEW Then
                         Else
@@ -465,7 +465,7 @@ Partial Public Class FrmMain
                 ' 200 ms before and 100 ms after the write keep this frame apart from other serial
                 ' traffic.
                 System.Threading.Thread.Sleep(200)
-                WritePortByte(1, sendData, 0, sendData(1))
+                WritePortByte(0, sendData, 0, sendData(1))
 
                 System.Threading.Thread.Sleep(100)
                 If mSerialDebug Then
@@ -587,7 +587,7 @@ Partial Public Class FrmMain
                         sendData(i) = mPIPData(i)
                     Next
                     sendData(2) = CByte(subWin.TwinsID)
-                    WritePortByte(1, sendData, 0, sendData(1))
+                    WritePortByte(0, sendData, 0, sendData(1))
                     If mSerialDebug Then
                         Dim j As Integer
                         For j = 0 To sendData(1) - 1
@@ -651,7 +651,7 @@ Partial Public Class FrmMain
                         sendData(i) = mPIPData(i)
                     Next
                     sendData(2) = CByte(subWin.TwinsID)
-                    WritePortByte(1, sendData, 0, sendData(1))
+                    WritePortByte(0, sendData, 0, sendData(1))
                     If mSerialDebug Then
                         Dim j As Integer
                         For j = 0 To sendData(1) - 1

@@ -596,6 +596,10 @@ Public Class PanelBackground
         End Try
     End Sub
 
+    Public Sub New()
+        InitializeComponent()
+        ResetWindowIDs() ' a new wall hands out IDs from a full pool, as CloseAll leaves it
+    End Sub
     Private Sub PanelBackground_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Control.CheckForIllegalCrossThreadCalls = False
     End Sub
