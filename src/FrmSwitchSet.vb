@@ -56,8 +56,7 @@ Public Class FrmSwitchSet
         Dim k1 As System.IO.FileStream
         FILE_NAME = Application.StartupPath & "\" & "SwitchMessage" & ".ini"
         If System.IO.File.Exists(FILE_NAME) = True Then
-            ' A missing key returns the empty default, and Integer.Parse throws on it.
-            mWinCount = INTEGER.Parse(GetINI("SwitchMessage预案" & plan_name, "窗口数量", "", FILE_NAME))
+            mWinCount = INTEGER.Parse(GetINI("SwitchMessage预案" & plan_name, "窗口数量", "0", FILE_NAME))
             If mWinCount = 0 Then
                 Return
             End If
@@ -94,9 +93,6 @@ Public Class FrmSwitchSet
         Dim i As Integer
         win_num = 0
         FILE_NAME = Application.StartupPath & "\" & "SwitchMessage" & ".ini"
-        ' Nothing is saved unless LoadSwitchMessage has already created the file.
-        If System.IO.File.Exists(FILE_NAME) = True Then
-
             For i = 0 To CurGroup.GroupCount - 1
                 For Each tempAllWin In FrmMain.mPanelBack(i).Controls
                     If TypeOf tempAllWin Is UserWindow Then
@@ -121,7 +117,6 @@ Public Class FrmSwitchSet
             Next
             ' The window count is written after all of the per-window keys.
             WriteINI("SwitchMessage预案" & plan_name, "窗口数量", win_num, FILE_NAME)
-        End If
     End Sub
 #Region "确认"
     Private Sub ButtonX1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.Click
