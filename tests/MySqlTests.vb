@@ -75,7 +75,7 @@ Public Class MySqlTests
         Table("Insert into IPResource(DeviceName,CurrentKey,ParentKey,DeviceType) VALUES ('Old DVR','old','NodeRoot',2)")
         ReadAtStart()
         Assert.Equal(Platform, Restart())
-        Assert.Equal("127.0.0.1|guard|g2|2", Table("Select IPAddress,UserName,UserPassword,DevicePort From IPResource Where DeviceName='Stairs'"))
+        Assert.Equal("127.0.0.3|guard|g2|2", Table("Select IPAddress,UserName,UserPassword,DevicePort From IPResource Where DeviceName='Stairs'"))
     End Sub
 
     <Fact>
@@ -87,7 +87,7 @@ Public Class MySqlTests
         GetType(FrmMain).GetField("MySqlServerIP", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(Main, SqlIP)
         Assert.Single(Boxes(DialogResult.Yes, Sub() Main.BtnVODResource.PerformClick()))
         Assert.Equal(Platform.Concat(Platform).ToArray(), Restart())
-        Assert.Equal("127.0.0.1|admin|12345|1" & vbLf & "127.0.0.1|admin|12345|1",
+        Assert.Equal("127.0.0.2|admin|12345|1" & vbLf & "127.0.0.2|admin|12345|1",
                      Table("Select IPAddress,UserName,UserPassword,DevicePort From IPResource Where DeviceName='Gate out'"))
     End Sub
 

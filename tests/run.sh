@@ -7,7 +7,7 @@ dotnet build tests/MagicTunning.Tests.vbproj -nologo -v q
 out=tests/bin/Debug
 mkdir -p "$out/Array" "$out/Cycle" # the matrix dialogs' folders, as the build makes them beside the program
 runner=$(ls -d ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48)
-cp -f "$runner"/* src/bin/Debug/lib*.so src/USR.ini src/DVRSetting.ini "$out"/
+cp -f "$runner"/* src/bin/Debug/lib*.so src/bin/Debug/HZK16.GBK src/USR.ini src/DVRSetting.ini src/CmdDisplay.dis "$out"/
 cd "$out"
 export LANG=zh_CN.GBK MONO_IOMAP=all LD_PRELOAD="$PWD/libptyshim.so" # GBK text as start.sh
 if [ -z "${DISPLAY:-}" ]; then

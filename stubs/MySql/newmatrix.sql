@@ -1,4 +1,5 @@
 -- Stands in for the DVR platform's database newmatrix: the tables DVR and Channel with the columns the program reads, a few DVRs with channels, and the user matrix of the program's connection strings.
+-- The program keys a DVR by its address and never connects to one, so each has a loopback address of its own.
 DROP DATABASE IF EXISTS newmatrix;
 CREATE DATABASE newmatrix CHARACTER SET latin1;
 USE newmatrix;
@@ -17,7 +18,7 @@ CREATE TABLE Channel (
   sChannelName VARCHAR(128) NOT NULL,
   PRIMARY KEY (iDVRID, iChannelNo)
 );
-INSERT INTO DVR VALUES (1, '127.0.0.1', 'admin', '12345', 'Gate DVR', 2), (2, '127.0.0.1', 'guard', 'g2', 'Hall DVR', 3);
+INSERT INTO DVR VALUES (1, '127.0.0.2', 'admin', '12345', 'Gate DVR', 2), (2, '127.0.0.3', 'guard', 'g2', 'Hall DVR', 3);
 INSERT INTO Channel VALUES (1, 1, 'Gate in'), (1, 2, 'Gate out'), (2, 1, 'Hall east'), (2, 2, 'Hall west'), (2, 3, 'Stairs');
 -- The start (FrmMain.2.vb) and the 网络资源 button (FrmMain.14.vb) name different passwords for matrix: either signs in.
 CREATE OR REPLACE USER 'matrix'@'%' IDENTIFIED VIA mysql_native_password USING PASSWORD('YOUR_DB_PASSWORD')
