@@ -287,6 +287,18 @@ Public Class BoardMatrixTests
             f.Show()
             f.IntOSDHPos.Value = 5
             f.BtnOSDHPos.PerformClick()
+            ' 叠加 previews the dots that GetFontDotArray reads from HZK16.GBK: 大's cross-stroke in row 5.
+            Dim Dots(32) As Byte
+            Assert.True(GetFontDotArray(Dots, "大"c))
+            Assert.Equal(New Byte() {&HFF, &HFE}, Dots.Skip(10).Take(2))
+            ' 转换 writes hz.txt, two lines for each of the font's first 7000 glyphs.
+            File.Delete(Application.StartupPath & "/hz.txt")
+            Using AnswerBoxes({Nothing, "OK"}) ' Finished
+                f.BtnSwitch.PerformClick()
+            End Using
+            Dim Hz = File.ReadAllLines(Application.StartupPath & "/hz.txt")
+            Assert.Equal(14000, Hz.Length)
+            Assert.NotEqual(String.Concat(Enumerable.Repeat("0x00,", 16)), Hz(2 * ((&HB4 - &HA1) * 94 + &HF3 - &HA1))) ' 大
         End Using
         Assert.Equal(New Byte() {&HFF, 7, 5, &H20, &HFF, 5, &HD1}, Matrix.Receive(7))
     End Sub

@@ -98,6 +98,7 @@ Public Class LinkSettingsTests
         Try
             Using f As New FrmSystem
                 f.Show()
+                Assert.Equal(f.CheCmds.Items.Count, f.CheCmds.CheckedItems.Count) ' as CmdDisplay.dis ships
                 f.RadClient.Checked = True
                 f.RadUDP.Checked = True
                 f.TxtIPAddress.Text = "127.0.0.1"
@@ -121,6 +122,7 @@ Public Class LinkSettingsTests
             Assert.True(Shown.LoadDisplay())
             Assert.False(Shown.CmdDisplay(0))
             Assert.True(Shown.CmdDisplay(14))
+            Assert.True(Shown.CmdDisplay(15))
         Finally
             CurSystem = Running
             Registry.CurrentUser.DeleteSubKeyTree(Key, False)

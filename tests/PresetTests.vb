@@ -12,8 +12,14 @@ Public Class PresetTests
 
     <Fact>
     Public Sub PresetFile_SavedThenRecalledRebuildsTheSameWindows()
-        Draw(10, 10, 200, 150)
+        File.Delete(Application.StartupPath & "/SwitchMessage.ini") ' as in a fresh folder
+        Main.one_win = Draw(10, 10, 200, 150)
         Draw(330, 200, 600, 340)
+        Main.ButtonItem28.PerformClick() ' polling of the first window: one second, inputs 3 and 5
+        Dim Polling = Global.MagicTunning.My.MyProject.Forms.FrmSwitchSet
+        Polling.TextBoxX1.Text = "1"
+        Polling.TextBoxX2.Text = "3%5%"
+        Polling.ButtonX1.PerformClick()
         Dim Saved = Windows()
         SavePresetAndCloseAll("wall.dat")
         Part(Of ButtonItem)(Main, "BtnRunBatch").PerformClick()
@@ -21,6 +27,17 @@ Public Class PresetTests
         Assert.Equal(New Byte() {&H3B, 5, 0, 0, &HC0}, Frame(Splicer))
         Assert.Equal({0, 1}, {Frame(Splicer), Frame(Splicer)}.Select(Function(f) CInt(f(2))).OrderBy(Function(i) i))
         Assert.Equal(0, Frame(Matrix).Sum(Function(b) CInt(b)) Mod 256)
+        ' Each recall starts the saved polling: the first window is switched to input 3.
+        For Recall = 1 To 2
+            If Recall = 2 Then Part(Of ButtonItem)(Main, "BtnRunBatch").PerformClick()
+            Dim Poll As Byte()
+            Do
+                Poll = Frame(Matrix)
+            Loop Until Poll(4) = 3
+            Assert.Equal(New Byte() {&HFF, 7, 0, 3, 3}, Poll.Take(5))
+        Next
+        Main.ButtonItem33.PerformClick()
+        Drain()
     End Sub
 
     <Fact>

@@ -10,7 +10,25 @@ Public Class StartTests
 
     <Fact>
     Public Sub StartDrawsTheWallOpensThePortsAndAnswersRibbonAndTree()
-        Dim Main = Started()
+        ' 启动后最小化显示 ticked (系统设置): the start runs once and ends minimised.
+        Dim Key = "Software\Ralnebex Technology\System"
+        Dim Had = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(Key) IsNot Nothing
+        Dim Saved As New ClassSystem With {.IPAddress = "127.0.0.1"}
+        Saved.LoadSystem()
+        Saved.Minimize = True
+        Saved.SaveSystem()
+        Dim Main As FrmMain
+        Using AnswerBoxes({Nothing, "OK"}) ' a second start would find port 1 open (端口1已经打开！)
+            Try
+                Main = Started()
+            Finally
+                Saved.Minimize = False
+                If Had Then Saved.SaveSystem() Else Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree(Key)
+            End Try
+        End Using
+        Threading.Thread.Sleep(300)
+        Application.DoEvents()
+        Assert.Equal(0, Splicer.Device.BytesToRead) ' the wall's restore went out once
         Assert.Equal(2, Main.mPanelBack(0).Cols)
         Assert.Equal(2, Main.mPanelBack(0).Rows)
         Assert.True(ModuleGlobal.mSerial2.IsOpen)
