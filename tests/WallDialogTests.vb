@@ -59,11 +59,14 @@ Public Class WallDialogTests
         Using link As New UsrLink
             SetPrivate("mCurPanelBack", panel)
             SetPrivate("mPortOpened", True)
-            Main.SetInputSource(enumSource.InputAV1)
+            ' The PIP drawn on the wall: its 画中画属性 shown again and confirmed, then AV1 (source 0) set.
+            panel.Cursor = Cursors.Cross
+            Answer("")
+            GetType(FrmMain).GetMethod("PanelBackground1_MouseUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Main, {panel, New MouseEventArgs(MouseButtons.Left, 1, 10, 10, 0)})
             link.Read(7)
             Dim sel = link.Read(12)
             Assert.Equal(New Byte() {&HE0, 12, &HE0, &HD0, &H11, &H22, 1, 10, 20, 50, 40}, sel.Take(11).ToArray())
-            link.Read(8)
+            Assert.Equal(New Byte() {&HE0, 8, &HE0, &HD1, &H11, &H22, 0}, link.Read(8).Take(7))
             Assert.Equal(New Byte() {10, 20, 50, 40}, link.Read(11).Skip(6).Take(4).ToArray())
             SetPrivate("mPortOpened", False)
         End Using

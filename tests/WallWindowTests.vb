@@ -1,4 +1,5 @@
 Imports System.Reflection
+Imports System.Drawing
 Imports DevComponents.DotNetBar
 Imports MagicTunning
 
@@ -23,6 +24,8 @@ Public Class WallWindowTests
 
     <Fact>
     Public Sub NewWindows_GetTheirOwnIdsAndAreRoutedAndPlaced()
+        Part(Of ButtonItem)(Main, "BtnDisplaySet").PerformClick() ' 显示布局设置 › 确定 first rebuilds the wall
+        Part(Of Button)(Global.MagicTunning.My.MyProject.Forms.FrmScreenSet, "btnOK").PerformClick()
         Draw(10, 10, 200, 150)
         Dim Second = Draw(330, 200, 600, 340)
         Assert.Equal(New Byte() {&H3A, 11, 0, &HD0, &H11, &H11}, Frame(Splicer).Take(6))
@@ -61,6 +64,33 @@ Public Class WallWindowTests
         Dim Route = Frame(Matrix)
         Assert.Equal(New Byte() {&HFF, 7, 0, 3, CInt(Split(Combo.Text, ":")(0)) - 1, 0}, Route.Take(6))
         Assert.Equal(0, Route.Sum(Function(b) b) Mod 256)
+
+        ' A second window on the first one's cell and the next: a change re-routes the serdes it was opened on.
+        Dim First = Main.one_win
+        Main.one_win = Draw(100, 10, 600, 150)
+        Dim Opened = Frame(Matrix)
+        Combo.SelectedIndex = 2
+        Assert.Equal(Opened.Skip(5).Take(2), Frame(Matrix).Skip(5).Take(2))
+
+        ' DP to DP switches; AV to DP is refused with a message.
+        Dim Input = Function(i As Integer) CInt(Split(CStr(Combo.Items(i)), ":")(0)) - 1
+        Dim Types = CurExternal.ExternalData.Select(Function(d) d.SourceType).ToArray()
+        CurExternal.ExternalData(Input(2)).SourceType = enumInputType.AsDP
+        CurExternal.ExternalData(Input(3)).SourceType = enumInputType.AsDP
+        Try
+            Using AnswerBoxes({Nothing, "OK"})
+                Combo.SelectedIndex = 3
+                Assert.Equal(Input(3), Frame(Matrix)(4))
+                Main.one_win = First
+                Combo.SelectedIndex = 2
+            End Using
+            Threading.Thread.Sleep(300)
+            Assert.Equal(0, Matrix.Device.BytesToRead)
+        Finally
+            For i = 0 To Types.Length - 1
+                CurExternal.ExternalData(i).SourceType = Types(i)
+            Next
+        End Try
     End Sub
 
     <Fact>
@@ -71,6 +101,36 @@ Public Class WallWindowTests
         Part(Of ButtonItem)(Main, "BtnWindowBottom").PerformClick()
         Assert.Equal(New Byte() {&H3A, 11, 0, &HD0, &H11, &H11}, Frame(Splicer).Take(6))
         Assert.Same(Top, Wall.Controls(Wall.Controls.Count - 1))
+    End Sub
+
+    <Fact>
+    Public Sub DPWindow_SendsItsTwinsFramesToTheSplicerPort()
+        Dim Type = CurExternal.ExternalData(0).SourceType
+        CurExternal.ExternalData(0).SourceType = enumInputType.AsDP ' input 1, the one a new window takes
+        Try
+            Dim Win = Draw(10, 10, 200, 150)
+            Assert.Equal(New Byte() {&H3A, 11, 1, &HD0, &H11, &H11}, Frame(Splicer).Take(6)) ' the twin, ID 1, first
+            Assert.Equal(New Byte() {&H3A, 11, 0, &HD0, &H11, &H11}, Frame(Splicer).Take(6))
+            Win.PicClose_Click(Win, EventArgs.Empty)
+            Assert.Equal(New Byte() {&H3A, 11, 1, &HD0, &H11, &H11, 8, 25, 0, 0, 0}, Frame(Splicer)) ' the twin's, sized 0
+        Finally
+            CurExternal.ExternalData(0).SourceType = Type
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CellSplitOneWay_IsDrawnWithItsSplitLine()
+        CurPanel.mPanels(0).HorSplit = 2 ' the top-left cell split in two columns and one row
+        Main.DrawPanelBackGroud()
+        Dim Shot As New Bitmap(Wall.Width, Wall.Height)
+        Try
+            Wall.DrawToBitmap(Shot, New Rectangle(Point.Empty, Shot.Size))
+        Finally
+            CurPanel.mPanels(0).HorSplit = 1
+            Main.DrawPanelBackGroud()
+        End Try
+        ' The dashed line halfway across the cell.
+        Assert.Contains(Color.DarkGray.ToArgb(), Enumerable.Range(1, 20).Select(Function(y) Shot.GetPixel(Shot.Width \ 4, y).ToArgb()))
     End Sub
 
     <Fact>
@@ -203,7 +263,7 @@ Friend Module WallParts
 
     ''' <summary>
     ''' Answers the next modal dialog (a file dialog, an InputBox) as a user does: types Text into
-    ''' its entry box and presses its default button.
+    ''' its entry box, when it has one, and presses its default button.
     ''' </summary>
     Public Sub Answer(ByVal Text As String)
         Dim Wait As New Timer With {.Interval = 200}
@@ -211,7 +271,8 @@ Friend Module WallParts
                                   Dim Dialog = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
                                   If Dialog Is Nothing Then Return
                                   Wait.Stop()
-                                  Dialog.Controls.OfType(Of Control).First(Function(c) c.GetType() Is GetType(TextBox) OrElse c.GetType() Is GetType(ComboBox) AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown).Text = Text
+                                  Dim Entry = Dialog.Controls.OfType(Of Control).FirstOrDefault(Function(c) c.GetType() Is GetType(TextBox) OrElse c.GetType() Is GetType(ComboBox) AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown)
+                                  If Entry IsNot Nothing Then Entry.Text = Text
                                   CType(Dialog.AcceptButton, Button).PerformClick()
                               End Sub
         Wait.Start()
