@@ -1,5 +1,4 @@
 Imports System.Reflection
-Imports System.Drawing
 Imports DevComponents.DotNetBar
 Imports MagicTunning
 
