@@ -283,7 +283,6 @@ wrong:
         End If
     End Sub
     Private Sub FrmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        If Not IsFirstInit Then Exit Sub ' Mono raises Load again when SetFormState's ShowInTaskbar recreates the window
         Me.Visible = False
 
         Try

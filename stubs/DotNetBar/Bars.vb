@@ -126,6 +126,14 @@ Namespace DevComponents.DotNetBar
     ''' <summary>A form that runs the Shortcuts of the ButtonItems shown on it.</summary>
     Public Class Office2007RibbonForm
         Inherits Form
+        Private mLoaded As Boolean
+
+        ''' <summary>Load comes once, as on Windows; Mono raises it again whenever the window is recreated (a ShowInTaskbar change during Load).</summary>
+        Protected Overrides Sub OnLoad(e As EventArgs)
+            If mLoaded Then Return
+            mLoaded = True
+            MyBase.OnLoad(e)
+        End Sub
 
         Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
             Dim hit As ButtonItem = Nothing
