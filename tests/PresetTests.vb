@@ -15,11 +15,7 @@ Public Class PresetTests
         File.Delete(Application.StartupPath & "/SwitchMessage.ini") ' as in a fresh folder
         Main.one_win = Draw(10, 10, 200, 150)
         Draw(330, 200, 600, 340)
-        Main.ButtonItem28.PerformClick() ' polling of the first window: one second, inputs 3 and 5
-        Dim Polling = Global.MagicTunning.My.MyProject.Forms.FrmSwitchSet
-        Polling.TextBoxX1.Text = "1"
-        Polling.TextBoxX2.Text = "3%5%"
-        Polling.ButtonX1.PerformClick()
+        SetPolling() ' of the first window
         Dim Saved = Windows()
         SavePresetAndCloseAll("wall.dat")
         Part(Of ButtonItem)(Main, "BtnRunBatch").PerformClick()

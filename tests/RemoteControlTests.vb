@@ -99,20 +99,13 @@ Public Class RemoteControlTests
 
             ' Client A opens window 5 of input 1 on the top-left screen: its 3A frame wrapped as 11 .. 01
             ' goes to port 1 and, with the link in 网口 (USR) mode, whole to the USR module.
-            Dim UsrModule As New TcpListener(IPAddress.Loopback, 0)
-            UsrModule.Start()
-            USRSocket = New Socket(AddressFamily.InterNetwork, SocketType.Stream, ProtocolType.Tcp)
-            USRSocket.Connect(CType(UsrModule.LocalEndpoint, IPEndPoint))
-            Dim Usr As Socket = UsrModule.AcceptSocket()
-            USRMode = enumEthMode.AsNetwork
             Dim Frame As Byte() = {&H11, &HE, 1, &H3A, &HB, 5, &HD0, &H11, &H11, 0, 0, 100, 100, 0}
-            A.Send(Frame)
-            Assert.True(Until(Function() Window(Main, 5) IsNot Nothing))
-            Assert.Equal(Frame.Skip(3).ToArray(), Splicer.Receive(11))
-            Assert.Equal(Frame.Skip(3).ToArray(), Read(Usr, 11))
-            USRMode = enumEthMode.AsSerial
-            USRSocket.Close()
-            UsrModule.Stop()
+            Using Usr As New UsrLink
+                A.Send(Frame)
+                Assert.True(Until(Function() Window(Main, 5) IsNot Nothing))
+                Assert.Equal(Frame.Skip(3).ToArray(), Splicer.Receive(11))
+                Assert.Equal(Frame.Skip(3).ToArray(), Usr.Read(11))
+            End Using
             Assert.Equal(Frame, Read(B, Frame.Length))
 
             ' 12 03, close all, runs on the server; B hears of it as the device frame, not as 12.

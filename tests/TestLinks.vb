@@ -1,5 +1,8 @@
+Imports System.Net
+Imports System.Net.Sockets
 Imports System.IO.Ports
 Imports System.Reflection
+Imports MagicTunning
 
 ''' <summary>
 ''' A socat pseudo-terminal pair: the program opens Port, the test holds the device end and reads
@@ -79,3 +82,39 @@ Friend Module Program
         Return Main
     End Function
 End Module
+
+''' <summary>
+''' The USR link of the program (USRMode 1) connected to a socket of the test on 127.0.0.1.
+''' </summary>
+Friend Class UsrLink
+    Implements IDisposable
+    Private ReadOnly Listener As New TcpListener(IPAddress.Loopback, 0)
+    Private ReadOnly Peer As Socket
+
+    Public Sub New()
+        Listener.Start()
+        USRSocket = New Socket(AddressFamily.InterNetwork, SocketType.Stream, ProtocolType.Tcp)
+        USRSocket.Connect(CType(Listener.LocalEndpoint, IPEndPoint))
+        Peer = Listener.AcceptSocket()
+        Peer.ReceiveTimeout = 5000
+        USRMode = 1
+        If CurSystem Is Nothing Then CurSystem = New ClassSystem
+        If mSerial1 Is Nothing Then mSerial1 = New IO.Ports.SerialPort
+    End Sub
+
+    Public Function Read(ByVal count As Integer) As Byte()
+        Dim buf(count - 1) As Byte
+        Dim got As Integer = 0
+        While got < count
+            got += Peer.Receive(buf, got, count - got, SocketFlags.None)
+        End While
+        Return buf
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        USRMode = 0
+        USRSocket.Close()
+        Peer.Close()
+        Listener.Stop()
+    End Sub
+End Class

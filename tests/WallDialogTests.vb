@@ -144,40 +144,4 @@ Public Class WallDialogTests
     Private Sub SetPrivate(ByVal name As String, ByVal value As Object)
         GetType(FrmMain).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(Main, value)
     End Sub
-
-    ''' <summary>
-    ''' The USR link of the program (USRMode 1) connected to a socket of the test on 127.0.0.1.
-    ''' </summary>
-    Private Class UsrLink
-        Implements IDisposable
-        Private ReadOnly Listener As New TcpListener(IPAddress.Loopback, 0)
-        Private ReadOnly Peer As Socket
-
-        Public Sub New()
-            Listener.Start()
-            USRSocket = New Socket(AddressFamily.InterNetwork, SocketType.Stream, ProtocolType.Tcp)
-            USRSocket.Connect(CType(Listener.LocalEndpoint, IPEndPoint))
-            Peer = Listener.AcceptSocket()
-            Peer.ReceiveTimeout = 5000
-            USRMode = 1
-            If CurSystem Is Nothing Then CurSystem = New ClassSystem
-            If mSerial1 Is Nothing Then mSerial1 = New IO.Ports.SerialPort
-        End Sub
-
-        Public Function Read(ByVal count As Integer) As Byte()
-            Dim buf(count - 1) As Byte
-            Dim got As Integer = 0
-            While got < count
-                got += Peer.Receive(buf, got, count - got, SocketFlags.None)
-            End While
-            Return buf
-        End Function
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            USRMode = 0
-            USRSocket.Close()
-            Peer.Close()
-            Listener.Stop()
-        End Sub
-    End Class
 End Class

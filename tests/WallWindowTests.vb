@@ -161,11 +161,7 @@ Public Class WallWindowTests
     Public Sub WindowPolling_SwitchesThroughTheSetInputsUntilStopped()
         Main.one_win = Draw(10, 10, 200, 150)
         Drain()
-        Main.ButtonItem28.PerformClick() ' 设置: one second, inputs 3 and 5
-        Dim Settings = Global.MagicTunning.My.MyProject.Forms.FrmSwitchSet
-        Settings.TextBoxX1.Text = "1"
-        Settings.TextBoxX2.Text = "3%5%"
-        Settings.ButtonX1.PerformClick()
+        SetPolling()
         Main.ButtonItem27.PerformClick()
         Assert.Equal(New Byte() {&HFF, 7, 0, 3, 3}, Frame(Matrix).Take(5))
         Assert.Equal(New Byte() {&HFF, 7, 0, 3, 5}, Frame(Matrix).Take(5))
@@ -252,6 +248,17 @@ Friend Module WallParts
         End If
         Return Head.Concat(Port.Receive(Head(1) - 2)).ToArray()
     End Function
+
+    ''' <summary>
+    ''' 轮切 › 设置 for the window pressed last (one_win): one second a step, inputs 3 and 5.
+    ''' </summary>
+    Public Sub SetPolling()
+        Started().ButtonItem28.PerformClick()
+        Dim Settings = Global.MagicTunning.My.MyProject.Forms.FrmSwitchSet
+        Settings.TextBoxX1.Text = "1"
+        Settings.TextBoxX2.Text = "3%5%"
+        Settings.ButtonX1.PerformClick()
+    End Sub
 
     Public Sub Drain()
         Threading.Thread.Sleep(300)
