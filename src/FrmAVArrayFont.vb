@@ -299,9 +299,7 @@ Public Class FrmAVArrayFont
         If n > 224000 Then
             n = 224000
         End If
-        ' CreateNew throws if hz.txt already exists in the startup folder, so remove it before
-        ' converting again.
-        Dim fs As StreamWriter = New StreamWriter(File.Open(Application.StartupPath + "\hz.txt", FileMode.CreateNew))
+        Dim fs As StreamWriter = New StreamWriter(File.Open(Application.StartupPath + "\hz.txt", FileMode.Create))
         Dim stringhz As String
         Dim charlen As Integer
         stringhz = ""
@@ -364,14 +362,14 @@ Public Class FrmAVArrayFont
                     i16(7) = i16(7) + ((hzkbuffer(i0 + k * 2) And &H1) << 7 >> 7 - k)
                 Next
                 For k = 0 To 7 Step 1
-                    i16(8) = i16(8) + ((hzkbuffer(8 + i0 + k * 2) And &H80) >> 7 - k)
-                    i16(9) = i16(9) + ((hzkbuffer(8 + i0 + k * 2) And &H40) << 1 >> 7 - k)
-                    i16(10) = i16(10) + ((hzkbuffer(8 + i0 + k * 2) And &H20) << 2 >> 7 - k)
-                    i16(11) = i16(11) + ((hzkbuffer(8 + i0 + k * 2) And &H10) << 3 >> 7 - k)
-                    i16(12) = i16(12) + ((hzkbuffer(8 + i0 + k * 2) And &H8) << 4 >> 7 - k)
-                    i16(13) = i16(13) + ((hzkbuffer(8 + i0 + k * 2) And &H4) << 5 >> 7 - k)
-                    i16(14) = i16(14) + ((hzkbuffer(8 + i0 + k * 2) And &H2) << 6 >> 7 - k)
-                    i16(15) = i16(15) + ((hzkbuffer(8 + i0 + k * 2) And &H1) << 7 >> 7 - k)
+                    i16(8) = i16(8) + ((hzkbuffer(16 + i0 + k * 2) And &H80) >> 7 - k)
+                    i16(9) = i16(9) + ((hzkbuffer(16 + i0 + k * 2) And &H40) << 1 >> 7 - k)
+                    i16(10) = i16(10) + ((hzkbuffer(16 + i0 + k * 2) And &H20) << 2 >> 7 - k)
+                    i16(11) = i16(11) + ((hzkbuffer(16 + i0 + k * 2) And &H10) << 3 >> 7 - k)
+                    i16(12) = i16(12) + ((hzkbuffer(16 + i0 + k * 2) And &H8) << 4 >> 7 - k)
+                    i16(13) = i16(13) + ((hzkbuffer(16 + i0 + k * 2) And &H4) << 5 >> 7 - k)
+                    i16(14) = i16(14) + ((hzkbuffer(16 + i0 + k * 2) And &H2) << 6 >> 7 - k)
+                    i16(15) = i16(15) + ((hzkbuffer(16 + i0 + k * 2) And &H1) << 7 >> 7 - k)
                 Next
                 stringhz = ""
                 For k = 0 To 15 Step 1
@@ -401,14 +399,14 @@ Public Class FrmAVArrayFont
                     i16(7) = i16(7) + ((hzkbuffer(i0 + k * 2 + 1) And &H1) << 7 >> 7 - k)
                 Next
                 For k = 0 To 7 Step 1
-                    i16(8) = i16(8) + ((hzkbuffer(8 + i0 + k * 2 + 1) And &H80) >> 7 - k)
-                    i16(9) = i16(9) + ((hzkbuffer(8 + i0 + k * 2 + 1) And &H40) << 1 >> 7 - k)
-                    i16(10) = i16(10) + ((hzkbuffer(8 + i0 + k * 2 + 1) And &H20) << 2 >> 7 - k)
-                    i16(11) = i16(11) + ((hzkbuffer(8 + i0 + k * 2 + 1) And &H10) << 3 >> 7 - k)
-                    i16(12) = i16(12) + ((hzkbuffer(8 + i0 + k * 2 + 1) And &H8) << 4 >> 7 - k)
-                    i16(13) = i16(13) + ((hzkbuffer(8 + i0 + k * 2 + 1) And &H4) << 5 >> 7 - k)
-                    i16(14) = i16(14) + ((hzkbuffer(8 + i0 + k * 2 + 1) And &H2) << 6 >> 7 - k)
-                    i16(15) = i16(15) + ((hzkbuffer(8 + i0 + k * 2 + 1) And &H1) << 7 >> 7 - k)
+                    i16(8) = i16(8) + ((hzkbuffer(16 + i0 + k * 2 + 1) And &H80) >> 7 - k)
+                    i16(9) = i16(9) + ((hzkbuffer(16 + i0 + k * 2 + 1) And &H40) << 1 >> 7 - k)
+                    i16(10) = i16(10) + ((hzkbuffer(16 + i0 + k * 2 + 1) And &H20) << 2 >> 7 - k)
+                    i16(11) = i16(11) + ((hzkbuffer(16 + i0 + k * 2 + 1) And &H10) << 3 >> 7 - k)
+                    i16(12) = i16(12) + ((hzkbuffer(16 + i0 + k * 2 + 1) And &H8) << 4 >> 7 - k)
+                    i16(13) = i16(13) + ((hzkbuffer(16 + i0 + k * 2 + 1) And &H4) << 5 >> 7 - k)
+                    i16(14) = i16(14) + ((hzkbuffer(16 + i0 + k * 2 + 1) And &H2) << 6 >> 7 - k)
+                    i16(15) = i16(15) + ((hzkbuffer(16 + i0 + k * 2 + 1) And &H1) << 7 >> 7 - k)
                 Next
                 stringhz = ""
                 For k = 0 To 15 Step 1

@@ -291,14 +291,17 @@ Public Class BoardMatrixTests
             Dim Dots(32) As Byte
             Assert.True(GetFontDotArray(Dots, "大"c))
             Assert.Equal(New Byte() {&HFF, &HFE}, Dots.Skip(10).Take(2))
-            ' 转换 writes hz.txt, two lines for each of the font's first 7000 glyphs.
-            File.Delete(Application.StartupPath & "/hz.txt")
+            ' 转换 writes hz.txt afresh, two lines for each of the font's first 7000 glyphs: the left and
+            ' the right eight columns, each byte one column of rows 0-7, then one of rows 8-15.
+            File.WriteAllText(Application.StartupPath & "/hz.txt", "an earlier conversion")
             Using AnswerBoxes({Nothing, "OK"}) ' Finished
                 f.BtnSwitch.PerformClick()
             End Using
             Dim Hz = File.ReadAllLines(Application.StartupPath & "/hz.txt")
             Assert.Equal(14000, Hz.Length)
-            Assert.NotEqual(String.Concat(Enumerable.Repeat("0x00,", 16)), Hz(2 * ((&HB4 - &HA1) * 94 + &HF3 - &HA1))) ' 大
+            Dim Columns = Function(Half As Integer) String.Concat(Enumerable.Range(0, 16).Select(Function(c) "0x" & Hex(
+                Enumerable.Range(0, 8).Sum(Function(k) ((Dots(2 * (k + 8 * (c \ 8)) + Half) >> 7 - c Mod 8) And 1) << k)).PadLeft(2, "0"c) & ","))
+            Assert.Equal({Columns(0), Columns(1)}, Hz.Skip(2 * ((&HB4 - &HA1) * 94 + &HF3 - &HA1)).Take(2)) ' 大
         End Using
         Assert.Equal(New Byte() {&HFF, 7, 5, &H20, &HFF, 5, &HD1}, Matrix.Receive(7))
     End Sub
