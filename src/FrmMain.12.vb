@@ -173,8 +173,9 @@ Partial Public Class FrmMain
             mClient = True
             SetEnable()
         Else
-            SendSocket.Close()
-            m_MessageClientThread.Abort()
+            If Not SendSocket Is Nothing Then SendSocket.Close()
+            If Not m_MessageClientThread Is Nothing Then m_MessageClientThread.Abort()
+            If Not UDPSender Is Nothing Then UDPSender.Close()
             BtnConnect.Text = "连接"
             mClient = False
             SetEnable()

@@ -425,7 +425,11 @@ Partial Public Class FrmMain
         mClosed = False
         Dim Remote As IPEndPoint
         Remote = New IPEndPoint(IPAddress.Parse(CurSystem.IPAddress), CurSystem.IPPort)
-        SendSocket.Connect(Remote)
+        Try
+            SendSocket.Connect(Remote)
+        Catch ex As SocketException
+            Return ' refused: BtnConnect_Click sees SendSocket not connected
+        End Try
         While Not mClosed
             Try
                 If SendSocket.Poll(-1, SelectMode.SelectRead) And mClient Then

@@ -372,7 +372,7 @@ Partial Public Class FrmMain
             '在设置中取出暂停客户端程序
             If mClient Then
                 If (Not SendSocket Is Nothing) Then SendSocket.Close()
-                m_MessageClientThread.Abort()
+                If (Not m_MessageClientThread Is Nothing) Then m_MessageClientThread.Abort()
             End If
             m_ProcessSerialThread.Abort()
             Application.Exit()
@@ -381,7 +381,7 @@ Partial Public Class FrmMain
             ' If any step above throws, this closes whichever client or server side is in use.
             If mClient Then
                 If (Not SendSocket Is Nothing) Then SendSocket.Close()
-                m_MessageClientThread.Abort()
+                If (Not m_MessageClientThread Is Nothing) Then m_MessageClientThread.Abort()
             Else
                 If (Not m_Socket Is Nothing) Then m_Socket.Close()
                 m_MessageThread.Abort()

@@ -72,6 +72,9 @@ Public Class RemoteControlTests
         GetType(FrmMain).GetField("mConnected", Hidden).SetValue(Main, False)
         GetType(FrmMain).GetField("Receivedbytes", Hidden).SetValue(Main, New Byte(1024) {}) ' the UDP listener leaves its last datagram there
         Settle(enumWorkMode.AsSingle, enumRemoteControlMode.AsTCPIP, 6000)
+        If mClient Then Main.BtnConnect.PerformClick() ' 断开
+        SendSocket = Nothing ' a client link that was never opened, as at the start
+        GetType(FrmMain).GetField("m_MessageClientThread", Hidden).SetValue(Main, Nothing)
         Main.mPanelBack(0).CloseAll()
         Splicer.Device.DiscardInBuffer()
         Matrix.Device.DiscardInBuffer()
@@ -149,12 +152,15 @@ Public Class RemoteControlTests
     Public Sub ClientShowsTheServersWindowsAndSendsItsDeviceFramesWrapped()
         Dim Main = Started()
         Reset(Main)
-        Dim Server As New TcpListener(IPAddress.Loopback, 0)
-        Server.Start()
-        Settle(enumWorkMode.AsClient, enumRemoteControlMode.AsTCPIP, CType(Server.LocalEndpoint, IPEndPoint).Port)
+        Settle(enumWorkMode.AsClient, enumRemoteControlMode.AsTCPIP)
+        Dim Server As New TcpListener(IPAddress.Loopback, CurSystem.IPPort)
         Dim Link As Socket = Nothing
         Try
-            ' 全局控制 › 连接
+            ' 全局控制 › 连接 while no server listens leaves the client as it was; once it listens, 连接 joins.
+            Main.BtnConnect.PerformClick()
+            Assert.False(mClient)
+            Assert.Equal("连接", Main.BtnConnect.Text)
+            Server.Start()
             Main.BtnConnect.PerformClick()
             Assert.True(mClient)
             Link = Server.AcceptSocket()
@@ -171,10 +177,39 @@ Public Class RemoteControlTests
             Assert.Equal(New Byte() {&H11, 6, 1, &H3B, 3, &HC2}, Read(Link, 6))
             Assert.Equal(0, Splicer.Device.BytesToRead)
         Finally
-            If mClient Then Main.BtnConnect.PerformClick()
             If Link IsNot Nothing Then Link.Close()
             Server.Stop()
             Reset(Main)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Ends the program, so it stays the last test of its class (xunit runs them in a stable order).
+    ''' </summary>
+    <Fact>
+    Public Sub UdpClientSendsItsDeviceFramesAgainAfterADisconnectAndCloses()
+        Dim Main = Started()
+        Reset(Main)
+        Using Server As New UdpClient(New IPEndPoint(IPAddress.Loopback, 0))
+            Server.Client.ReceiveTimeout = 5000
+            Settle(enumWorkMode.AsClient, enumRemoteControlMode.AsUDP, CType(Server.Client.LocalEndPoint, IPEndPoint).Port)
+            ' 连接, 关闭电源, 断开, 连接 and 关闭电源 again: each time the device frames arrive wrapped as 11 .. 01.
+            For Each Round In {1, 2}
+                Main.BtnConnect.PerformClick()
+                Assert.True(mClient)
+                Main.BtnPowerOffAllDevice.PerformClick()
+                Assert.Equal(New Byte() {&H11, 9, 1, &HD5, &H10, 1, &HFF, 0, &H1A}, Server.Receive(Nothing))
+                Assert.Equal(New Byte() {&H11, 6, 1, &H3B, 3, &HC2}, Server.Receive(Nothing))
+                Assert.Equal(New Byte() {&H11, 9, 1, &HFF, 6, 0, &HC, 0, &HEF}, Server.Receive(Nothing))
+                If Round = 1 Then Main.BtnConnect.PerformClick()
+            Next
+            ' Closing the program while connected: an exception in FormClosing would go to the
+            ' application's error box; it is taken here instead.
+            Dim Failure As Exception = Nothing
+            AddHandler Application.ThreadException, Sub(s, e) Failure = e.Exception
+            Main.Close()
+            Assert.Null(Failure)
+            Assert.False(ModuleGlobal.mSerial1.IsOpen)
+        End Using
     End Sub
 End Class
