@@ -244,7 +244,7 @@ Partial Public Class FrmMain
                                     mData(2) = CByte(mWin.TwinsID)
                                     Thread.Sleep(200)
 
-                                    WritePortByte(1, mData, 0, mData(1))
+                                    WritePortByte(0, mData, 0, mData(1))
                                     Thread.Sleep(100)
                                     If mSerialDebug Then
                                         Dim Index As Integer

@@ -183,6 +183,7 @@ Partial Public Class FrmMain
         Dim i As Integer
         Dim sendData() As Byte
         Dim t As String
+        mCurPanelBack = pANEL2
         Try
             ' A cross cursor, or _tobecross left set by an earlier failure, means the panel is in
             ' window-drawing mode.

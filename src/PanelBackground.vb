@@ -1573,7 +1573,7 @@ Public Class PanelBackground
                 cmd(8) = 0
                 cmd(9) = 0
                 Thread.Sleep(50)
-                ModuleGlobal.WritePortByte(1, cmd, 0, cmd(1))
+                ModuleGlobal.WritePortByte(0, cmd, 0, cmd(1))
                 Thread.Sleep(50)
                 KM = ""
                 If ModuleGlobal.mSerialDebug Then
@@ -1730,12 +1730,13 @@ Public Class PanelBackground
                                                         FrmMain.mSendes(mWin).SerdesID(av) = av
                                                         FrmMain.mSendes(mWin).WindowID(Pax) = 255
                                                         FrmMain.mSendes(mWin).SerdesID(Pax) = 255
-                                                        ' Each panel owns four splitter slots, so mWin * 4 +
-                                                        ' av numbers a slot across the whole wall. Example:
-                                                        ' panel 5, slot 2 gives 22. XY has 101 bytes, which
-                                                        ' leaves room for the 5 header bytes, at most 95
-                                                        ' entries and the checksum.
-                                                        XY(KK) = CByte(mWin * 4 + av)
+                                                        ' Each output owns four splitter slots, and the output
+                                                        ' map (ExternalOut) gives panel mWin's output, as in
+                                                        ' UpdateMotherBoard. Example: panel 5 on output 6,
+                                                        ' slot 2 gives 22. XY has 101 bytes, which leaves room
+                                                        ' for the 5 header bytes, at most 95 entries and the
+                                                        ' checksum.
+                                                        XY(KK) = CByte(av + 4 * (CurExternal.ExternalOut(mWin).realindex - 1))
                                                         KK = KK + 1
                                                     End If
                                                 End If
@@ -1775,7 +1776,7 @@ Public Class PanelBackground
                         by(8) = 0
                         by(9) = 0
                         Thread.Sleep(50)
-                        ModuleGlobal.WritePortByte(1, by, 0, by(1))
+                        ModuleGlobal.WritePortByte(0, by, 0, by(1))
                         Thread.Sleep(50)
                         KM = ""
                         If ModuleGlobal.mSerialDebug = True Then

@@ -57,13 +57,15 @@ Public Class WallDialogTests
         Assert.Equal(100, win.Width)
 
         Using link As New UsrLink
-            SetPrivate("mCurPanelBack", panel)
+            SetPrivate("mCurPanelBack", New PanelBackground With {.StartCode = &H11, .EndCode = &H22}) ' group 1, as the start leaves it
             SetPrivate("mPortOpened", True)
-            ' The PIP drawn on the wall: its 画中画属性 shown again and confirmed, then AV1 (source 0) set.
+            ' The PIP drawn on the wall of group 2: its 画中画属性 shown again and confirmed, then AV1
+            ' (source 0) set, in frames with group 2's codes.
+            panel.StartCode = &H33 : panel.EndCode = &H44
             panel.Cursor = Cursors.Cross
             Answer("")
             GetType(FrmMain).GetMethod("PanelBackground1_MouseUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Main, {panel, New MouseEventArgs(MouseButtons.Left, 1, 10, 10, 0)})
-            link.Read(7)
+            Assert.Equal(New Byte() {&HE0, 7, &HE0, &HD8, &H33, &H44}, link.Read(7).Take(6))
             Dim sel = link.Read(12)
             Assert.Equal(New Byte() {&HE0, 12, &HE0, &HD0, &H11, &H22, 1, 10, 20, 50, 40}, sel.Take(11).ToArray())
             Assert.Equal(New Byte() {&HE0, 8, &HE0, &HD1, &H11, &H22, 0}, link.Read(8).Take(7))

@@ -94,11 +94,15 @@ Public Class WallWindowTests
 
     <Fact>
     Public Sub WindowSentToTheBottom_ResendsTheWindowsAboveIt()
+        Dim Type = CurExternal.ExternalData(0).SourceType
+        CurExternal.ExternalData(0).SourceType = enumInputType.AsDP ' the first window, on input 1, has a twin
         Draw(10, 10, 200, 150)
+        CurExternal.ExternalData(0).SourceType = Type
         Dim Top = Draw(330, 200, 600, 340)
         Drain()
         Part(Of ButtonItem)(Main, "BtnWindowBottom").PerformClick()
         Assert.Equal(New Byte() {&H3A, 11, 0, &HD0, &H11, &H11}, Frame(Splicer).Take(6))
+        Assert.Equal(New Byte() {&H3A, 11, 1, &HD0, &H11, &H11}, Frame(Splicer).Take(6)) ' its twin's copy
         Assert.Same(Top, Wall.Controls(Wall.Controls.Count - 1))
     End Sub
 
@@ -112,8 +116,37 @@ Public Class WallWindowTests
             Assert.Equal(New Byte() {&H3A, 11, 0, &HD0, &H11, &H11}, Frame(Splicer).Take(6))
             Win.PicClose_Click(Win, EventArgs.Empty)
             Assert.Equal(New Byte() {&H3A, 11, 1, &HD0, &H11, &H11, 8, 25, 0, 0, 0}, Frame(Splicer)) ' the twin's, sized 0
+
+            ' Screen 1 on output 3. Window M, moved within its cell, goes from twin slot 1 to main
+            ' slot 0 (freed by X) beside DP window D in slot 2: its frame sized 0 goes to the splicer
+            ' port, and the route to the matrix port names M's new serdes through the output map.
+            CurExternal.ExternalOut(0).realindex = 3
+            CurExternal.ExternalData(0).SourceType = Type
+            Wall.SubSourceType = Type ' as picking input 1 in the 信号 tree does
+            Dim X = Draw(10, 10, 100, 80)
+            Dim M = Draw(110, 10, 200, 80)
+            CurExternal.ExternalData(0).SourceType = enumInputType.AsDP
+            Wall.SubSourceType = enumInputType.AsDP
+            Draw(10, 90, 200, 170)
+            X.PicClose_Click(X, EventArgs.Empty)
+            Drain()
+            M.Left += 10
+            Mouse(M, "MouseUp", 5, 5)
+            Assert.Equal(New Byte() {&H3A, 11, 1, &HD0, &H11, &H11, 52, 9, 0, 0, 0}, Frame(Splicer))
+            Assert.Equal(New Byte() {&HFF, 7, 0, 3, 0, 8, &HEF}, Frame(Matrix))
+            ' A window that found no free slot in its cell (0 is M's, 2 is D's), moved within it:
+            ' its frame sized 0 goes to the splicer port.
+            CurExternal.ExternalData(0).SourceType = Type
+            Wall.SubSourceType = Type
+            Dim W = Draw(110, 90, 200, 170)
+            Drain()
+            W.Left += 10
+            Mouse(W, "MouseUp", 5, 5)
+            Assert.Equal(New Byte() {&H3A, 11, 0, &HD0, &H11, &H11, 52, 90, 0, 0, 0}, Frame(Splicer))
         Finally
             CurExternal.ExternalData(0).SourceType = Type
+            Wall.SubSourceType = Type
+            CurExternal.ExternalOut(0).realindex = 1
         End Try
     End Sub
 
