@@ -109,6 +109,7 @@ Public Class WallWindowTests
     <Fact>
     Public Sub DPWindow_SendsItsTwinsFramesToTheSplicerPort()
         Dim Type = CurExternal.ExternalData(0).SourceType
+        Dim Output = CurExternal.ExternalOut(0).realindex
         CurExternal.ExternalData(0).SourceType = enumInputType.AsDP ' input 1, the one a new window takes
         Try
             Dim Win = Draw(10, 10, 200, 150)
@@ -146,7 +147,7 @@ Public Class WallWindowTests
         Finally
             CurExternal.ExternalData(0).SourceType = Type
             Wall.SubSourceType = Type
-            CurExternal.ExternalOut(0).realindex = 1
+            CurExternal.ExternalOut(0).realindex = Output
         End Try
     End Sub
 
