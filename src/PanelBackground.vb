@@ -1730,13 +1730,13 @@ Public Class PanelBackground
                                                         FrmMain.mSendes(mWin).SerdesID(av) = av
                                                         FrmMain.mSendes(mWin).WindowID(Pax) = 255
                                                         FrmMain.mSendes(mWin).SerdesID(Pax) = 255
-                                                        ' Each output owns four splitter slots, and the output
-                                                        ' map (ExternalOut) gives panel mWin's output, as in
-                                                        ' UpdateMotherBoard. Example: panel 5 on output 6,
-                                                        ' slot 2 gives 22. XY has 101 bytes, which leaves room
-                                                        ' for the 5 header bytes, at most 95 entries and the
-                                                        ' checksum.
-                                                        XY(KK) = CByte(av + 4 * (CurExternal.ExternalOut(mWin).realindex - 1))
+                                                        ' Each output owns four splitter slots. As in
+                                                        ' UpdateMotherBoard, panel mWin's DVI output is mapped
+                                                        ' through the output map (ExternalOut). Example: DVI
+                                                        ' output 6 mapped to output 6, slot 2 gives 22. XY has
+                                                        ' 101 bytes, which leaves room for the 5 header bytes,
+                                                        ' at most 95 entries and the checksum.
+                                                        XY(KK) = CByte(av + 4 * (CurExternal.ExternalOut(ModuleGlobal.CurPanel.mPanels(mWin).DVIOutput - 1).realindex - 1))
                                                         KK = KK + 1
                                                     End If
                                                 End If

@@ -109,7 +109,8 @@ Public Class WallWindowTests
     <Fact>
     Public Sub DPWindow_SendsItsTwinsFramesToTheSplicerPort()
         Dim Type = CurExternal.ExternalData(0).SourceType
-        Dim Output = CurExternal.ExternalOut(0).realindex
+        Dim Output = CurExternal.ExternalOut(1).realindex
+        Dim DVI = ModuleGlobal.CurPanel.mPanels(0).DVIOutput
         CurExternal.ExternalData(0).SourceType = enumInputType.AsDP ' input 1, the one a new window takes
         Try
             Dim Win = Draw(10, 10, 200, 150)
@@ -118,10 +119,12 @@ Public Class WallWindowTests
             Win.PicClose_Click(Win, EventArgs.Empty)
             Assert.Equal(New Byte() {&H3A, 11, 1, &HD0, &H11, &H11, 8, 25, 0, 0, 0}, Frame(Splicer)) ' the twin's, sized 0
 
-            ' Screen 1 on output 3. Window M, moved within its cell, goes from twin slot 1 to main
-            ' slot 0 (freed by X) beside DP window D in slot 2: its frame sized 0 goes to the splicer
-            ' port, and the route to the matrix port names M's new serdes through the output map.
-            CurExternal.ExternalOut(0).realindex = 3
+            ' Screen 1 on DVI output 2 (屏属性设置), mapped to output 4. Window M, moved within its
+            ' cell, goes from twin slot 1 to main slot 0 (freed by X) beside DP window D in slot 2:
+            ' its frame sized 0 goes to the splicer port, and the route to the matrix port names M's
+            ' new serdes through the screen's DVI output and the output map.
+            ModuleGlobal.CurPanel.mPanels(0).DVIOutput = 2
+            CurExternal.ExternalOut(1).realindex = 4
             CurExternal.ExternalData(0).SourceType = Type
             Wall.SubSourceType = Type ' as picking input 1 in the 信号 tree does
             Dim X = Draw(10, 10, 100, 80)
@@ -134,7 +137,7 @@ Public Class WallWindowTests
             M.Left += 10
             Mouse(M, "MouseUp", 5, 5)
             Assert.Equal(New Byte() {&H3A, 11, 1, &HD0, &H11, &H11, 52, 9, 0, 0, 0}, Frame(Splicer))
-            Assert.Equal(New Byte() {&HFF, 7, 0, 3, 0, 8, &HEF}, Frame(Matrix))
+            Assert.Equal(New Byte() {&HFF, 7, 0, 3, 0, &HC, &HEB}, Frame(Matrix))
             ' A window that found no free slot in its cell (0 is M's, 2 is D's), moved within it:
             ' its frame sized 0 goes to the splicer port.
             CurExternal.ExternalData(0).SourceType = Type
@@ -147,7 +150,8 @@ Public Class WallWindowTests
         Finally
             CurExternal.ExternalData(0).SourceType = Type
             Wall.SubSourceType = Type
-            CurExternal.ExternalOut(0).realindex = Output
+            ModuleGlobal.CurPanel.mPanels(0).DVIOutput = DVI
+            CurExternal.ExternalOut(1).realindex = Output
         End Try
     End Sub
 
