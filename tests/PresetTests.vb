@@ -50,24 +50,20 @@ Public Class PresetTests
         f.NumHour.Value = Due.Hour : f.NumMinute.Value = Due.Minute : f.NumSecond.Value = Due.Second
         f.BtnOK.PerformClick()
 
-        Dim UsrModule As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        UsrModule.Start()
-        USRSocket = New Net.Sockets.Socket(Net.Sockets.AddressFamily.InterNetwork, Net.Sockets.SocketType.Stream, Net.Sockets.ProtocolType.Tcp)
-        USRSocket.Connect(CType(UsrModule.LocalEndpoint, Net.IPEndPoint))
         Dim TimingOnOff = Main.TimingOnOff
-        TimingOnOff.PerformClick() ' 开启定时预案
-        Try
-            While Windows() <> Saved AndAlso Now < Due.AddSeconds(6)
-                Application.DoEvents()
-                Threading.Thread.Sleep(50)
-            End While
-            Assert.Equal(Saved, Windows())
-            Assert.Equal(New Byte() {&H3B, 5, 0, 0, &HC0}, Frame(Splicer))
-        Finally
-            TimingOnOff.PerformClick()
-            USRSocket.Close()
-            UsrModule.Stop()
-        End Try
+        Using New UsrLink
+            TimingOnOff.PerformClick() ' 开启定时预案
+            Try
+                While Windows() <> Saved AndAlso Now < Due.AddSeconds(6)
+                    Application.DoEvents()
+                    Threading.Thread.Sleep(50)
+                End While
+                Assert.Equal(Saved, Windows())
+                Assert.Equal(New Byte() {&H3B, 5, 0, 0, &HC0}, Frame(Splicer))
+            Finally
+                TimingOnOff.PerformClick()
+            End Try
+        End Using
     End Sub
 
     <Fact>
