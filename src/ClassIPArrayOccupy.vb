@@ -100,7 +100,11 @@ Public Class ClassIPArrayOccupy
     End Property
 
     Public Function SetDecodeIPAddress(ByVal Index As Integer, ByVal IPAddress As String) As Boolean
-        If Index < mIPCount Then mUDPIPAddress(Index) = IPAddress
+        If Index < mIPCount Then
+            mUDPIPAddress(Index) = IPAddress
+            Return True
+        End If
+        Return False
     End Function
 
     Public Function GetDecodeIPAddress(ByVal Index As Integer, ByRef IpAddress As String) As Boolean
@@ -194,8 +198,8 @@ Public Class ClassIPArrayOccupy
         Dim i, j As Integer
         If mDecodeChannel Is Nothing Then Exit Sub
         For i = 0 To mIPCount - 1
-            ' Clears channels 0 to 31 whatever DecodeChannels holds.
-            For j = 0 To 31
+            ' Clears every channel column the array holds.
+            For j = 0 To UBound(mDecodeChannel, 2)
                 mDecodeChannel(i, j) = False
             Next
         Next
@@ -278,9 +282,9 @@ Public Class ClassIPArrayOccupy
             If mIPCount >= mIPPortConnectQty \ mDeviceDecodePort Then
                 ReDim mUDPIP(mIPCount)
                 ReDim mUDPIPAddress(mIPCount)
-                ' Channel columns are fixed at 32 here, not the count just read.
-                ReDim mDecodeChannel(mIPCount, 32)
-                ReDim mDecodeChannelDes(mIPCount, 32)
+                ' Channel columns follow the count just read.
+                ReDim mDecodeChannel(mIPCount, mDecodeQty)
+                ReDim mDecodeChannelDes(mIPCount, mDecodeQty)
                 InitmDecodeChannel()
             Else
                 MsgBox("解码端口和IP解码器设置不匹配，解码功能无法正常使用")
@@ -307,15 +311,19 @@ Public Class ClassIPArrayOccupy
         Dim br As IO.BinaryWriter
         Dim i As Integer
         br = New IO.BinaryWriter(IO.File.Open(mIPFile, IO.FileMode.OpenOrCreate))
-        br.Write(mIPCount)
-        br.Write(mDecodeQty)
-        br.Write(mUseVOD)
-        br.Write(CInt(mIPDecodeType))
-        br.Write(mVODIP)
-        For i = 0 To mIPCount - 1
-            br.Write(mUDPIPAddress(i))
-        Next
-        br.Close()
+        Try
+            br.Write(mIPCount)
+            br.Write(mDecodeQty)
+            br.Write(mUseVOD)
+            br.Write(CInt(mIPDecodeType))
+            br.Write(mVODIP)
+            For i = 0 To mIPCount - 1
+                br.Write(mUDPIPAddress(i))
+            Next
+        Finally
+            br.Close()
+        End Try
+        Return True
     End Function
 
     Public Function InitIPUDP() As Boolean
