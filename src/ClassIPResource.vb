@@ -87,9 +87,8 @@ Public Class ClassIPResource
         Dim UserName As String
         Dim PassWord As String
         Dim StrResult As String
-        ' Holds 17 names (indexes 0 to 16) and is reused across DVRs without being cleared. A DVR
-        ' with more channel rows than that goes out of range. Channels beyond the rows read keep
-        ' the previous DVR's names.
+        ' Resized and cleared for each DVR to its channel count, and grows when more channel rows
+        ' are read. Channels beyond the rows read get an empty name.
         Dim ChannelName(16) As String
 
         MySqlConnect = New MySqlConnection(strMySql)
@@ -185,8 +184,10 @@ Public Class ClassIPResource
             MySqlReader = myMySqlCmd.ExecuteReader							'通道名
             Dim j As Integer
             j = 0
+            ReDim ChannelName(ChannelNum - 1)
             If MySqlReader.HasRows Then
                 While MySqlReader.Read()
+                    If j > UBound(ChannelName) Then ReDim Preserve ChannelName(j)
                     ChannelName(j) = MySqlReader.GetString(0)
                     ChannelName(j) = CurIPResouece.DBStringToNormal(ChannelName(j))
                     j = j + 1
@@ -202,6 +203,7 @@ Public Class ClassIPResource
             Catch
                 MsgBox(Err.Description)
                 MySqlRed = False
+                MySqlConnect.Close()
                 Exit Function
             End Try
 
@@ -343,6 +345,8 @@ Public Class ClassIPResource
                 MyDbCmd.ExecuteNonQuery()
             Catch
                 MsgBox(Err.Description)
+                MyConnection.Close()
+                Exit Function
             End Try
             '资源树加入子节点
             Dim mAdvParent As DevComponents.AdvTree.Node
@@ -466,11 +470,12 @@ Public Class ClassIPResource
 
         ElseIf mEditType = EditType.AsDelete Then
             '删除IP资源
-            SQLStr = "Delete From IPResource Where Parent=?"
+            SQLStr = "Delete From IPResource Where CurrentKey=? Or ParentKey=?"
             MyDbCmd.Connection = MyConnection
             MyDbCmd.CommandText = SQLStr
             MyDbCmd.Parameters.Clear()
-            AddTextParameter(MyDbCmd, mResource.DeviceName)
+            AddTextParameter(MyDbCmd, mResource.CurrentKey)
+            AddTextParameter(MyDbCmd, mResource.CurrentKey)
             Try
                 MyDbCmd.ExecuteNonQuery()
             Catch
