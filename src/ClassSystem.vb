@@ -116,6 +116,7 @@ Public Class ClassSystem
             ' mode, and none of its values are read.
             mRegistry = Registry.CurrentUser.OpenSubKey("Software\Ralnebex Technology\Factory", False)
             If mRegistry IsNot Nothing Then
+                mRegistry.Close()
                 mUserMode = enumUserType.AsFactory
             Else
                 mUserMode = enumUserType.AsNoLogin
@@ -138,6 +139,7 @@ Public Class ClassSystem
             mRealTime = CType(lRegistry.GetValue("RealTime"), Boolean)
             mVersion = CType(lRegistry.GetValue("Version"), Integer)
             mHor_Address_5 = CType(lRegistry.GetValue("Hor_Address_5"), Boolean)
+            lRegistry.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -161,6 +163,7 @@ Public Class ClassSystem
         lResister.SetValue("RealTime", mRealTime, RegistryValueKind.DWord)
 
         lResister.SetValue("Hor_Address_5", mHor_Address_5, RegistryValueKind.DWord)
+        lResister.Close()
         lResister = Nothing
         Return True
     End Function
