@@ -25,19 +25,22 @@ Public Class ClsCustomPowerOnOff
 
         If File.Exists(mFileName) Then
             lReader = New BinaryReader(File.Open(mFileName, FileMode.Open))
-            ' The read order per entry (flag, frequency, time text, then the same for power off)
-            ' must match SaveCustom exactly.
-            For lPos = 0 To 6
-                mPowerOnOff(lPos).mPowerOn = lReader.ReadBoolean
-                mPowerOnOff(lPos).mPowerOnFrequency = lReader.ReadInt32
-                ' Times are stored as text from CStr and parsed with CDate, both using the current
-                ' culture.
-                mPowerOnOff(lPos).mPowerOnTime = CDate(lReader.ReadString)
-                mPowerOnOff(lPos).mPowerOff = lReader.ReadBoolean
-                mPowerOnOff(lPos).mPowerOffFrequency = lReader.ReadInt32
-                mPowerOnOff(lPos).mPowerOffTime = CDate(lReader.ReadString)
-            Next
-            lReader.Close()
+            Try
+                ' The read order per entry (flag, frequency, time text, then the same for power off)
+                ' must match SaveCustom exactly.
+                For lPos = 0 To 6
+                    mPowerOnOff(lPos).mPowerOn = lReader.ReadBoolean
+                    mPowerOnOff(lPos).mPowerOnFrequency = lReader.ReadInt32
+                    ' Times are stored as text from CStr and parsed with CDate, both using the
+                    ' current culture.
+                    mPowerOnOff(lPos).mPowerOnTime = CDate(lReader.ReadString)
+                    mPowerOnOff(lPos).mPowerOff = lReader.ReadBoolean
+                    mPowerOnOff(lPos).mPowerOffFrequency = lReader.ReadInt32
+                    mPowerOnOff(lPos).mPowerOffTime = CDate(lReader.ReadString)
+                Next
+            Finally
+                lReader.Close()
+            End Try
         Else
             SaveCustom()
         End If
