@@ -19,4 +19,10 @@ Public Class FrmAbout
     Private Sub FrmAbout_Click(sender As Object, e As EventArgs) Handles Me.Click
         Close()
     End Sub
+
+    Private Sub FrmAbout_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        Dim img As Image = Me.BackgroundImage
+        Me.BackgroundImage = Nothing
+        If img IsNot Nothing Then img.Dispose()
+    End Sub
 End Class
