@@ -106,39 +106,51 @@ Public Class FrmArrayCycle
                 ' the loop does not run.
                 For nCh = 0 To DataGridViewX1.RowCount - 2
                     nValue = DataGridViewX1.Rows(nCh).Cells(0).Value
-                    ' CByte raises OverflowException for values above 255. The grid columns allow
-                    ' up to 65535.
-                    bDataSend2(4) = CByte(nValue)
-                    nValue = DataGridViewX1.Rows(nCh).Cells(1).Value
-                    If (bWord) Then
-                        bDataSend2(5) = CByte(nValue >> 8)
-                        bDataSend2(6) = CByte(nValue And &HFF)
-                    Else
-                        bDataSend2(5) = CByte(nValue)
+                    If (nValue < 0 Or nValue > 255) Then
+                        MessageBox.Show("输出值必须在0到255之间")
+                        Exit Sub
                     End If
-                    nValue = DataGridViewX1.Rows(nCh).Cells(2).Value
-                    If (bWord) Then
-                        bDataSend2(7) = nValue >> 8
-                        bDataSend2(8) = nValue And &HFF
-                    Else
-                        bDataSend2(6) = CByte(nValue)
-                    End If
-
-                    nCheck = 0
-                    For I = 0 To bDataSend2(1) - 2
-                        nCheck += bDataSend2(I)
-                    Next I
-                    nCheck = nCheck And &HFF
-                    If (nCheck > 0) Then
-                        nCheck = 256 - nCheck
-                    End If
-                    bDataSend2(bDataSend2(1) - 1) = nCheck
-                    WritePortByte(1, bDataSend2, 0, bDataSend2(1))
-                    ' Frames are sent 500 ms apart. DoEvents keeps the form repainting during the
-                    ' loop.
-                    Threading.Thread.Sleep(500)
-                    My.Application.DoEvents()
                 Next nCh
+                Me.Enabled = False
+                Try
+                    For nCh = 0 To DataGridViewX1.RowCount - 2
+                        nValue = DataGridViewX1.Rows(nCh).Cells(0).Value
+                        ' The grid columns allow up to 65535, so outputs were checked above to fit
+                        ' CByte.
+                        bDataSend2(4) = CByte(nValue)
+                        nValue = DataGridViewX1.Rows(nCh).Cells(1).Value
+                        If (bWord) Then
+                            bDataSend2(5) = CByte(nValue >> 8)
+                            bDataSend2(6) = CByte(nValue And &HFF)
+                        Else
+                            bDataSend2(5) = CByte(nValue)
+                        End If
+                        nValue = DataGridViewX1.Rows(nCh).Cells(2).Value
+                        If (bWord) Then
+                            bDataSend2(7) = nValue >> 8
+                            bDataSend2(8) = nValue And &HFF
+                        Else
+                            bDataSend2(6) = CByte(nValue)
+                        End If
+
+                        nCheck = 0
+                        For I = 0 To bDataSend2(1) - 2
+                            nCheck += bDataSend2(I)
+                        Next I
+                        nCheck = nCheck And &HFF
+                        If (nCheck > 0) Then
+                            nCheck = 256 - nCheck
+                        End If
+                        bDataSend2(bDataSend2(1) - 1) = nCheck
+                        WritePortByte(1, bDataSend2, 0, bDataSend2(1))
+                        ' Frames are sent 500 ms apart. DoEvents keeps the form repainting during
+                        ' the loop.
+                        Threading.Thread.Sleep(500)
+                        My.Application.DoEvents()
+                    Next nCh
+                Finally
+                    Me.Enabled = True
+                End Try
             End If
         End If
     End Sub
@@ -220,19 +232,20 @@ Public Class FrmArrayCycle
         OpenCycleDialog.InitialDirectory = Application.StartupPath & "\Cycle"
         OpenCycleDialog.Filter = "轮切文件|*.cye"
         If (OpenCycleDialog.ShowDialog = Windows.Forms.DialogResult.OK) Then
-            Dim BinaryReader As New System.IO.BinaryReader(System.IO.File.Open(OpenCycleDialog.FileName, System.IO.FileMode.Open))
-            bCheck = BinaryReader.ReadBoolean()
-            CheBroadcast.Checked = bCheck
-            nValue = BinaryReader.ReadInt32()
-            ' The row count comes from the file. The loop below must read exactly three Int32
-            ' values per row, in the same order BtnSave_Click writes them.
-            DataGridViewX1.RowCount = nValue
-            For nRow = 0 To nValue - 1
-                DataGridViewX1.Rows(nRow).Cells(0).Value = BinaryReader.ReadInt32
-                DataGridViewX1.Rows(nRow).Cells(1).Value = BinaryReader.ReadInt32
-                DataGridViewX1.Rows(nRow).Cells(2).Value = BinaryReader.ReadInt32
-            Next
-            BinaryReader.Close()
+            Using BinaryReader As New System.IO.BinaryReader(System.IO.File.Open(OpenCycleDialog.FileName, System.IO.FileMode.Open))
+                bCheck = BinaryReader.ReadBoolean()
+                CheBroadcast.Checked = bCheck
+                nValue = BinaryReader.ReadInt32()
+                ' The row count comes from the file. The loop below must read exactly three Int32
+                ' values per row, in the same order BtnSave_Click writes them.
+                DataGridViewX1.RowCount = nValue
+                For nRow = 0 To nValue - 1
+                    DataGridViewX1.Rows(nRow).Cells(0).Value = BinaryReader.ReadInt32
+                    DataGridViewX1.Rows(nRow).Cells(1).Value = BinaryReader.ReadInt32
+                    DataGridViewX1.Rows(nRow).Cells(2).Value = BinaryReader.ReadInt32
+                Next
+                BinaryReader.Close()
+            End Using
         End If
     End Sub
 End Class
