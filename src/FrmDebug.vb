@@ -63,8 +63,8 @@ Public Class FrmDebug
                     If RadTxt.Checked = True Then
                         TxtMessage.AppendText(mSerial1.ReadExisting())
                     Else
-                        ReDim Buffer(300)
                         length = mSerial1.BytesToRead
+                        ReDim Buffer(length)
                         mSerial1.Read(Buffer, 0, length)
                         str = ""
                         For i = 0 To (length - 1)
@@ -360,9 +360,13 @@ Public Class FrmDebug
                     str = strLeft
                     strLeft = ""
                 End If
-                ' CByte throws on a token that is not hex, on a value above FF, or on the empty
-                ' token left by two adjacent spaces.
-                value = CByte("&h" & str)
+                ' An empty token left by two adjacent spaces is skipped; a token that is not hex
+                ' or is above FF stops the send.
+                If str = "" Then Continue While
+                If Not Byte.TryParse(str, System.Globalization.NumberStyles.HexNumber, Nothing, value) Then
+                    MsgBox("无效的十六进制字节：" & str)
+                    Exit Sub
+                End If
                 Buffer(i) = value
                 i = i + 1
                 strBefore = strBefore & str & " "
@@ -403,11 +407,11 @@ Public Class FrmDebug
             WritePortByte(0, Buffer, 0, nLen)
             '无法给出该命令的执行时间，根据MicroChip给出的测试结果，一般为在1ms内得到，但是保守一点，这里给出3S
             Thread.Sleep(3000)
-            ' The three-second wait above blocks the UI thread. Read may return fewer than 255
+            ' The three-second wait above blocks the UI thread. Read may return fewer than 256
             ' bytes, and cells past that keep the earlier contents of intData. On an error the
             ' message box is shown and the grid is still filled.
             Try
-                mSerial2.Read(intData, 0, 255)
+                mSerial2.Read(intData, 0, 256)
             Catch ex As Exception
                 MsgBox(Err.Description)
             End Try
