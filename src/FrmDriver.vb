@@ -34,6 +34,8 @@ Public Class FrmDriver
             ProcessDC806NormalCmd(Cmds)
             System.Threading.Thread.Sleep(100)
 
+            bDataSend1(2) = 1
+            bDataSend1(3) = &HFF
             Cmds = "&h01,1"   '读取编号
             ProcessDC806NormalCmd(Cmds)
             System.Threading.Thread.Sleep(100)
@@ -278,6 +280,8 @@ Public Class FrmDriver
         If mSerial1.IsOpen Then
             Cmds = "&h03,1"  '读取顾客ID
             mSerial1.DiscardInBuffer()
+            bDataSend1(2) = 1
+            bDataSend1(3) = &HFF
             ProcessDC806NormalCmd(Cmds)
             System.Threading.Thread.Sleep(100)
             Try
