@@ -82,7 +82,7 @@ Partial Public Class FrmMain
         End If
         m_ProcessArrayFinished = False
         curNode = AdvTreeArray.SelectedNode
-        If curNode Is Nothing Then
+        If curNode Is Nothing OrElse curNode.Parent Is Nothing Then
             m_ProcessArrayFinished = True
             Exit Sub
         End If
@@ -112,25 +112,28 @@ Partial Public Class FrmMain
         ' The form is disabled because DoEvents below would otherwise let clicks run during the
         ' download.
         Me.Enabled = False
-        ProgressBarDownLoad.Maximum = CurArray.ArrayInfo(0).ArrayInput - 1
-        If PNode.Name = "AVArray" Then
-            ' The tree must hold at least ArrayInput child nodes. Index is narrowed to Byte when
-            ' passed, so more than 256 inputs throws.
-            For Index = 0 To CurArray.ArrayInfo(0).ArrayInput - 1
-                ProgressBarDownLoad.Value = Index
-                CNode = PNode.Nodes(Index)
-                Dim Des As String = CNode.Cells(1).Text
-                DownLoadDescription(Index, Des)
-                ' The pause spaces the frames 800 ms apart. DoEvents then repaints the progress
-                ' bar, since the loop runs on the UI thread.
-                Thread.Sleep(800)
-                My.Application.DoEvents()
-            Next
-        End If
-        m_ProcessArrayFinished = True
-        MsgBox("下载完成")
-        Me.Enabled = True
-        LabelStatus.Text = "Ready"
+        Try
+            ProgressBarDownLoad.Maximum = CurArray.ArrayInfo(0).ArrayInput - 1
+            If PNode.Name = "AVArray" Then
+                ' The tree must hold at least ArrayInput child nodes. Index is narrowed to Byte when
+                ' passed, so more than 256 inputs throws.
+                For Index = 0 To CurArray.ArrayInfo(0).ArrayInput - 1
+                    ProgressBarDownLoad.Value = Index
+                    CNode = PNode.Nodes(Index)
+                    Dim Des As String = CNode.Cells(1).Text
+                    DownLoadDescription(Index, Des)
+                    ' The pause spaces the frames 800 ms apart. DoEvents then repaints the progress
+                    ' bar, since the loop runs on the UI thread.
+                    Thread.Sleep(800)
+                    My.Application.DoEvents()
+                Next
+            End If
+            MsgBox("下载完成")
+        Finally
+            m_ProcessArrayFinished = True
+            Me.Enabled = True
+            LabelStatus.Text = "Ready"
+        End Try
     End Sub
 
 
@@ -149,7 +152,7 @@ Partial Public Class FrmMain
         End If
         m_ProcessArrayFinished = False
         curNode = AdvTreeArray.SelectedNode
-        If curNode Is Nothing Then
+        If curNode Is Nothing OrElse curNode.Parent Is Nothing Then
             m_ProcessArrayFinished = True
             Exit Sub
         End If
@@ -377,7 +380,7 @@ Partial Public Class FrmMain
         End If
         m_ProcessArrayFinished = False
         curNode = AdvTreeArray.SelectedNode
-        If curNode Is Nothing Then
+        If curNode Is Nothing OrElse curNode.Parent Is Nothing Then
             m_ProcessArrayFinished = True
             Exit Sub
         End If
@@ -436,10 +439,12 @@ Partial Public Class FrmMain
                     ' For example, value 45 pointing up gives "A010010045004100154B".
                     ts = ts + strTemp
                     ts = ts + "100154B"
-                    WritePortStr(1, ts)
-                    If FrmDebug.Visible Then
-                        FrmDebug.TxtSend.Text = ts
-                        FrmDebug.ListReceive.Items.Add(ts)
+                    If strTemp <> "" Then
+                        WritePortStr(1, ts)
+                        If FrmDebug.Visible Then
+                            FrmDebug.TxtSend.Text = ts
+                            FrmDebug.ListReceive.Items.Add(ts)
+                        End If
                     End If
                     ' The 50 ms pause caps the rate at about 20 frames per second while the pad is
                     ' held.
