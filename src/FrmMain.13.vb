@@ -73,10 +73,10 @@ Partial Public Class FrmMain
         Dim mNode As Node
         If (ModuleGlobal.CurIPPort.DevicdeDecodeType = enumIPDecodeType.AsHaiKongDVR) Then
             Dim mDataID As Integer
-            mDataID = mUserWindow.InputIndex
-            ' The window's InputIndex selects a device node under the tree root. With no such
+            mDataID = mUserWindow.InputIndex - 8
+            ' The window's InputIndex less 8 selects a device node under the tree root. With no such
             ' node, the handler does nothing.
-            If mDataID >= NodeRoot.Nodes.Count Then
+            If mDataID < 0 OrElse mDataID >= NodeRoot.Nodes.Count Then
                 Exit Sub
             End If
             mNode = NodeRoot.Nodes(mDataID)
@@ -132,9 +132,15 @@ Partial Public Class FrmMain
             ' of the same layout.
             If result <> 0 Then
                 MessageBox.Show("加载视频信号失败，请检查网络连接")
+                Marshal.FreeHGlobal(mDeviceChannel)
+                Marshal.FreeHGlobal(mUserName)
+                Marshal.FreeHGlobal(mPassWord)
                 Return
             End If
             result = StartNetPreview(mUserWindow.Handle, mPIPHandle, mDeviceChannel, mChannel, mUserName, mPassWord, 8000)
+            Marshal.FreeHGlobal(mDeviceChannel)
+            Marshal.FreeHGlobal(mUserName)
+            Marshal.FreeHGlobal(mPassWord)
             mUserWindow.InputType = mInputType
         ElseIf ModuleGlobal.CurIPPort.DevicdeDecodeType = enumIPDecodeType.AsOdin Then
             Dim odinSplit As Integer
@@ -414,7 +420,7 @@ Partial Public Class FrmMain
         ' If no active window matches, mUserWindow ends up as the last group's active window.
         For index = 0 To ModuleGlobal.CurGroup.GroupCount - 1
             mUserWindow = mPanelBack(index).GetActiveWindow
-            If mUserWindow Is sender Then Exit For
+            If mUserWindow Is one_win Then Exit For
         Next
         If mUserWindow Is Nothing Then Exit Sub
         ' A negative CurrentIPRegion means no region is selected, so there is nothing to assign.
