@@ -9,7 +9,7 @@ Partial Public Class FrmMain
 
 #Region "定义变量"
 
-
+    Private mPollLock As New Object
 
 #End Region
 
@@ -60,28 +60,34 @@ Partial Public Class FrmMain
 
         mycommand.Connection = MyConnection
         mycommand.CommandText = mSql
-        myreader = mycommand.ExecuteReader
-        Do While myreader.Read()
-            ' If several rows match, the last one wins. A null column throws, the message is
-            ' shown, and the rest of that row's fields keep their previous values.
-            Try
-                devicenumber = myreader("ID")
-                parentkey = myreader("ParentKey")
-                devicename = myreader("DeviceName")
-                devicetype = myreader("DeviceType")
-                curkey = myreader("CurrentKey")
-                ipport = myreader("IPPort")
-                ipaddress = myreader("IPAddress")
-                username = myreader("UserName")
-                password = myreader("UserPassword")
-                devicesupplier = myreader("DeviceSupplier")
-                devicePort = myreader("DevicePort")
-                devicePortChannel = myreader("DevicePortChannel")
-            Catch
-                MsgBox(Err.Description)
+        Try
+            myreader = mycommand.ExecuteReader
+            Do While myreader.Read()
+                ' If several rows match, the last one wins. A null column throws, the message is
+                ' shown, and the rest of that row's fields keep their previous values.
+                Try
+                    devicenumber = myreader("ID")
+                    parentkey = myreader("ParentKey")
+                    devicename = myreader("DeviceName")
+                    devicetype = myreader("DeviceType")
+                    curkey = myreader("CurrentKey")
+                    ipport = myreader("IPPort")
+                    ipaddress = myreader("IPAddress")
+                    username = myreader("UserName")
+                    password = myreader("UserPassword")
+                    devicesupplier = myreader("DeviceSupplier")
+                    devicePort = myreader("DevicePort")
+                    devicePortChannel = myreader("DevicePortChannel")
+                Catch
+                    MsgBox(Err.Description)
 
-            End Try
-        Loop
+                End Try
+            Loop
+        Catch
+            MsgBox(Err.Description)
+            MyConnection.Close()
+            Exit Sub
+        End Try
 
 
         MyConnection.Close()
@@ -245,10 +251,12 @@ Partial Public Class FrmMain
             mycommand.ExecuteNonQuery()
         Catch
             MsgBox(Err.Description)
+            MyConnection.Close()
+            Exit Sub
         End Try
         MyConnection.Close()
 
-        ' This runs even when the insert above reported an error.
+        ' This runs only when the insert above succeeded.
         If AdvTreeIPResource.SelectedNode.Level = 1 Then
             myParentNode = AdvTreeIPResource.SelectedNode
         Else
@@ -350,11 +358,11 @@ Partial Public Class FrmMain
                     myLength = myWindowAdr \ 2
                     If CurSystem.Hor_Address_5 Then
                         ' Maps the pair index to byte 2 piecewise. For example, index 20 gives 20
-                        ' + 83 - 18 = 85. On the 4-bit branch, index 10 gives 10 + 42 - 9 = 43.
+                        ' + 51 - 18 = 53. On the 4-bit branch, index 10 gives 10 + 42 - 9 = 43.
                         If myLength < 18 Then
                             bDataSend1(2) = CByte(myLength + 19)
                         ElseIf myLength < 36 Then
-                            bDataSend1(2) = CByte(myLength + 83 - 18)
+                            bDataSend1(2) = CByte(myLength + 51 - 18)
                         ElseIf myLength < 54 Then
                             bDataSend1(2) = CByte(myLength + 83 - 36)
                         ElseIf myLength < 72 Then
@@ -447,6 +455,8 @@ Partial Public Class FrmMain
         Dim ctl As Object
         Dim TAlpha As Integer
         Dim Boolup As Integer
+        Dim wbPanel As Integer
+        Dim bDataSend1(7) As Byte
         ICurWindow = 0
         Boolup = 1
         wb = Nothing
@@ -459,6 +469,7 @@ Partial Public Class FrmMain
                     r = ctl
                     If r.WindowID = ID Then
                         wb = r
+                        wbPanel = i
                         ICurWindow = 1
                     End If
                 End If
@@ -490,17 +501,17 @@ Partial Public Class FrmMain
                     WindowTop = ((wb.LeftTop) And (224)) >> 5
                     WindowRight = (wb.RightBottom) And (31)
                     WindowBottom = ((wb.RightBottom) And (224)) >> 5
-                    WindowStartCode = (mCurPanelBack.StartCode) - 33
+                    WindowStartCode = (mPanelBack(wbPanel).StartCode) - 33
                 Else
 
                     WindowLeft = (wb.LeftTop) And (15)
                     WindowTop = ((wb.LeftTop) And (240)) >> 4
                     WindowRight = (wb.RightBottom) And (15)
                     WindowBottom = ((wb.RightBottom) And (240)) >> 4
-                    WindowStartCode = (mCurPanelBack.StartCode) - 17
+                    WindowStartCode = (mPanelBack(wbPanel).StartCode) - 17
                 End If
-                iRow = mCurPanelBack.Rows
-                ICol = mCurPanelBack.Cols
+                iRow = mPanelBack(wbPanel).Rows
+                ICol = mPanelBack(wbPanel).Cols
                 For j = WindowTop To WindowBottom
                     For i = WindowLeft To WindowRight
                         bDataSend1(0) = &H3A
@@ -512,7 +523,7 @@ Partial Public Class FrmMain
                             If varLength < 18 Then
                                 bDataSend1(2) = CByte(varLength + 19)
                             ElseIf varLength < 36 Then
-                                bDataSend1(2) = CByte(varLength + 83 - 18)
+                                bDataSend1(2) = CByte(varLength + 51 - 18)
                             ElseIf varLength < 54 Then
                                 bDataSend1(2) = CByte(varLength + 83 - 36)
                             ElseIf varLength < 72 Then
@@ -565,8 +576,7 @@ Partial Public Class FrmMain
                                         varMyStr = varMyStr & Hex(bDataSend1(k)) & " "
                                     End If
                                 Next
-                                FrmDebug.TxtSend.Text = varMyStr
-                                FrmDebug.ListReceive.Items.Add(varMyStr)
+                                Me.BeginInvoke(New Action(Of String)(AddressOf ShowDebugFrame), varMyStr)
                             End If
                         End If
                     Next
@@ -620,14 +630,12 @@ Partial Public Class FrmMain
 
             ' Poll threads wait here while another poll thread has mPoll False, so their switch
             ' commands are taken one after another.
-            While Not mPoll
-
-                System.Threading.Thread.Sleep(100)
-
-
-            End While
-
-            mPoll = False
+            SyncLock mPollLock
+                While Not mPoll
+                    System.Threading.Monitor.Wait(mPollLock, 100)
+                End While
+                mPoll = False
+            End SyncLock
             Try
 
                 _timeone = Now()
@@ -654,10 +662,13 @@ Partial Public Class FrmMain
                 _LastTime = _timeone.Second * 1000 + _timeone.Millisecond
             Catch ex As Exception
 
+            Finally
+                ' Set back even after a failed switch so the other poll threads are not blocked.
+                SyncLock mPollLock
+                    mPoll = True
+                    System.Threading.Monitor.PulseAll(mPollLock)
+                End SyncLock
             End Try
-
-            ' Set back even after a failed switch so the other poll threads are not blocked.
-            mPoll = True
             i = i + 1
             ' The source index wraps to 0 when it reaches UBound - LBound.
             If i = UBound(expoll(ID).Source) - LBound(expoll(ID).Source) Then
@@ -694,6 +705,11 @@ Partial Public Class FrmMain
         End If
     End Sub
 
+    Private Sub ShowDebugFrame(ByVal s As String)
+        FrmDebug.TxtSend.Text = s
+        FrmDebug.ListReceive.Items.Add(s)
+    End Sub
+
 
 #End Region
     Private Sub ButtonItem27_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem27.Click
@@ -708,9 +724,9 @@ Partial Public Class FrmMain
             End If
         Next
 
-        ' A fresh Thread is assigned first, so StartPoll always sees Unstarted. Any earlier thread
-        ' for this ID is not stopped by this.
-        mPollThread(r.WindowID) = New System.Threading.Thread(AddressOf ProcessPoll)
+        ' A fresh Thread is assigned unless one is still running for this ID; a running thread is
+        ' left alone.
+        If mPollThread(r.WindowID) Is Nothing OrElse Not mPollThread(r.WindowID).IsAlive Then mPollThread(r.WindowID) = New System.Threading.Thread(AddressOf ProcessPoll)
         StartPoll(r.WindowID)
 
 
@@ -725,7 +741,7 @@ Partial Public Class FrmMain
             For Each ctl In mPanelBack(j).Controls
                 If TypeOf ctl Is UserWindow Then
                     r = ctl
-                    mPollThread(r.WindowID) = New System.Threading.Thread(AddressOf ProcessPoll)
+                    If mPollThread(r.WindowID) Is Nothing OrElse Not mPollThread(r.WindowID).IsAlive Then mPollThread(r.WindowID) = New System.Threading.Thread(AddressOf ProcessPoll)
                     StartPoll(r.WindowID)
                 End If
             Next
