@@ -86,8 +86,9 @@ Partial Public Class FrmMain
         Dim i As Integer
         For i = 0 To ModuleGlobal.CurGroup.GroupCount - 1
             w = mPanelBack(i).GetActiveWindow
-            If w Is sender Then Exit For
+            If w Is one_win Then Exit For
         Next
+        If w Is Nothing Then Exit Sub
 
         ' A new thread for this window's ProcessAlpha is created on each click, replacing the
         ' stored reference, before StartAlpha runs.
@@ -102,8 +103,9 @@ Partial Public Class FrmMain
         Dim i As Integer
         For i = 0 To ModuleGlobal.CurGroup.GroupCount - 1
             w = mPanelBack(i).GetActiveWindow
-            If w Is sender Then Exit For
+            If w Is one_win Then Exit For
         Next
+        If w Is Nothing Then Exit Sub
         exalpha(w.WindowID).Alpha = 0
     End Sub
 
@@ -112,10 +114,11 @@ Partial Public Class FrmMain
         Dim i As Integer
         For i = 0 To ModuleGlobal.CurGroup.GroupCount - 1
             w = mPanelBack(i).GetActiveWindow
-            If w Is sender Then Exit For
+            If w Is one_win Then Exit For
         Next
         ' The slider value is shown in seconds ("秒") and stored as the active window's Alpha.
         SliderItem3.Text = SliderItem3.Value & "秒"
+        If w Is Nothing Then Exit Sub
         exalpha(w.WindowID).Alpha = SliderItem3.Value
     End Sub
 
@@ -289,6 +292,9 @@ Partial Public Class FrmMain
                                 IPPortIndex2 = dataReader("DevicePortChannel")
                             Catch
                                 MsgBox(Err.Description)
+                                dataReader.Close()
+                                MyConnection.Close()
+                                Exit Sub
                             End Try
                         End While
                         ' The connection is closed before the preview calls below, which do not
@@ -491,6 +497,8 @@ Partial Public Class FrmMain
             MyCommand.ExecuteNonQuery()
         Catch
             MsgBox(Err.Description)
+            MyConnection.Close()
+            Exit Sub
         End Try
         MyConnection.Close()
         Me.AdvTreeIPResource.Nodes.Remove(AdvTreeIPResource.SelectedNode)
