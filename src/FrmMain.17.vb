@@ -59,7 +59,7 @@ Partial Public Class FrmMain
                     If PlanTime.Ticks > New Date(Now.Year, 1, 1).Ticks Then ty(j) = timingy(i) : tm(j) = timingm(i) : td(j) = timingd(i) : th(j) = timingh(i) : tmin(j) = timingmin(i) : ts(j) = timings(i) : ttsm(j) = PlanList(i) : j = j + 1
                     '情况3 指定年月，日设置为零，则每个月都执行
                 ElseIf (timingy(i) > 0) And (timingm(i) > 0) And (timingd(i) = 0) Then
-                    PlanTime = New Date(timingy(i), timingm(i), Now.Day, timingh(i), timingmin(i), timings(i))
+                    PlanTime = New Date(timingy(i), timingm(i), Math.Min(Now.Day, System.DateTime.DaysInMonth(timingy(i), timingm(i))), timingh(i), timingmin(i), timings(i))
                     If PlanTime.Ticks > New Date(Now.Year, Now.Month, 1).Ticks Then ty(j) = timingy(i) : tm(j) = timingm(i) : td(j) = timingd(i) : th(j) = timingh(i) : tmin(j) = timingmin(i) : ts(j) = timings(i) : ttsm(j) = PlanList(i) : j = j + 1
                     '情况4 指定年与日，月设置为零，则每个月的那一天都执行
                 ElseIf (timingy(i) > 0) And (timingm(i) = 0) And (timingd(i) > 0) Then
@@ -82,7 +82,7 @@ Partial Public Class FrmMain
                     Else
                         tdate = timingd(i)
                     End If
-                    PlanTime = New Date(timingy(i), Now.Month, tdate, timingh(i), timingmin(i), timings(i))
+                    PlanTime = New Date(timingy(i), Now.Month, Math.Min(tdate, System.DateTime.DaysInMonth(timingy(i), Now.Month)), timingh(i), timingmin(i), timings(i))
                     If PlanTime.Ticks > New Date(Now.Year, 1, 1).Ticks Then ty(j) = timingy(i) : tm(j) = timingm(i) : td(j) = timingd(i) : th(j) = timingh(i) : tmin(j) = timingmin(i) : ts(j) = timings(i) : ttsm(j) = PlanList(i) : j = j + 1
                     '情况5 指定日，其他为零，则每个月的那一天都执行
                 ElseIf (timingy(i) = 0) And (timingm(i) = 0) And (timingd(i) > 0) Then
@@ -100,12 +100,12 @@ Partial Public Class FrmMain
                     Else
                         tdate = timingd(i)
                     End If
-                    PlanTime = New Date(Now.Year, Now.Month, tdate, timingh(i), timingmin(i), timings(i))
-                    If PlanTime.Ticks > New Date(Now.Year, Now.Month, Now.Day, 0, 0, 0).Ticks Then ty(j) = timingy(i) : tm(j) = timingm(i) : td(j) = timingd(i) : th(j) = timingh(i) : tmin(j) = timingmin(i) : ts(j) = timings(i) : ttsm(j) = PlanList(i) : j = j + 1
+                    PlanTime = New Date(Now.Year, Now.Month, Math.Min(tdate, System.DateTime.DaysInMonth(Now.Year, Now.Month)), timingh(i), timingmin(i), timings(i))
+                    If PlanTime.Ticks >= New Date(Now.Year, Now.Month, 1).Ticks Then ty(j) = timingy(i) : tm(j) = timingm(i) : td(j) = timingd(i) : th(j) = timingh(i) : tmin(j) = timingmin(i) : ts(j) = timings(i) : ttsm(j) = PlanList(i) : j = j + 1
                     '情况6 月和时间设定，每年都在这一天
                 ElseIf (timingy(i) = 0) And (timingm(i) > 0) And (timingd(i) = 0) Then
-                    PlanTime = New Date(Now.Year, timingm(i), DateAndTime.Now.Day, timingh(i), timingmin(i), timings(i))
-                    If PlanTime.Ticks > New Date(Now.Year, Now.Month, 1).Ticks Then ty(j) = timingy(i) : tm(j) = timingm(i) : td(j) = timingd(i) : th(j) = timingh(i) : tmin(j) = timingmin(i) : ts(j) = timings(i) : ttsm(j) = PlanList(i) : j = j + 1
+                    PlanTime = New Date(Now.Year, timingm(i), Math.Min(DateAndTime.Now.Day, System.DateTime.DaysInMonth(Now.Year, timingm(i))), timingh(i), timingmin(i), timings(i))
+                    If PlanTime.Ticks >= New Date(Now.Year, 1, 1).Ticks Then ty(j) = timingy(i) : tm(j) = timingm(i) : td(j) = timingd(i) : th(j) = timingh(i) : tmin(j) = timingmin(i) : ts(j) = timings(i) : ttsm(j) = PlanList(i) : j = j + 1
                     '情况7 月日时间设定，每年的这一天都执行
                 ElseIf (timingy(i) = 0) And (timingm(i) > 0) And (timingd(i) > 0) Then
                     If timingd(i) = 32 Then
@@ -122,8 +122,8 @@ Partial Public Class FrmMain
                     Else
                         tdate = timingd(i)
                     End If
-                    PlanTime = New Date(Now.Year, timingm(i), tdate, timingh(i), timingmin(i), timings(i))
-                    If PlanTime.Ticks > New Date(Now.Year, Now.Month, Now.Day, 0, 0, 0).Ticks Then ty(j) = timingy(i) : tm(j) = timingm(i) : td(j) = timingd(i) : th(j) = timingh(i) : tmin(j) = timingmin(i) : ts(j) = timings(i) : ttsm(j) = PlanList(i) : j = j + 1
+                    PlanTime = New Date(Now.Year, timingm(i), Math.Min(tdate, System.DateTime.DaysInMonth(Now.Year, timingm(i))), timingh(i), timingmin(i), timings(i))
+                    If PlanTime.Ticks >= New Date(Now.Year, 1, 1).Ticks Then ty(j) = timingy(i) : tm(j) = timingm(i) : td(j) = timingd(i) : th(j) = timingh(i) : tmin(j) = timingmin(i) : ts(j) = timings(i) : ttsm(j) = PlanList(i) : j = j + 1
 
                 Else
                     If timingd(i) = 32 Then
@@ -189,9 +189,20 @@ Partial Public Class FrmMain
                 If timingy(i) = 0 Then : tyear = Now.Year : Else : tyear = timingy(i) : End If
                 If timingm(i) = 0 Then : tmonth = Now.Month : Else : tmonth = timingm(i) : End If
                 If timingd(i) = 0 Then : tdate = Now.Day : Else : tdate = timingd(i) : End If
+                If timingd(i) = 32 Then
+                    tdate = System.DateTime.DaysInMonth(tyear, tmonth)
+                ElseIf timingd(i) > 32 Then
+                    If Int(DateAndTime.Today.DayOfWeek) = (timingd(i) - 32) Then
+                        tdate = DateAndTime.Today().Day
+                    ElseIf DateAndTime.Today.Day = 1 Then
+                        tdate = 2
+                    Else
+                        tdate = DateAndTime.Today().Day - 1
+                    End If
+                End If
 
                 Try
-                    Times(i) = New Date(tyear, tmonth, tdate, timingh(i), timingmin(i), timings(i)).Ticks
+                    Times(i) = New Date(tyear, tmonth, Math.Min(tdate, System.DateTime.DaysInMonth(tyear, tmonth)), timingh(i), timingmin(i), timings(i)).Ticks
                 Catch ex As Exception '用于发现错误的定时数据，提示用户后，取消此次定时操作
                     MsgBox("时间设定错误，请查看定时预案，删除错误定时并重新设定")
                 End Try
@@ -285,6 +296,7 @@ Partial Public Class FrmMain
     Private Sub DeleteTiming_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteTiming.Click
         If File.Exists(TimeListFile) Then
             If Timingcount > 0 Then
+                If Me.AdvTreeBatch.SelectedNode Is Nothing Then Exit Sub
                 If MsgBox("是否确定删除？", MsgBoxStyle.YesNo) = vbNo Then Exit Sub
                 PlanOn = False : TimingOnOff.Text = "开启定时预案"
                 Dim i As Integer
