@@ -21,13 +21,25 @@ Partial Public Class FrmMain
         Dim mIp As IntPtr = Marshal.StringToHGlobalAnsi(ip)
         Dim mUser As IntPtr = Marshal.StringToHGlobalAnsi(userName)
         Dim mPassword As IntPtr = Marshal.StringToHGlobalAnsi(password)
-        Return Me.PreviewConfig(mIp, previewMode, channel, mUser, mPassword, Convert.ToUInt16(port))
+        Try
+            Return Me.PreviewConfig(mIp, previewMode, channel, mUser, mPassword, Convert.ToUInt16(port))
+        Finally
+            Marshal.FreeHGlobal(mIp)
+            Marshal.FreeHGlobal(mUser)
+            Marshal.ZeroFreeGlobalAllocAnsi(mPassword)
+        End Try
     End Function
     Public Overloads Function StartNetPreview(ByVal handle As IntPtr, ByVal previewMode As Integer, ByVal ip As String, ByVal channel() As Integer, ByVal userName As String, ByVal password As String, ByVal port As Integer) As Integer
         Dim mIp As IntPtr = Marshal.StringToHGlobalAnsi(ip)
         Dim mUser As IntPtr = Marshal.StringToHGlobalAnsi(userName)
         Dim mPassword As IntPtr = Marshal.StringToHGlobalAnsi(password)
-        Return Me.StartNetPreview(handle, previewMode, mIp, channel, mUser, mPassword, Convert.ToUInt16(port))
+        Try
+            Return Me.StartNetPreview(handle, previewMode, mIp, channel, mUser, mPassword, Convert.ToUInt16(port))
+        Finally
+            Marshal.FreeHGlobal(mIp)
+            Marshal.FreeHGlobal(mUser)
+            Marshal.ZeroFreeGlobalAllocAnsi(mPassword)
+        End Try
     End Function
     Public Sub LoadSceneFiles()
         Dim cFile As String
@@ -114,6 +126,7 @@ Partial Public Class FrmMain
             Dim line As String
             Do
                 line = sr.ReadLine()
+                If line Is Nothing Then Exit Do
 
                 mRow = mRow + 1
                 dNode = New Node
@@ -562,12 +575,12 @@ wrong:
         mClosed = False
         While mClosed = False
             If NewModeDataPIP = True Then
-                SendDC806MoreData(True)
                 NewModeDataPIP = False
+                SendDC806MoreData(True)
                 System.Threading.Thread.Sleep(50)
             ElseIf NewModeDataExt = True Then
-                SendDC806MoreData(False)
                 NewModeDataExt = False
+                SendDC806MoreData(False)
                 System.Threading.Thread.Sleep(10)
             Else
                 System.Threading.Thread.Sleep(50)
