@@ -113,313 +113,316 @@ Partial Public Class FrmMain
     End Function
     Private Sub ExecuteRemoteCommand(ByVal sender As Object, ByVal e As System.EventArgs)
         mExecuteFromRemote = True
-        Dim strSource As String = ""
+        Try
+            Dim strSource As String = ""
 
-        If FrmDebug.Visible Then
-            For i As Integer = 0 To Math.Min(CInt(Receivedbytes(1)), Receivedbytes.Length) - 1
-                If Receivedbytes(i) < 16 Then
-                    strSource = strSource & "0" & Hex(Receivedbytes(i)) & " "
-                Else
-                    strSource = strSource & Hex(Receivedbytes(i)) & " "
-                End If
-            Next
-        End If
-        If FrmDebug.Visible Then
-            FrmDebug.TextUDP.AppendText("<-  " & strSource & vbCrLf)
-        End If
-
-        Select Case Receivedbytes(0)
-            Case &H7
-                Dim CurWinID As Integer
-                If Receivedbytes(3) = 0 Then
-                    CurWinID = GetWindowID(1)
-                    bDataSend1(5) = 49
-                Else
-                    CurWinID = GetWindowID(0)
-                    bDataSend1(5) = 50
-                End If
-                If CurWinID >= 0 Then
-                    bDataSend1(0) = &H3A
-                    bDataSend1(1) = &HB
-                    bDataSend1(2) = CByte(CurWinID And &HFF)
-                    bDataSend1(3) = &HD0
-                    bDataSend1(4) = &H11
-                    bDataSend1(6) = 0
-                    bDataSend1(7) = 0
-                    bDataSend1(8) = 100
-                    bDataSend1(9) = 100
-                    bDataSend1(10) = 0
-                End If
-                WritePortByte(0, bDataSend1, 0, 11)
-            Case &H8
-                bDataSend1(0) = &HD5
-                bDataSend1(1) = &HF5
-                bDataSend1(2) = &H11
-                bDataSend1(3) = &HFF
-                If Receivedbytes(3) = 0 Then
-                    bDataSend1(4) = 1
-                Else
-                    bDataSend1(4) = 0
-                End If
-                Dim i As Integer, SumNum As Integer
-                SumNum = 0
-                For i = 0 To 4
-                    SumNum = SumNum + bDataSend1(i)
-                Next
-                SumNum = SumNum And &HFF
-                If SumNum > 0 Then
-                    SumNum = 255 - SumNum
-                End If
-                bDataSend1(5) = SumNum
-                Dim CurWinID As Integer
-                If Receivedbytes(3) = 0 Then
-                    CurWinID = GetWindowID(2)
-                    bDataSend1(4) = 18
-                Else
-                    CurWinID = GetWindowID(0)
-                    bDataSend1(4) = 17
-                End If
-                If CurWinID >= 0 Then
-                    bDataSend1(0) = &H3A
-                    bDataSend1(1) = &HB
-                    bDataSend1(2) = CByte(CurWinID And &HFF)
-                    bDataSend1(3) = &HD0
-                    bDataSend1(5) = 50
-                    bDataSend1(6) = 0
-                    bDataSend1(7) = 0
-                    bDataSend1(8) = 100
-                    bDataSend1(9) = 100
-                    bDataSend1(10) = 0
-                End If
-                WritePortByte(0, bDataSend1, 0, 11)
-            Case &H11
-                Dim RecvLen As Integer
-                RecvLen = Receivedbytes(1)
-                If RecvLen < 3 OrElse RecvLen > Receivedbytes.Length Then Exit Sub
-                If Receivedbytes(2) = 2 Then
-                    mSendInputIndex = Receivedbytes(7)
-                    mReceiveInputIndex = Receivedbytes(7)
-                    For InputTick = 0 To CurExternal.InputCount - 1
-                        If CurExternal.ExternalData(InputTick).Input = mSendInputIndex Then
-                            mSendInputIndex = InputTick
-                            Exit For
-                        End If
-                    Next
-                    If mConnected = True Then WritePortByte(2, Receivedbytes, 3, RecvLen - 3)
-                ElseIf Receivedbytes(2) = 1 Then
-                    If Receivedbytes(1) = 8 AndAlso Receivedbytes(3) = &H3B AndAlso Receivedbytes(4) = &H5 AndAlso Receivedbytes(5) = &H0 AndAlso Receivedbytes(6) = &H0 AndAlso Receivedbytes(7) = &HC0 Then
-                        If mConnected = True Then CloseAll()
-                        If mClient = True Then
-                            For k As Integer = 0 To CurGroup.GroupCount - 1
-                                mPanelBack(k).CloseAll()
-                                mPanelBack(k).PIPOn = False
-                            Next
-                        End If
-                        Exit Sub
+            If FrmDebug.Visible Then
+                For i As Integer = 0 To Math.Min(CInt(Receivedbytes(1)), Receivedbytes.Length) - 1
+                    If Receivedbytes(i) < 16 Then
+                        strSource = strSource & "0" & Hex(Receivedbytes(i)) & " "
+                    Else
+                        strSource = strSource & Hex(Receivedbytes(i)) & " "
                     End If
-                    If mConnected = True Then WritePortByte(3, Receivedbytes, 3, RecvLen - 3)
-                    If Receivedbytes(1) = &HE And Receivedbytes(3) = &H3A Then 							'仅转发调节窗口指令
-                        Dim win_Point As Point
-                        win_Point = New Point(Receivedbytes(7), Receivedbytes(8))
-                        Dim Win_LeftTopX As Integer, Win_LeftTopY As Integer, Win_RightBottomX As Integer, Win_RightBottomY As Integer
-                        If CurSystem.Hor_Address_5 = False Then 'start_code=10h表示4*4矩阵，（18,17）表示图中的第2行第5列，实际为（1，4）
-                            Win_LeftTopX = ((win_Point.X And &HF) - (mPanelBack(0).StartCode And &HF)) * mPanelBack(0).StepX
-                            Win_LeftTopY = ((win_Point.X >> 4) - (mPanelBack(0).StartCode >> 4)) * mPanelBack(0).StepY
-                            Win_RightBottomX = ((win_Point.Y And &HF) - (win_Point.X And &HF) + 1) * mPanelBack(0).StepX
-                            Win_RightBottomY = ((win_Point.Y >> 4) - (win_Point.X >> 4) + 1) * mPanelBack(0).StepY
-                        Else 'start_code=10h表示4*4矩阵，（00000000，00010000）表示图中的第2行第5列，实际为（2，5）
-                            Win_LeftTopX = ((win_Point.X And &H1F) - (mPanelBack(0).StartCode And &H1F)) * mPanelBack(0).StepX
-                            Win_LeftTopY = ((win_Point.X >> 5) - (mPanelBack(0).StartCode >> 5)) * mPanelBack(0).StepY
-                            Win_RightBottomX = ((win_Point.Y And &H1F) - (win_Point.X And &H1F) + 1) * mPanelBack(0).StepX
-                            Win_RightBottomY = ((win_Point.Y >> 5) - (win_Point.X >> 5) + 1) * mPanelBack(0).StepY
-                        End If
-                        Dim CurRect As Rectangle
-                        CurRect.Width = Receivedbytes(11) * Win_RightBottomX / 100
-                        CurRect.Height = Receivedbytes(12) * Win_RightBottomY / 100
-                        CurRect.X = Receivedbytes(9) * (Win_RightBottomX - CurRect.Width) / 100 + Win_LeftTopX
-                        CurRect.Y = Receivedbytes(10) * (Win_RightBottomY - CurRect.Height) / 100 + Win_LeftTopY
+                Next
+            End If
+            If FrmDebug.Visible Then
+                FrmDebug.TextUDP.AppendText("<-  " & strSource & vbCrLf)
+            End If
 
-                        Dim UWin As UserWindow = Nothing
-                        For Each objCtrl In mPanelBack(0).Controls
-                            If TypeOf objCtrl Is UserWindow Then
-                                Dim tCurCtrl As UserWindow
-                                tCurCtrl = CType(objCtrl, UserWindow)
-                                If tCurCtrl.WindowID = Receivedbytes(5) Then
-                                    UWin = tCurCtrl
-                                End If
+            Select Case Receivedbytes(0)
+                Case &H7
+                    Dim CurWinID As Integer
+                    If Receivedbytes(3) = 0 Then
+                        CurWinID = GetWindowID(1)
+                        bDataSend1(5) = 49
+                    Else
+                        CurWinID = GetWindowID(0)
+                        bDataSend1(5) = 50
+                    End If
+                    If CurWinID >= 0 Then
+                        bDataSend1(0) = &H3A
+                        bDataSend1(1) = &HB
+                        bDataSend1(2) = CByte(CurWinID And &HFF)
+                        bDataSend1(3) = &HD0
+                        bDataSend1(4) = &H11
+                        bDataSend1(6) = 0
+                        bDataSend1(7) = 0
+                        bDataSend1(8) = 100
+                        bDataSend1(9) = 100
+                        bDataSend1(10) = 0
+                        WritePortByte(0, bDataSend1, 0, 11)
+                    End If
+                Case &H8
+                    bDataSend1(0) = &HD5
+                    bDataSend1(1) = &HF5
+                    bDataSend1(2) = &H11
+                    bDataSend1(3) = &HFF
+                    If Receivedbytes(3) = 0 Then
+                        bDataSend1(4) = 1
+                    Else
+                        bDataSend1(4) = 0
+                    End If
+                    Dim i As Integer, SumNum As Integer
+                    SumNum = 0
+                    For i = 0 To 4
+                        SumNum = SumNum + bDataSend1(i)
+                    Next
+                    SumNum = SumNum And &HFF
+                    If SumNum > 0 Then
+                        SumNum = 255 - SumNum
+                    End If
+                    bDataSend1(5) = SumNum
+                    Dim CurWinID As Integer
+                    If Receivedbytes(3) = 0 Then
+                        CurWinID = GetWindowID(2)
+                    Else
+                        CurWinID = GetWindowID(0)
+                    End If
+                    If CurWinID >= 0 Then
+                        bDataSend1(0) = &H3A
+                        bDataSend1(1) = &HB
+                        bDataSend1(2) = CByte(CurWinID And &HFF)
+                        bDataSend1(3) = &HD0
+                        If Receivedbytes(3) = 0 Then bDataSend1(4) = 18 Else bDataSend1(4) = 17
+                        bDataSend1(5) = 50
+                        bDataSend1(6) = 0
+                        bDataSend1(7) = 0
+                        bDataSend1(8) = 100
+                        bDataSend1(9) = 100
+                        bDataSend1(10) = 0
+                    End If
+                    WritePortByte(0, bDataSend1, 0, 11)
+                Case &H11
+                    Dim RecvLen As Integer
+                    RecvLen = Receivedbytes(1)
+                    If RecvLen < 3 OrElse RecvLen > Receivedbytes.Length Then Exit Sub
+                    If Receivedbytes(2) = 2 Then
+                        mSendInputIndex = Receivedbytes(7)
+                        mReceiveInputIndex = Receivedbytes(7)
+                        For InputTick = 0 To CurExternal.InputCount - 1
+                            If CurExternal.ExternalData(InputTick).Input = mSendInputIndex Then
+                                mSendInputIndex = InputTick
+                                Exit For
                             End If
                         Next
-                        If Receivedbytes(6) = &HD0 Then
-                            mSendInputType = 0
-                            mSendInputIndex = mSendInputIndex
-                        Else
-                            mSendInputType = 3
-                            If InputTick <> -1 Then
-                                mSendInputIndex = mSendInputIndex + Receivedbytes(6) - 48
-                                InputTick = -1
+                        If mConnected = True Then WritePortByte(2, Receivedbytes, 3, RecvLen - 3)
+                    ElseIf Receivedbytes(2) = 1 Then
+                        If Receivedbytes(1) = 8 AndAlso Receivedbytes(3) = &H3B AndAlso Receivedbytes(4) = &H5 AndAlso Receivedbytes(5) = &H0 AndAlso Receivedbytes(6) = &H0 AndAlso Receivedbytes(7) = &HC0 Then
+                            If mConnected = True Then CloseAll()
+                            If mClient = True Then
+                                For k As Integer = 0 To CurGroup.GroupCount - 1
+                                    mPanelBack(k).CloseAll()
+                                    mPanelBack(k).PIPOn = False
+                                Next
                             End If
+                            Exit Sub
                         End If
-                        If Not UWin Is Nothing Then
-                            Dim OldClientRectangle As Point, NewClientRectangle As Point
-                            OldClientRectangle.X = UWin.LeftTop
-                            OldClientRectangle.Y = UWin.RightBottom
-                            UWin.SetBounds(CurRect.X, CurRect.Y, CurRect.Width, CurRect.Height)
-                            UWin.PosX = Receivedbytes(9)
-                            UWin.PosY = Receivedbytes(10)
-                            UWin.SizeX = Receivedbytes(11)
-                            UWin.SizeY = Receivedbytes(12)
-                            UWin.LeftTop = Receivedbytes(7)
-                            UWin.RightBottom = Receivedbytes(8)
-                            UWin.InputType = mSendInputType
-                            NewClientRectangle.X = UWin.LeftTop
-                            NewClientRectangle.Y = UWin.RightBottom
-                            If CurRect.Width = CurRect.Height And CurRect.Width = 0 Then
-                                OldClientRectangle.X = -1
-                                OldClientRectangle.Y = -1
-                                mPanelBack(0).UpdateWindowSerdes(UWin, OldClientRectangle, NewClientRectangle)
-                                UpdateMotherBoardNotSend(mPanelBack(0), UWin, UWin.WindowID, OldClientRectangle, NewClientRectangle, True)
-                                Me.ComboActiveWindow.Items.Remove(UWin.SourceText & "(" & UWin.WindowID & ")")
-                                mPanelBack(0).Controls.Remove(UWin)
-                                mPanelBack(0).SetWindowID(Receivedbytes(5), Receivedbytes(5))
-                                mPanelBack(0).SubWindowCount = mPanelBack(0).SubWindowCount - 1
-                                mPanelBack(0).ColorTick = mPanelBack(0).ColorTick - 1
+                        If mConnected = True Then WritePortByte(3, Receivedbytes, 3, RecvLen - 3)
+                        If Receivedbytes(1) = &HE And Receivedbytes(3) = &H3A Then 							'仅转发调节窗口指令
+                            Dim win_Point As Point
+                            win_Point = New Point(Receivedbytes(7), Receivedbytes(8))
+                            Dim Win_LeftTopX As Integer, Win_LeftTopY As Integer, Win_RightBottomX As Integer, Win_RightBottomY As Integer
+                            If CurSystem.Hor_Address_5 = False Then 'start_code=10h表示4*4矩阵，（18,17）表示图中的第2行第5列，实际为（1，4）
+                                Win_LeftTopX = ((win_Point.X And &HF) - (mPanelBack(0).StartCode And &HF)) * mPanelBack(0).StepX
+                                Win_LeftTopY = ((win_Point.X >> 4) - (mPanelBack(0).StartCode >> 4)) * mPanelBack(0).StepY
+                                Win_RightBottomX = ((win_Point.Y And &HF) - (win_Point.X And &HF) + 1) * mPanelBack(0).StepX
+                                Win_RightBottomY = ((win_Point.Y >> 4) - (win_Point.X >> 4) + 1) * mPanelBack(0).StepY
+                            Else 'start_code=10h表示4*4矩阵，（00000000，00010000）表示图中的第2行第5列，实际为（2，5）
+                                Win_LeftTopX = ((win_Point.X And &H1F) - (mPanelBack(0).StartCode And &H1F)) * mPanelBack(0).StepX
+                                Win_LeftTopY = ((win_Point.X >> 5) - (mPanelBack(0).StartCode >> 5)) * mPanelBack(0).StepY
+                                Win_RightBottomX = ((win_Point.Y And &H1F) - (win_Point.X And &H1F) + 1) * mPanelBack(0).StepX
+                                Win_RightBottomY = ((win_Point.Y >> 5) - (win_Point.X >> 5) + 1) * mPanelBack(0).StepY
+                            End If
+                            Dim CurRect As Rectangle
+                            CurRect.Width = Receivedbytes(11) * Win_RightBottomX / 100
+                            CurRect.Height = Receivedbytes(12) * Win_RightBottomY / 100
+                            CurRect.X = Receivedbytes(9) * (Win_RightBottomX - CurRect.Width) / 100 + Win_LeftTopX
+                            CurRect.Y = Receivedbytes(10) * (Win_RightBottomY - CurRect.Height) / 100 + Win_LeftTopY
+
+                            Dim UWin As UserWindow = Nothing
+                            For Each objCtrl In mPanelBack(0).Controls
+                                If TypeOf objCtrl Is UserWindow Then
+                                    Dim tCurCtrl As UserWindow
+                                    tCurCtrl = CType(objCtrl, UserWindow)
+                                    If tCurCtrl.WindowID = Receivedbytes(5) Then
+                                        UWin = tCurCtrl
+                                    End If
+                                End If
+                            Next
+                            If Receivedbytes(6) = &HD0 Then
+                                mSendInputType = 0
+                                mSendInputIndex = mSendInputIndex
+                            Else
+                                mSendInputType = 3
+                                If InputTick <> -1 Then
+                                    mSendInputIndex = mSendInputIndex + Receivedbytes(6) - 48
+                                    InputTick = -1
+                                End If
                             End If
                             If Not UWin Is Nothing Then
+                                Dim OldClientRectangle As Point, NewClientRectangle As Point
+                                OldClientRectangle.X = UWin.LeftTop
+                                OldClientRectangle.Y = UWin.RightBottom
+                                UWin.SetBounds(CurRect.X, CurRect.Y, CurRect.Width, CurRect.Height)
+                                UWin.PosX = Receivedbytes(9)
+                                UWin.PosY = Receivedbytes(10)
+                                UWin.SizeX = Receivedbytes(11)
+                                UWin.SizeY = Receivedbytes(12)
+                                UWin.LeftTop = Receivedbytes(7)
+                                UWin.RightBottom = Receivedbytes(8)
+                                UWin.InputType = mSendInputType
+                                NewClientRectangle.X = UWin.LeftTop
+                                NewClientRectangle.Y = UWin.RightBottom
+                                If CurRect.Width = CurRect.Height And CurRect.Width = 0 Then
+                                    OldClientRectangle.X = -1
+                                    OldClientRectangle.Y = -1
+                                    mPanelBack(0).UpdateWindowSerdes(UWin, OldClientRectangle, NewClientRectangle)
+                                    UpdateMotherBoardNotSend(mPanelBack(0), UWin, UWin.WindowID, OldClientRectangle, NewClientRectangle, True)
+                                    Me.ComboActiveWindow.Items.Remove(UWin.SourceText & "(" & UWin.WindowID & ")")
+                                    mPanelBack(0).Controls.Remove(UWin)
+                                    mPanelBack(0).SetWindowID(Receivedbytes(5), Receivedbytes(5))
+                                    mPanelBack(0).SubWindowCount = mPanelBack(0).SubWindowCount - 1
+                                    mPanelBack(0).ColorTick = mPanelBack(0).ColorTick - 1
+                                    UWin = Nothing
+                                End If
+                                If Not UWin Is Nothing Then
+                                    mPanelBack(0).UpdateWindowSerdes(UWin, OldClientRectangle, NewClientRectangle)
+                                    UpdateMotherBoardNotSend(mPanelBack(0), UWin, UWin.WindowID, OldClientRectangle, NewClientRectangle, True)
+                                    mPanelBack(0).GetActiveWindow.CaptionBackColor = System.Drawing.Color.DarkBlue
+                                    mPanelBack(0).GetActiveWindow.DeactiveWindow()
+                                    mPanelBack(0).SetActiveWindow(UWin)
+                                    UWin.Refresh()
+                                    UWin.CaptionBackColor = System.Drawing.Color.DarkGreen
+                                    UWin.BringToFront()
+                                End If
+                            Else
+                                Dim OldClientRectangle As Point, NewClientRectangle As Point
+                                OldClientRectangle.X = 0
+                                OldClientRectangle.Y = 0
+                                UWin = mPanelBack(0).CreateWindow(CurRect)
+                                UWin.WindowStyle = enumWindowStyle.MultiWindow
+                                UWin.WindowID = Receivedbytes(5)
+                                UWin.InputIndex = mReceiveInputIndex
+                                If mSendInputIndex >= 0 AndAlso mSendInputIndex < CurExternal.InputCount Then
+                                    UWin.IPSubInput = CurExternal.ExternalData(mSendInputIndex).SourceInput
+                                End If
+                                mPanelBack(0).SetWindowID(Receivedbytes(5), &HFF)
+                                UWin.SourceText = "输入：" & (mSendInputIndex + 1)
+                                UWin.Caption = "外置漫游窗口"
+                                ComboActiveWindow.Items.Add("输入：" & (mSendInputIndex + 1) & "(" & UWin.WindowID & ")")
+                                UWin.PosX = Receivedbytes(9)
+                                UWin.PosY = Receivedbytes(10)
+                                UWin.SizeX = Receivedbytes(11)
+                                UWin.SizeY = Receivedbytes(12)
+                                UWin.LeftTop = Receivedbytes(7)
+                                UWin.RightBottom = Receivedbytes(8)
+                                UWin.BackColor = mPanelBack(0).GetColor
+                                mPanelBack(0).ColorTick = mPanelBack(0).ColorTick + 1
+                                UWin.InputType = mSendInputType
+                                NewClientRectangle.X = UWin.LeftTop
+                                NewClientRectangle.Y = UWin.RightBottom
                                 mPanelBack(0).UpdateWindowSerdes(UWin, OldClientRectangle, NewClientRectangle)
                                 UpdateMotherBoardNotSend(mPanelBack(0), UWin, UWin.WindowID, OldClientRectangle, NewClientRectangle, True)
-                                mPanelBack(0).GetActiveWindow.CaptionBackColor = System.Drawing.Color.DarkBlue
-                                mPanelBack(0).GetActiveWindow.DeactiveWindow()
-                                mPanelBack(0).SetActiveWindow(UWin)
-                                UWin.Refresh()
-                                UWin.CaptionBackColor = System.Drawing.Color.DarkGreen
-                                UWin.BringToFront()
+                                If Not UWin Is Nothing Then
+                                    mPanelBack(0).SetActiveWindow(UWin)
+                                    UWin.Refresh()
+                                End If
                             End If
                         Else
-                            Dim OldClientRectangle As Point, NewClientRectangle As Point
-                            OldClientRectangle.X = 0
-                            OldClientRectangle.Y = 0
-                            UWin = mPanelBack(0).CreateWindow(CurRect)
-                            UWin.WindowStyle = enumWindowStyle.MultiWindow
-                            UWin.WindowID = Receivedbytes(5)
-                            UWin.InputIndex = mReceiveInputIndex
-                            If mSendInputIndex >= 0 AndAlso mSendInputIndex < CurExternal.InputCount Then
-                                UWin.IPSubInput = CurExternal.ExternalData(mSendInputIndex).SourceInput
-                            End If
-                            mPanelBack(0).SetWindowID(Receivedbytes(5), &HFF)
-                            UWin.SourceText = "输入：" & (mSendInputIndex + 1)
-                            UWin.Caption = "外置漫游窗口"
-                            ComboActiveWindow.Items.Add("输入：" & (mSendInputIndex + 1) & "(" & UWin.WindowID & ")")
-                            UWin.PosX = Receivedbytes(9)
-                            UWin.PosY = Receivedbytes(10)
-                            UWin.SizeX = Receivedbytes(11)
-                            UWin.SizeY = Receivedbytes(12)
-                            UWin.LeftTop = Receivedbytes(7)
-                            UWin.RightBottom = Receivedbytes(8)
-                            UWin.BackColor = mPanelBack(0).GetColor
-                            mPanelBack(0).ColorTick = mPanelBack(0).ColorTick + 1
-                            UWin.InputType = mSendInputType
-                            NewClientRectangle.X = UWin.LeftTop
-                            NewClientRectangle.Y = UWin.RightBottom
-                            mPanelBack(0).UpdateWindowSerdes(UWin, OldClientRectangle, NewClientRectangle)
-                            UpdateMotherBoardNotSend(mPanelBack(0), UWin, UWin.WindowID, OldClientRectangle, NewClientRectangle, True)
-                            If Not UWin Is Nothing Then
-                                mPanelBack(0).SetActiveWindow(UWin)
-                                UWin.Refresh()
-                            End If
+                            Exit Sub
                         End If
                     Else
-                        Exit Sub
+                        If mConnected = True Then WritePortByte(1, Receivedbytes, 3, RecvLen - 3)
                     End If
-                Else
-                    If mConnected = True Then WritePortByte(1, Receivedbytes, 3, RecvLen - 3)
-                End If
-            Case &H12
-                If Receivedbytes(2) = 0 Then '读预案
-                    Dim mNode As DevComponents.AdvTree.Node
-                    Dim strBatchName As String
-                    mNode = Nothing
-                    If Receivedbytes(3) < AdvTreeBatch.Nodes.Count Then mNode = Me.AdvTreeBatch.Nodes(Receivedbytes(3))
-                    If mNode IsNot Nothing Then
-                        strBatchName = mNode.Cells(1).Text
-                        If Not CurIPPort Is Nothing Then CurIPPort.InitmDecodeChannel()
-                        LoadBatchFile(strBatchName)
-                    End If
+                Case &H12
+                    If Receivedbytes(2) = 0 Then '读预案
+                        Dim mNode As DevComponents.AdvTree.Node
+                        Dim strBatchName As String
+                        mNode = Nothing
+                        If Receivedbytes(3) < AdvTreeBatch.Nodes.Count Then mNode = Me.AdvTreeBatch.Nodes(Receivedbytes(3))
+                        If mNode IsNot Nothing Then
+                            strBatchName = mNode.Cells(1).Text
+                            If Not CurIPPort Is Nothing Then CurIPPort.InitmDecodeChannel()
+                            LoadBatchFile(strBatchName)
+                        End If
 
-                ElseIf Receivedbytes(2) = 1 Then '写情景
-                    Dim nodeX As Node
-                    Dim nSeq As Integer
-                    nodeX = Nothing
-                    If Receivedbytes(3) < AdvTreeScene.Nodes.Count Then nodeX = AdvTreeScene.Nodes(CInt(Receivedbytes(3)))
-                    If Not nodeX Is Nothing Then
-                        nSeq = CType(nodeX.Tag, Integer)
-                        If CurBatch.HasExist(nSeq) = False Then Exit Sub
-                        ProcessBatch(True, nSeq + 1)
-                    End If
+                    ElseIf Receivedbytes(2) = 1 Then '写情景
+                        Dim nodeX As Node
+                        Dim nSeq As Integer
+                        nodeX = Nothing
+                        If Receivedbytes(3) < AdvTreeScene.Nodes.Count Then nodeX = AdvTreeScene.Nodes(CInt(Receivedbytes(3)))
+                        If Not nodeX Is Nothing Then
+                            nSeq = CType(nodeX.Tag, Integer)
+                            If CurBatch.HasExist(nSeq) = False Then Exit Sub
+                            ProcessBatch(True, nSeq + 1)
+                        End If
 
-                ElseIf Receivedbytes(2) = 2 Then
-                    If Receivedbytes(3) = 0 Then
-                        If mPortOpened = False Then Exit Sub
-                        BtnPowerOnAll_Click(Me.BtnPowerOffAll, e)
-                        If RibbonTabExternal.Visible Then
-                            Thread.Sleep(500)
-                            If mPortOpened = True Then
-                                bDataSend1(0) = &H3B
-                                bDataSend1(1) = &H3
-                                bDataSend1(2) = &HC2
-                                If mConnected = True Then WritePortByte(0, bDataSend1, 0, 3)
-                                Thread.Sleep(100)
+                    ElseIf Receivedbytes(2) = 2 Then
+                        If Receivedbytes(3) = 0 Then
+                            If mPortOpened = False Then Exit Sub
+                            BtnPowerOnAll_Click(Me.BtnPowerOffAll, e)
+                            If RibbonTabExternal.Visible Then
+                                Thread.Sleep(500)
+                                If mPortOpened = True Then
+                                    bDataSend1(0) = &H3B
+                                    bDataSend1(1) = &H3
+                                    bDataSend1(2) = &HC2
+                                    If mConnected = True Then WritePortByte(0, bDataSend1, 0, 3)
+                                    Thread.Sleep(100)
+                                End If
+                                bDataSend2(0) = &HFF
+                                bDataSend2(1) = &H6
+                                bDataSend2(2) = &H0
+                                bDataSend2(3) = &HC
+                                bDataSend2(4) = &H0
+                                Dim SumNum As Integer, k As Integer
+                                SumNum = 0
+                                For k = 0 To 4
+                                    SumNum = SumNum + bDataSend2(k)
+                                Next
+                                SumNum = SumNum And &HFF
+                                If SumNum > 0 Then
+                                    SumNum = 256 - SumNum
+                                End If
+                                bDataSend2(5) = SumNum
+                                If mConnected = True Then WritePortByte(0, bDataSend2, 0, 6)
                             End If
+                        ElseIf Receivedbytes(3) = 1 Then
+                            If mPortOpened = False Then Exit Sub
+                            BtnPowerOnAll_Click(Me.BtnPowerOnAll, e)
                             bDataSend2(0) = &HFF
                             bDataSend2(1) = &H6
                             bDataSend2(2) = &H0
                             bDataSend2(3) = &HC
-                            bDataSend2(4) = &H0
-                            Dim SumNum As Integer, k As Integer
-                            SumNum = 0
+                            bDataSend2(4) = &H1
+                            Thread.Sleep(1000)
+                            Dim sum_byte As Integer, k As Integer
+                            sum_byte = 0
                             For k = 0 To 4
-                                SumNum = SumNum + bDataSend2(k)
+                                sum_byte = sum_byte + bDataSend2(k)
                             Next
-                            SumNum = SumNum And &HFF
-                            If SumNum > 0 Then
-                                SumNum = 256 - SumNum
+                            sum_byte = sum_byte And &HFF
+                            If sum_byte > 0 Then
+                                sum_byte = 256 - sum_byte
                             End If
-                            bDataSend2(5) = SumNum
+                            bDataSend2(5) = sum_byte
                             If mConnected = True Then WritePortByte(0, bDataSend2, 0, 6)
                         End If
-                    ElseIf Receivedbytes(3) = 1 Then
-                        If mPortOpened = False Then Exit Sub
-                        BtnPowerOnAll_Click(Me.BtnPowerOnAll, e)
-                        bDataSend2(0) = &HFF
-                        bDataSend2(1) = &H6
-                        bDataSend2(2) = &H0
-                        bDataSend2(3) = &HC
-                        bDataSend2(4) = &H1
-                        Thread.Sleep(1000)
-                        Dim sum_byte As Integer, k As Integer
-                        sum_byte = 0
-                        For k = 0 To 4
-                            sum_byte = sum_byte + bDataSend2(k)
-                        Next
-                        sum_byte = sum_byte And &HFF
-                        If sum_byte > 0 Then
-                            sum_byte = 256 - sum_byte
-                        End If
-                        bDataSend2(5) = sum_byte
-                        If mConnected = True Then WritePortByte(0, bDataSend2, 0, 6)
+                    ElseIf Receivedbytes(2) = 3 Then
+                        bDataSend1(0) = &H3B
+                        bDataSend1(1) = &H5
+                        bDataSend1(2) = &H0
+                        bDataSend1(3) = &H0
+                        bDataSend1(4) = &HC0
+                        If mPortOpened = True And mConnected = True Then WritePortByte(0, bDataSend1, 0, 5)
+                        CloseAll()
+                    ElseIf Receivedbytes(2) = 4 Then
+                        ChangeWindowSource(Receivedbytes(3), Receivedbytes(4))
                     End If
-                ElseIf Receivedbytes(2) = 3 Then
-                    bDataSend1(0) = &H3B
-                    bDataSend1(1) = &H5
-                    bDataSend1(2) = &H0
-                    bDataSend1(3) = &H0
-                    bDataSend1(4) = &HC0
-                    If mPortOpened = True And mConnected = True Then WritePortByte(0, bDataSend1, 0, 5)
-                    CloseAll()
-                ElseIf Receivedbytes(2) = 4 Then
-                    ChangeWindowSource(Receivedbytes(3), Receivedbytes(4))
-                End If
-        End Select
-        mExecuteFromRemote = False
+            End Select
+        Finally
+            mExecuteFromRemote = False
+        End Try
     End Sub
     Private Function SetVisible() As Boolean
         Dim classD As classDisplay
