@@ -68,7 +68,7 @@ Partial Public Class FrmMain
                     mSerial2 = mSerial1
                 Else
 
-                    If (mSerial2 Is Nothing) Then mSerial2 = New SerialPort()
+                    If (mSerial2 Is Nothing) OrElse (mSerial2 Is mSerial1) Then mSerial2 = New SerialPort()
 
                     If (mSerial2.IsOpen = True) Then
 
@@ -129,6 +129,7 @@ Partial Public Class FrmMain
                 End If
                 SetEnable()
                 mPortOpened = True
+                Return True
             Catch exc As Exception
                 MsgBox(exc.Message)
                 mPortOpened = False
@@ -144,8 +145,8 @@ Partial Public Class FrmMain
     ''' </summary>
     Private Sub HandleMessageUSRTCP()
         mClosed = False
-        Dim endPoint As IPEndPoint = New IPEndPoint(IPAddress.Parse(USRIP), Integer.Parse(USRPort))
         Try
+            Dim endPoint As IPEndPoint = New IPEndPoint(IPAddress.Parse(USRIP), Integer.Parse(USRPort))
             USRSocket.Connect(endPoint)
         Catch ex As Exception
 
@@ -170,9 +171,11 @@ Partial Public Class FrmMain
                     End If
                 End If
 
-                ' BeginInvoke returns at once and USRCommand reads USRReceivedbytes later on the
-                ' UI thread, so only the length travels with the call.
-                Me.BeginInvoke(New EventHandler(AddressOf USRCommand), length)
+                ' BeginInvoke returns at once and USRCommand runs later on the UI thread, so a
+                ' copy of the received bytes travels with the call.
+                Dim received(length - 1) As Byte
+                Array.Copy(USRReceivedbytes, received, length)
+                Me.BeginInvoke(New EventHandler(AddressOf USRCommand), received)
             Catch exc As Exception
                 Exit Do
             End Try
@@ -180,20 +183,22 @@ Partial Public Class FrmMain
         USRSocket.Close()
     End Sub
     ''' <summary>
-    ''' The byte count arrives in sender because the call is made through an EventHandler delegate.
+    ''' A copy of the received bytes arrives in sender because the call is made through an
+    ''' EventHandler delegate.
     ''' </summary>
     Private Sub USRCommand(ByVal sender As System.Object, ByVal e As System.EventArgs)
         '单片机通信,长度
-        Dim length As Integer = sender
+        Dim received As Byte() = DirectCast(sender, Byte())
+        Dim length As Integer = received.Length
         Dim sSingle As String = ""
         If FrmDebug.Visible Then
             For i = 0 To length - 1
                 ' Bytes below 16 get a leading zero so each shows two hex digits; 10 becomes "0A
                 ' ".
-                If USRReceivedbytes(i) < 16 Then
-                    sSingle = sSingle & "0" & Hex(USRReceivedbytes(i)) & " "
+                If received(i) < 16 Then
+                    sSingle = sSingle & "0" & Hex(received(i)) & " "
                 Else
-                    sSingle = sSingle & Hex(USRReceivedbytes(i)) & " "
+                    sSingle = sSingle & Hex(received(i)) & " "
                 End If
 
             Next
