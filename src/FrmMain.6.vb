@@ -50,6 +50,7 @@ Partial Public Class FrmMain
             ' The file must match the current group count; otherwise no window is touched. The
             ' text file has already been recreated at this point.
             If mCount <> CurGroup.GroupCount Then
+                sw.Close()
                 Writer.Close()
                 Exit Sub
             End If
@@ -72,6 +73,7 @@ Partial Public Class FrmMain
             Dim SignalCount As Integer
             SignalCount = 0
             For GroupItem = 0 To CurGroup.GroupCount - 1
+                tUserWindow = Nothing
                 WindowCount = Writer.ReadInt32
                 time = time - 4
                 ' Record fields are read in a fixed order: type, ID, an extra ID for DP only,
@@ -374,6 +376,8 @@ Partial Public Class FrmMain
                                 Catch exp As Exception
                                     MsgBox(Err.Description)
                                     ' A database open failure also abandons the rest of the file.
+                                    sw.Close()
+                                    Writer.Close()
                                     Exit Sub
                                 End Try
                                 mstrquery = "Select *  From IPResource Where DeviceName=?"
@@ -414,14 +418,22 @@ Partial Public Class FrmMain
                                     MessageBox.Show("初始化视频信号失败，请检查网络连接")
                                     ' Continues with the next window record; only this window's
                                     ' preview is skipped.
+                                    FreeHGlobal(ADevIPAddress)
+                                    FreeHGlobal(AstrUserName)
+                                    FreeHGlobal(AstrUserPassword)
                                     Continue For
                                 End If
 
                                 StartNetPreview(tUserWindow.Handle, PIPMode, ADevIPAddress, channels, AstrUserName, AstrUserPassword, dwPort)
+                                FreeHGlobal(ADevIPAddress)
+                                FreeHGlobal(AstrUserName)
+                                FreeHGlobal(AstrUserPassword)
                             Else
                                 ' An InputIndex past the node count leaves the whole load,
                                 ' skipping the remaining records, the Refresh and
                                 ' LoadIPWindowResource.
+                                sw.Close()
+                                Writer.Close()
                                 Exit Sub
                             End If
                         End If
@@ -585,6 +597,7 @@ Partial Public Class FrmMain
     Private Sub SocketTest()
         While (USRMode <> 0)
             If USRSocket.Connected = False Then
+                USRSocket.Close()
                 USRSocket = New Socket(AddressFamily.InterNetwork, SocketType.Stream, ProtocolType.Tcp)
                 USRSocket.SendTimeout = 100
                 ' USRIP and USRPort are parsed outside the Try, so a malformed value ends the loop
