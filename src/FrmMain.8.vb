@@ -615,7 +615,7 @@ Partial Public Class FrmMain
                             If (IsPointInsideRect(Colx, Rowx, xs, xe, ys, ye)) Then
                                 SerdesInMother = pnlStartCode + ((Rowx - 1) * Col) + Colx - 1
                                 For m = 0 To CurPanel.PanelCount - 1
-                                    If CurPanel.mPanels(m).Description.Contains("(" & Rowx & Colx & ")") Then
+                                    If CurPanel.mPanels(m).Description.Contains("(" & Rowx & Hex(Colx) & ")") Then
                                         SerdesInMother = m
                                     End If
                                 Next
@@ -658,7 +658,7 @@ Partial Public Class FrmMain
                             ' full rebuild.
                             SerdesInMother = pnlStartCode + ((Rowx - 1) * Col) + Colx - 1
                             For m = 0 To CurPanel.PanelCount - 1
-                                If CurPanel.mPanels(m).Description.Contains("(" & Rowx & Colx & ")") Then
+                                If CurPanel.mPanels(m).Description.Contains("(" & Rowx & Hex(Colx) & ")") Then
                                     SerdesInMother = m
                                 End If
                             Next
