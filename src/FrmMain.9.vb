@@ -155,7 +155,7 @@ Partial Public Class FrmMain
                                     End If
                                 Next
                                 LineSerdes = (CurPanel.mPanels(mPanelIndex).DVIOutput - 1) * 4 + SerdesID
-                                If LineSerdes < MAX_SERDES Then
+                                If SerdesIndex <= 3 AndAlso LineSerdes < MAX_SERDES Then
                                     mUserWindow.SetPanelSwitch(mPanelIndex, True)
                                 End If
                             End If
