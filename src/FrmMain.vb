@@ -179,8 +179,8 @@ Partial Public Class FrmMain
 
     Public Declare Function StopNetPreview Lib "HikDvrPreviewConfigLib.dll" (ByVal handle As IntPtr) As Integer
 
-    Private Declare Function DrawIcon Lib "user32" (ByVal hdc As Long, ByVal x As Long, ByVal y As Long, ByVal hIcon As Long) As Long
+    Private Declare Function DrawIcon Lib "user32" (ByVal hdc As IntPtr, ByVal x As Integer, ByVal y As Integer, ByVal hIcon As IntPtr) As Integer
 
-    Private Declare Function GetCursor Lib "user32" () As Long
+    Private Declare Function GetCursor Lib "user32" () As IntPtr
 
 End Class
