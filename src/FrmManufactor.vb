@@ -243,6 +243,9 @@ Partial Public Class FrmManufactor
                                 End If
                             End If
                         End While
+                    Else
+                        mFirstTestPass = False
+                        mTestSN = mTestSN + 1
                     End If
                 ElseIf (val = 0) Then
                     BeginInvoke(New EventHandler(AddressOf SetMessage), 2)
@@ -279,7 +282,7 @@ Partial Public Class FrmManufactor
                 Catch ex As Exception
                 End Try
             Else
-                fin = False
+                fin = True
             End If
         End While
 
@@ -288,7 +291,7 @@ Partial Public Class FrmManufactor
     ''' <summary>
     ''' Resends the command and reads a six-byte reply until byte 2 has come back the same
     ''' CorrectTime times in a row. Returns 1 when that stable value equals Result, otherwise the
-    ''' stable value itself, and 0 once ErrTime read errors have piled up. The reply overwrites the
+    ''' value -1, and 0 once ErrTime read errors have piled up. The reply overwrites the
     ''' send frame in bDataSend1.
     ''' </summary>
     Private Function ReadDC806(ByVal Cmd As Byte, ByVal Para As Byte, ByVal Result As Byte, Optional ByVal CorrectTime As Integer = 1, Optional ByVal ErrTime As Integer = 1) As Integer
@@ -328,7 +331,7 @@ Partial Public Class FrmManufactor
                 If (byResult = Result) Then
                     Return 1
                 Else
-                    Return byResult
+                    Return -1
                 End If
             End If
             If (m = ErrTime) Then
@@ -442,6 +445,10 @@ Partial Public Class FrmManufactor
     End Sub
 
     Private Sub ToolStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStop.Click
+        mTestStart = 0
+        If (m_TestThread IsNot Nothing) Then
+            m_TestThread.Abort()
+        End If
         ToolStart.Enabled = True
         ToolPause.Enabled = False
         ToolStop.Enabled = False
