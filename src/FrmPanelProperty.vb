@@ -98,6 +98,7 @@ Public Class FrmPanelProperty
       ' The output is set in memory and passed to OutputCast at once, but only SavePanel on OK
       ' stores it.
       CurPanel.mPanels(Index).DVIOutput = Convert.ToInt32(NumDVICastOutput.Value)
+      bModify = True
       CurPanel.OutputCast(Index, Convert.ToInt32(NumDVICastOutput.Value))
     End If
   End Sub
