@@ -65,7 +65,9 @@ Public Class FrmPicture
         mDataLength1 = 6
         Try
             ModuleGlobal.WritePortByte(0, bDataSend1, 0, mDataLength1)
-        Catch
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+            Exit Sub
         End Try
 
         Thread.Sleep(100)
