@@ -114,8 +114,9 @@ Public Class FrmScene
                               Hex(NumParameter.Value) + " " + Hex(NumDelay.Value)
             strCmd = strCmd + "    //" + ComCmd.Text
 
-            ListCmd.Items(ListCmd.SelectedIndex) = strCmd
             bFrmCmd = True
+            ListCmd.Items(ListCmd.SelectedIndex) = strCmd
+            bFrmCmd = False
         End If
     End Sub
     Private Sub BtnDelCmd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnDelCmd.Click
