@@ -233,7 +233,7 @@ Public Class FrmScreenSet
                                 End If
                             End If
                             If I < CurGroup.GroupCount - 1 Then
-                                If tmp + CurGroup.mGroup(I + 1).CountX > 15 Then
+                                If tmp + CurGroup.mGroup(I + 1).CountX > IIf(CurSystem.Hor_Address_5, 31, 15) Then
                                     tmp = 0
                                     TmpY = TmpY + CurGroup.mGroup(I).CountY
                                 End If
