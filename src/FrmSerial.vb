@@ -103,7 +103,7 @@ Public Class FrmSerial
         TabControl1.SelectedIndex = USRMode
         IpAddressInput3.Value = subnet       '新设备设置
         IpAddressInput4.Value = getway
-        lastport = Integer.Parse(USRPort)
+        Integer.TryParse(USRPort, lastport)
     End Sub
 
     Private Sub BtnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCancel.Click
@@ -177,8 +177,13 @@ Public Class FrmSerial
         If (Button3.Text = "设置中...") Then
             Exit Sub
         End If
+        Try
+            ports = Int32.Parse(textBox1.Text)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+            Exit Sub
+        End Try
         Button3.Text = "设置中..."
-        ports = Int32.Parse(textBox1.Text)
         ' Refresh paints the new text, because the UI thread then sleeps for five seconds.
         Button3.Refresh()
         If (Not mUSRSetThread Is Nothing) Then
@@ -186,6 +191,7 @@ Public Class FrmSerial
                 Exit Sub
             End If
         End If
+        mSetIP = IpAddressInput2.Value
         mUSRSetThread = New System.Threading.Thread(AddressOf Me.USRSet)
         mUSRSetThread.IsBackground = True
         mUSRSetThread.Start()
@@ -281,6 +287,7 @@ Public Class FrmSerial
             USRUDP = New UdpClient(1500) '开始侦听
         Catch ex As Exception
             MsgBox(ex.Message)
+            Exit Sub
         End Try
         Try
 
@@ -302,6 +309,7 @@ Public Class FrmSerial
                 mCheck = 0
             Catch
                 MsgBox(Err.Description)
+                Exit Sub
             End Try
             For i As Integer = 0 To mReceive.Length - 1
                 mCheck = mCheck + mReceive(i)
@@ -319,7 +327,7 @@ Public Class FrmSerial
         mSend(4) = mReceive(4)
         mSend(5) = mReceive(5)
 
-        Dim ip1 As String = IpAddressInput2.Value
+        Dim ip1 As String = mSetIP
 
         Dim str1 As String = ip1.Substring(0, ip1.LastIndexOf("."))
         Dim str2 As String = ip1.Replace(str1 & ".", "")
@@ -477,6 +485,7 @@ Public Class FrmSerial
                 mSend(20) = mCheck
                 myudp.Send(mSend, 21, mylocalpoint)
                 mylocalpoint = Nothing
+                myudp.Close()
                 myudp = Nothing
 
             End If
@@ -493,6 +502,7 @@ Public Class FrmSerial
     End Sub
 
     Dim mUSRSetThread As Thread
+    Dim mSetIP As String
 
     ''' <summary>
     ''' Kept across clicks and only recreated when Nothing.
