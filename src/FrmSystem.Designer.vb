@@ -207,7 +207,7 @@ Partial Class FrmSystem
         'NumPort
         '
         Me.NumPort.Location = New System.Drawing.Point(84, 51)
-        Me.NumPort.Maximum = New Decimal(New Integer() {65536, 0, 0, 0})
+        Me.NumPort.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
         Me.NumPort.Name = "NumPort"
         Me.NumPort.Size = New System.Drawing.Size(219, 21)
         Me.NumPort.TabIndex = 3
