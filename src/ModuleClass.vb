@@ -124,46 +124,52 @@ Public Class ClassGroup
         End Try
 
         Dim MyOleCommand As New OleDbCommand(SQLStr, MyConnection)
-        Dim MyOleDataReader As OleDb.OleDbDataReader
-        MyOleDataReader = MyOleCommand.ExecuteReader()
+        Dim MyOleDataReader As OleDb.OleDbDataReader = Nothing
+        mAVArray = False
+        mVGAArray = False
+        mDVIArray = False
+        Try
+            MyOleDataReader = MyOleCommand.ExecuteReader()
 
-        While MyOleDataReader.Read()
-            i += 1
-            ' The array is sized to the row count, leaving a spare last slot, the same as AddGroup
-            ' does.
-            ReDim Preserve mGroup(i)
-            mGroup(i - 1).CountX = CInt(MyOleDataReader("HorCount"))
-            mGroup(i - 1).CountY = CInt(MyOleDataReader("VerCount"))
-            mGroup(i - 1).StartX = CInt(MyOleDataReader("StartX"))
-            mGroup(i - 1).StartY = CInt(MyOleDataReader("StartY"))
-            mGroup(i - 1).SizeX = CInt(MyOleDataReader("SizeX"))
-            mGroup(i - 1).SizeY = CInt(MyOleDataReader("SizeY"))
-            mGroup(i - 1).AVName = CStr(MyOleDataReader("AVName"))
-            mGroup(i - 1).VGAName = CStr(MyOleDataReader("VGAName"))
-            mGroup(i - 1).DVIName = CStr(MyOleDataReader("DVIName"))
+            While MyOleDataReader.Read()
+                i += 1
+                ' The array is sized to the row count, leaving a spare last slot, the same as
+                ' AddGroup does.
+                ReDim Preserve mGroup(i)
+                mGroup(i - 1).CountX = CInt(MyOleDataReader("HorCount"))
+                mGroup(i - 1).CountY = CInt(MyOleDataReader("VerCount"))
+                mGroup(i - 1).StartX = CInt(MyOleDataReader("StartX"))
+                mGroup(i - 1).StartY = CInt(MyOleDataReader("StartY"))
+                mGroup(i - 1).SizeX = CInt(MyOleDataReader("SizeX"))
+                mGroup(i - 1).SizeY = CInt(MyOleDataReader("SizeY"))
+                mGroup(i - 1).AVName = CStr(MyOleDataReader("AVName"))
+                mGroup(i - 1).VGAName = CStr(MyOleDataReader("VGAName"))
+                mGroup(i - 1).DVIName = CStr(MyOleDataReader("DVIName"))
 
-            mGroup(i - 1).AVSN = CInt(MyOleDataReader("AVSN"))
-            mGroup(i - 1).VGASN = CInt(MyOleDataReader("VGASN"))
-            mGroup(i - 1).DVISN = CInt(MyOleDataReader("DVISN"))
-            ' Colours are stored as a single ARGB integer from ToArgb, so alpha survives the round
-            ' trip.
-            mGroup(i - 1).ForeColor = Color.FromArgb(CInt(MyOleDataReader("ForeColor")))
-            mGroup(i - 1).SubForeColor = Color.FromArgb(CInt(MyOleDataReader("SubForeColor")))
-            mGroup(i - 1).BackColor = Color.FromArgb(CInt(MyOleDataReader("BackColor")))
-            ' These flags are only ever set to True, so a flag raised by an earlier load stays
-            ' raised after a reload.
-            If mGroup(i - 1).AVName <> "" Then
-                mAVArray = True
-            End If
-            If mGroup(i - 1).VGAName <> "" Then
-                mVGAArray = True
-            End If
-            If mGroup(i - 1).DVIName <> "" Then
-                mDVIArray = True
-            End If
-        End While
-        MyOleDataReader.Close()
-        MyConnection.Close()
+                mGroup(i - 1).AVSN = CInt(MyOleDataReader("AVSN"))
+                mGroup(i - 1).VGASN = CInt(MyOleDataReader("VGASN"))
+                mGroup(i - 1).DVISN = CInt(MyOleDataReader("DVISN"))
+                ' Colours are stored as a single ARGB integer from ToArgb, so alpha survives the
+                ' round trip.
+                mGroup(i - 1).ForeColor = Color.FromArgb(CInt(MyOleDataReader("ForeColor")))
+                mGroup(i - 1).SubForeColor = Color.FromArgb(CInt(MyOleDataReader("SubForeColor")))
+                mGroup(i - 1).BackColor = Color.FromArgb(CInt(MyOleDataReader("BackColor")))
+                ' These flags are cleared before the rows are read, and set to True by any row that
+                ' has that name.
+                If mGroup(i - 1).AVName <> "" Then
+                    mAVArray = True
+                End If
+                If mGroup(i - 1).VGAName <> "" Then
+                    mVGAArray = True
+                End If
+                If mGroup(i - 1).DVIName <> "" Then
+                    mDVIArray = True
+                End If
+            End While
+        Finally
+            If MyOleDataReader IsNot Nothing Then MyOleDataReader.Close()
+            MyConnection.Close()
+        End Try
         ' If no rows come back, mGroup keeps its earlier contents, but the count becomes 0.
         mGroupCount = i
         Return True
@@ -185,12 +191,14 @@ Public Class ClassGroup
         ' survive the save.
         SQLStr = "Delete from GroupInfo Where GroupSN>=0"
         cnt.CommandText = SQLStr
+        Dim InsertFailed As Boolean = False
         Try
-            ' A failed delete is only reported, and the inserts still run, so old rows may remain
-            ' beside the new ones.
+            ' A failed delete is reported, nothing is inserted, and False is returned.
             cnt.ExecuteNonQuery()
         Catch
             MsgBox(Err.Description)
+            MyConnection.Close()
+            Return False
         End Try
         For i = 0 To mGroupCount - 1
             SQLStr = "Insert into GroupInfo(GroupSN,HorCount,VerCount,StartX,StartY,SizeX,SizeY,AVSN,VGASN,DVISN,ForeColor,SubForeColor,BackColor,AVName,VGAName,DVIName)"
@@ -212,12 +220,12 @@ Public Class ClassGroup
                 cnt.ExecuteNonQuery()
             Catch
                 MsgBox(Err.Description)
+                InsertFailed = True
             End Try
         Next
         MyConnection.Close()
-        ' This returns True once the connection opened, even if some inserts failed. Those
-        ' failures only show a message box.
-        Return True
+        ' This returns False if any insert failed. Those failures also show a message box.
+        Return Not InsertFailed
     End Function
 
 End Class 'ClassGroup
@@ -378,31 +386,34 @@ Public Class ClassPanel
         End Try
 
         Dim MyOleCommand As New OleDbCommand(SQLStr, MyConnection)
-        Dim MyOleDataReader As OleDb.OleDbDataReader
-        MyOleDataReader = MyOleCommand.ExecuteReader()
+        Dim MyOleDataReader As OleDb.OleDbDataReader = Nothing
+        Try
+            MyOleDataReader = MyOleCommand.ExecuteReader()
 
-        While MyOleDataReader.Read()
-            i += 1
-            ' The spare last slot matches the sizing used by the other list methods.
-            ReDim Preserve mPanels(i)
-            mPanels(i - 1).ID = CInt(MyOleDataReader("PanelID"))
-            mPanels(i - 1).AVInput = CInt(MyOleDataReader("AVInput"))
-            mPanels(i - 1).VGAInput = CInt(MyOleDataReader("VGAInput"))
-            mPanels(i - 1).DVIInput = CInt(MyOleDataReader("DVIInput"))
-            mPanels(i - 1).AVOutput = CInt(MyOleDataReader("AVOutput"))
-            mPanels(i - 1).VGAOutput = CInt(MyOleDataReader("VGAOutput"))
-            mPanels(i - 1).DVIOutput = CInt(MyOleDataReader("DVIOutput"))
-            mPanels(i - 1).AVSplit = CInt(MyOleDataReader("AVSplit"))
-            mPanels(i - 1).VGASplit = CInt(MyOleDataReader("VGASplit"))
-            mPanels(i - 1).DVISplit = CInt(MyOleDataReader("DVISplit"))
-            mPanels(i - 1).HorSplit = CInt(MyOleDataReader("HorSplit"))
-            mPanels(i - 1).VerSplit = CInt(MyOleDataReader("VerSplit"))
-            mPanels(i - 1).DPSplit = CInt(MyOleDataReader("DPSplit"))
-            mPanels(i - 1).Description = CStr(MyOleDataReader("Description"))
+            While MyOleDataReader.Read()
+                i += 1
+                ' The spare last slot matches the sizing used by the other list methods.
+                ReDim Preserve mPanels(i)
+                mPanels(i - 1).ID = CInt(MyOleDataReader("PanelID"))
+                mPanels(i - 1).AVInput = CInt(MyOleDataReader("AVInput"))
+                mPanels(i - 1).VGAInput = CInt(MyOleDataReader("VGAInput"))
+                mPanels(i - 1).DVIInput = CInt(MyOleDataReader("DVIInput"))
+                mPanels(i - 1).AVOutput = CInt(MyOleDataReader("AVOutput"))
+                mPanels(i - 1).VGAOutput = CInt(MyOleDataReader("VGAOutput"))
+                mPanels(i - 1).DVIOutput = CInt(MyOleDataReader("DVIOutput"))
+                mPanels(i - 1).AVSplit = CInt(MyOleDataReader("AVSplit"))
+                mPanels(i - 1).VGASplit = CInt(MyOleDataReader("VGASplit"))
+                mPanels(i - 1).DVISplit = CInt(MyOleDataReader("DVISplit"))
+                mPanels(i - 1).HorSplit = CInt(MyOleDataReader("HorSplit"))
+                mPanels(i - 1).VerSplit = CInt(MyOleDataReader("VerSplit"))
+                mPanels(i - 1).DPSplit = CInt(MyOleDataReader("DPSplit"))
+                mPanels(i - 1).Description = CStr(MyOleDataReader("Description"))
 
-        End While
-        MyOleDataReader.Close()
-        MyConnection.Close()
+            End While
+        Finally
+            If MyOleDataReader IsNot Nothing Then MyOleDataReader.Close()
+            MyConnection.Close()
+        End Try
         mPanelCount = i
         Return True
     End Function
@@ -474,10 +485,12 @@ Public Class ClassPanel
         ' Rows with a negative PanelID are not removed.
         SQLStr = "Delete from PanelInfo Where PanelID>=0"
         cnt.CommandText = SQLStr
+        Dim InsertFailed As Boolean = False
         Try
             cnt.ExecuteNonQuery()
         Catch
             ' If the delete fails, nothing is inserted, and False is returned.
+            MyConnection.Close()
             Return False
         End Try
 
@@ -499,10 +512,11 @@ Public Class ClassPanel
                 cnt.ExecuteNonQuery()
             Catch
                 MsgBox(Err.Description)
+                InsertFailed = True
             End Try
         Next
         MyConnection.Close()
-        Return True
+        Return Not InsertFailed
     End Function
 
     Public Property PanelCount() As Integer
@@ -619,10 +633,13 @@ Public Class ClassSerial
         cnt.Connection = MyConnection
         SQLStr = "Delete from Serial Where ID>=0"
         cnt.CommandText = SQLStr
+        Dim InsertFailed As Boolean = False
         Try
             cnt.ExecuteNonQuery()
         Catch
             MsgBox(Err.Description)
+            MyConnection.Close()
+            Return False
         End Try
 
         ' UBound(Serial) is 2, so only slots 0 and 1 are written, with IDs 0 and 1.
@@ -636,10 +653,11 @@ Public Class ClassSerial
                 cnt.ExecuteNonQuery()
             Catch
                 MsgBox(Err.Description)
+                InsertFailed = True
             End Try
         Next
         MyConnection.Close()
-        Return True
+        Return Not InsertFailed
     End Function
 
 End Class
