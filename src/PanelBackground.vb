@@ -630,7 +630,7 @@ Public Class PanelBackground
     End Property
     ''' <summary>
     ''' Scans mIDStart to mIDEnd inclusive and takes the first free slot. If every slot is taken,
-    ''' the result is the Byte default, 0.
+    ''' the result is 255.
     ''' </summary>
     Public Function GetValidID() As Byte
         Dim tmpID As Integer
@@ -638,7 +638,7 @@ Public Class PanelBackground
         For tmpID = mIDStart To mIDEnd
             If mWindowIDs(tmpID) <> 255 Then tmpRes = mWindowIDs(tmpID) : mWindowIDs(tmpID) = 255 : Return tmpRes
         Next
-        Return tmpRes
+        Return 255
     End Function
     Private Sub PanelBackground_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         '绘制背景
@@ -724,8 +724,8 @@ Public Class PanelBackground
         If mSerdesSupport = False Then
             For i = 0 To mCols * mRows - 1
                 If mSubCol(i) > 1 Or mSubRow(i) > 1 Then
-                    cx = CInt(mStepGapX / mSubCol(i))
-                    cy = CInt(mStepGapY / mSubRow(i))
+                    cx = CInt(mStepGapX / Math.Max(mSubCol(i), 1))
+                    cy = CInt(mStepGapY / Math.Max(mSubRow(i), 1))
                     ox = (i Mod mCols) * mStepGapX
                     oy = (i \ mCols) * mStepGapY
                     '横向
@@ -780,6 +780,7 @@ Public Class PanelBackground
 
         tmpBrush.Dispose()
         tmpPen.Dispose()
+        format.Dispose()
     End Sub
 
 #End Region
@@ -1034,7 +1035,7 @@ Public Class PanelBackground
             cellHeight = CInt(ModuleGlobal.CurGroup.mGroup(panel_tag).SizeY / ModuleGlobal.CurGroup.mGroup(panel_tag).CountY)
             If panel_tag > 0 Then
                 For groupIndex = 0 To panel_tag - 1
-                    panelOffset = panelOffset + ModuleGlobal.CurGroup.mGroup(panel_tag).CountX
+                    panelOffset = panelOffset + ModuleGlobal.CurGroup.mGroup(groupIndex).CountX
                 Next
             End If
             For cellX = 0 To ModuleGlobal.CurGroup.mGroup(panel_tag).CountX - 1
@@ -1054,6 +1055,7 @@ Public Class PanelBackground
             RaiseEvent SubWindowCreate(mActiveWindow, e)
             FrmMain.mark_my = 0
             mSubWindow = False
+            mMouseMove = False
             Exit Sub
         End If
         If Not mSubWindow Then
@@ -1084,8 +1086,8 @@ Public Class PanelBackground
 
     End Sub
 
-    Public Declare Sub mouse_event Lib "user32" (ByVal dwFlags As Long, ByVal dx As Long, _
-               ByVal dy As Long, ByVal cButtons As Long, ByVal dwExtraInfo As Long)
+    Public Declare Sub mouse_event Lib "user32" (ByVal dwFlags As Integer, ByVal dx As Integer, _
+               ByVal dy As Integer, ByVal cButtons As Integer, ByVal dwExtraInfo As Integer)
     Private Const MOUSEEVENTF_LEFTDOWN = &H2
     Private Const MOUSEEVENTF_LEFTUP = &H4
     Private Const MOUSEEVENTF_MOVE = &H1 '//移动鼠标
@@ -1500,16 +1502,15 @@ Public Class PanelBackground
         SetSelRange()
 
         ' sX1/sY1 are the pixel origin and tWidth2/tHeight2 the pixel size of the panel span the
-        ' window covers. In 5-bit mode the origin is measured from the row and column packed into
-        ' mStartCode.
+        ' window covers. In both modes the origin is measured from row 1, column 1.
         If mHorAddress = 4 Then
             sX1 = Math.Abs(((mSelPoint.X And 15) - 1) * mStepGapX)
             sY1 = Math.Abs(((mSelPoint.X >> 4) - 1) * mStepGapY)
             tWidth2 = Math.Abs(CInt(((mSelPoint.Y And 15) - (mSelPoint.X And 15) + 1) * mStepGapX))
             tHeight2 = Math.Abs(CInt(((mSelPoint.Y >> 4) - (mSelPoint.X >> 4) + 1) * mStepGapY))
         Else
-            sX1 = Math.Abs(((mSelPoint.X And 31) - (mStartCode And 31)) * mStepGapX)
-            sY1 = Math.Abs(((mSelPoint.X >> 5) - (mStartCode >> 5)) * mStepGapY)
+            sX1 = Math.Abs(((mSelPoint.X And 31) - 1) * mStepGapX)
+            sY1 = Math.Abs(((mSelPoint.X >> 5) - 1) * mStepGapY)
             tWidth2 = Math.Abs(CInt(((mSelPoint.Y And 31) - (mSelPoint.X And 31) + 1) * mStepGapX))
             tHeight2 = Math.Abs(CInt(((mSelPoint.Y >> 5) - (mSelPoint.X >> 5) + 1) * mStepGapY))
         End If
@@ -2337,14 +2338,16 @@ Public Class PanelBackground
         RaiseEvent SubWindowDisposing(sender, e)
         '处理窗体，注销ID
         Try
-            ' Closing the PIP window allows a new one to be drawn.
+            ' Closing the PIP window allows a new one to be drawn. It is not counted in
+            ' mSubWindowCount, which counts the multi-windows that a preset stores.
             If m.WindowStyle = enumWindowStyle.PIPWindow Then    '如果是文档画中画
                 mPIPOn = False
-                mSubWindowCount = mSubWindowCount - 1
                 m.Dispose()
                 Me.Controls.Remove(m)
-                mActiveWindow.Dispose()
-                mActiveWindow = Nothing
+                If mActiveWindow Is m Then
+                    mActiveWindow.Dispose()
+                    mActiveWindow = Nothing
+                End If
             Else
 
                 If mSubWindowCount > 0 Then '如果还有其他窗口
