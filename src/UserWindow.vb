@@ -289,6 +289,7 @@ Public Class UserWindow
                     g.FillRectangle(SB, mArea)
                     g.DrawString(strID, Me.Font, Brushes.Black, 2, 60)
                 End If
+                SB.Dispose() : g.Dispose()
             End If
         End Set
     End Property
@@ -314,6 +315,7 @@ Public Class UserWindow
             Else
                 g.DrawString(strSource, Me.Font, Brushes.White, 2, 0)
             End If
+            SB.Dispose() : g.Dispose()
         End Set
     End Property
     ''' <summary>
@@ -384,6 +386,9 @@ Public Class UserWindow
                     ' 1 elements. For example, 16 cameras gives indices 0 to 16.
                     ReDim Preserve mIPDecodeChannel(mIPCount)
                     Refresh()
+                Else
+                    mIPCount = 0
+                    Refresh()
                 End If
             End If
 
@@ -408,6 +413,7 @@ Public Class UserWindow
                     g.FillRectangle(SB, mArea)
                     g.DrawString(strSource, Me.Font, Brushes.Black, 2, 20)
                 End If
+                SB.Dispose() : g.Dispose()
             End If
         End Set
     End Property
@@ -431,7 +437,7 @@ Public Class UserWindow
 
             If mCaption <> value Then
                 Dim g As Graphics = Me.CreateGraphics
-                Dim SB As SolidBrush = New SolidBrush(Color.DarkBlue)
+                Dim SB As SolidBrush = New SolidBrush(mBackColor)
                 Dim mArea As New Rectangle
                 mCaption = value
                 mArea.X = 2
@@ -440,10 +446,11 @@ Public Class UserWindow
                 mArea.Height = 18
                 g.FillRectangle(SB, mArea)
                 If CByte(mInputType) >= 5 Then
-                    g.DrawString(strSource, Me.Font, Brushes.Black, 2, 0)
+                    g.DrawString(strSource, Me.Font, Brushes.White, 2, 0)
                 Else
-                    g.DrawString(mCaption, Me.Font, Brushes.Black, 2, 0)
+                    g.DrawString(mCaption, Me.Font, Brushes.White, 2, 0)
                 End If
+                SB.Dispose() : g.Dispose()
             End If
 
         End Set
@@ -482,6 +489,7 @@ Public Class UserWindow
                     g.FillRectangle(SB, mArea)
                     g.DrawString(strSizeX, Me.Font, Brushes.Black, 2, 100)
                 End If
+                SB.Dispose() : g.Dispose()
             End If
 
         End Set
@@ -505,6 +513,7 @@ Public Class UserWindow
                     g.FillRectangle(SB, mArea)
                     g.DrawString(strSizeY, Me.Font, Brushes.Black, 2, 120)
                 End If
+                SB.Dispose() : g.Dispose()
             End If
 
         End Set
@@ -529,6 +538,7 @@ Public Class UserWindow
                     g.FillRectangle(SB, mArea)
                     g.DrawString(strPosX, Me.Font, Brushes.Black, 2, 60)
                 End If
+                SB.Dispose() : g.Dispose()
             End If
 
         End Set
@@ -552,6 +562,7 @@ Public Class UserWindow
                     g.FillRectangle(SB, mArea)
                     g.DrawString(strPosY, Me.Font, Brushes.Black, 2, 80)
                 End If
+                SB.Dispose() : g.Dispose()
             End If
 
         End Set
@@ -579,6 +590,7 @@ Public Class UserWindow
                     g.FillRectangle(SB, mArea)
                     g.DrawString(strLeftTop, Me.Font, Brushes.Black, 2, 140)
                 End If
+                SB.Dispose() : g.Dispose()
             End If
 
         End Set
@@ -604,6 +616,7 @@ Public Class UserWindow
                     g.FillRectangle(SB, mArea)
                     g.DrawString(strRightBottom, Me.Font, Brushes.Black, 2, 160)
                 End If
+                SB.Dispose() : g.Dispose()
             End If
 
         End Set
@@ -839,7 +852,7 @@ Public Class UserWindow
         mWinStyle = enumWindowStyle.PIPWindow
         mInputSource = enumSource.InputNone
         mWindowID = 255
-        mPreSelPoint.X = CInt(mPreSelPoint.Y = 0)
+        mPreSelPoint.X = 0 : mPreSelPoint.Y = 0
         mLeftTop = 0
         mRightBottom = 0
         mWindowStatus = enumSubWindowStatus.NormalWindow
@@ -900,8 +913,8 @@ Public Class UserWindow
                     ' click at (150, 90) is row 1, column 1, region 3. An unlisted IP type leaves
                     ' the tile sizes at 0, so the division throws and the Catch keeps the old
                     ' selection.
-                    rIndex = e.Y \ rowPixHeight
-                    cIndex = e.X \ colPixWidth
+                    rIndex = Math.Min(e.Y \ rowPixHeight, row - 1)
+                    cIndex = Math.Min(e.X \ colPixWidth, col - 1)
                     mIndex = rIndex * col + cIndex
                 End If
 
