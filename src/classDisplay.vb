@@ -24,12 +24,12 @@ Public Class classDisplay
     Public Function LoadDisplay() As Boolean
         Dim i As Integer
         If File.Exists(mFileName) Then
-            Dim br As BinaryReader = New BinaryReader(File.Open(mFileName, FileMode.Open))
-            ' The file must hold at least 100 Boolean bytes; a shorter one throws at read.
-            For i = 0 To 99
-                CmdDisplay(i) = br.ReadBoolean
-            Next
-            br.Close()
+            Using br As BinaryReader = New BinaryReader(File.Open(mFileName, FileMode.Open))
+                ' The file must hold at least 100 Boolean bytes; a shorter one throws at read.
+                For i = 0 To 99
+                    CmdDisplay(i) = br.ReadBoolean
+                Next
+            End Using
             Return True
         End If
         Return False
