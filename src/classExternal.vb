@@ -39,24 +39,27 @@ Public Class classExternal
         Dim i As Integer
         If File.Exists(mFileName) Then
             Dim br As BinaryReader = New BinaryReader(File.Open(mFileName, FileMode.Open))
-            mInputCount = br.ReadInt32
-            ReDim ExternalData(mInputCount)
-            For i = 0 To mInputCount - 1
-                ExternalData(i).Input = br.ReadInt32
-                ExternalData(i).SourceInput = br.ReadInt32
-                ExternalData(i).Connected = br.ReadBoolean
-                ' SourceType is stored as one byte, so its values must fit 0..255.
-                ExternalData(i).SourceType = br.ReadByte
-                ExternalData(i).Description = br.ReadString
-            Next
-            mOutCount = br.ReadInt32
-            ReDim ExternalOut(mOutCount)
-            For i = 0 To mOutCount - 1
-                ExternalOut(i).screenindex = br.ReadInt32
-                ExternalOut(i).realindex = br.ReadInt32
-            Next
-            FrmMain.AS_NEW = br.ReadBoolean
-            br.Close()
+            Try
+                mInputCount = br.ReadInt32
+                ReDim ExternalData(mInputCount)
+                For i = 0 To mInputCount - 1
+                    ExternalData(i).Input = br.ReadInt32
+                    ExternalData(i).SourceInput = br.ReadInt32
+                    ExternalData(i).Connected = br.ReadBoolean
+                    ' SourceType is stored as one byte, so its values must fit 0..255.
+                    ExternalData(i).SourceType = br.ReadByte
+                    ExternalData(i).Description = br.ReadString
+                Next
+                mOutCount = br.ReadInt32
+                ReDim ExternalOut(mOutCount)
+                For i = 0 To mOutCount - 1
+                    ExternalOut(i).screenindex = br.ReadInt32
+                    ExternalOut(i).realindex = br.ReadInt32
+                Next
+                FrmMain.AS_NEW = br.ReadBoolean
+            Finally
+                br.Close()
+            End Try
         Else
             ' The default is 10 inputs numbered 0..9, all connected as AV, and 10 outputs mapping
             ' screen n to real n for n from 1 to 10. It is saved at once so the next load finds a
@@ -79,7 +82,7 @@ Public Class classExternal
             FrmMain.AS_NEW = False
             SaveExternal()
         End If
-
+        Return True
     End Function
 
     Public Function SaveExternal() As Boolean
@@ -104,5 +107,6 @@ Public Class classExternal
             wr.Write(False)
         End If
         wr.Close()
+        Return True
     End Function
 End Class
