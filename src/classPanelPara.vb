@@ -115,37 +115,41 @@ Public Class classPanelPara
         Dim i As Integer
         If File.Exists(mFileName) Then
             Dim br As BinaryReader = New BinaryReader(File.Open(mFileName, FileMode.Open))
-            ' Version is read back but never compared, so a file is accepted whatever its version.
-            mVersion = br.ReadInt32
-            mDC806SceneNo = br.ReadInt32
-            mAVArraySceneNo = br.ReadInt32
-            mVGAArraySceneNo = br.ReadInt32
-            mDVIArraySceneNo = br.ReadInt32
-            mPanelCount = br.ReadInt32
-            ReDim mPanelPara(mPanelCount)
-            For i = 0 To mPanelCount - 1
-                With mPanelPara(i)
-                    .mCurSource = br.ReadInt32
-                    .mLeftTop = br.ReadInt32
-                    .mRightBottom = br.ReadInt32
-                End With
-            Next
-            mAVCount = br.ReadInt32
-            ReDim mAVArray(mAVCount)
-            For i = 0 To mAVCount - 1
-                mAVArray(i) = br.ReadInt32
-            Next
-            mVGACount = br.ReadInt32
-            ReDim mVGAArray(mVGACount)
-            For i = 0 To mVGACount - 1
-                mVGAArray(i) = br.ReadInt32
-            Next
-            mDVICount = br.ReadInt32
-            ReDim mDVIArray(mDVICount)
-            For i = 0 To mDVICount - 1
-                mDVIArray(i) = br.ReadInt32
-            Next
-            br.Close()
+            Try
+                ' Version is read back but never compared, so a file is accepted whatever its
+                ' version.
+                mVersion = br.ReadInt32
+                mDC806SceneNo = br.ReadInt32
+                mAVArraySceneNo = br.ReadInt32
+                mVGAArraySceneNo = br.ReadInt32
+                mDVIArraySceneNo = br.ReadInt32
+                mPanelCount = br.ReadInt32
+                ReDim mPanelPara(mPanelCount)
+                For i = 0 To mPanelCount - 1
+                    With mPanelPara(i)
+                        .mCurSource = br.ReadInt32
+                        .mLeftTop = br.ReadInt32
+                        .mRightBottom = br.ReadInt32
+                    End With
+                Next
+                mAVCount = br.ReadInt32
+                ReDim mAVArray(mAVCount)
+                For i = 0 To mAVCount - 1
+                    mAVArray(i) = br.ReadInt32
+                Next
+                mVGACount = br.ReadInt32
+                ReDim mVGAArray(mVGACount)
+                For i = 0 To mVGACount - 1
+                    mVGAArray(i) = br.ReadInt32
+                Next
+                mDVICount = br.ReadInt32
+                ReDim mDVIArray(mDVICount)
+                For i = 0 To mDVICount - 1
+                    mDVIArray(i) = br.ReadInt32
+                Next
+            Finally
+                br.Close()
+            End Try
             Return True
         End If
         Return False
