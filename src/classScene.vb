@@ -71,9 +71,9 @@ Public Class classScene
             Dim br As BinaryReader = New BinaryReader(File.Open(FileName, FileMode.Open))
             Dim i As Integer
             mCmdCount = br.ReadInt32
-            ReDim CmdArray(mCmdCount)
+            Dim Cmds(mCmdCount) As strScene
             For i = 0 To mCmdCount - 1
-                With CmdArray(i)
+                With Cmds(i)
                     .CmdType = br.ReadInt32
                     .CmdCode = br.ReadInt32
                     .StartPos = br.ReadInt32
@@ -83,6 +83,7 @@ Public Class classScene
                 End With
             Next
             br.Close()
+            CmdArray = Cmds
             ' This gives one pass. A value of -1 here would make SwitchScene loop forever.
             mRecycleTime = 1
             ' A second thread is started only when none is running. A running thread reads the
@@ -111,6 +112,8 @@ Public Class classScene
         End If
         While mRecycleTime > 0 Or ForeverExec
             mRecycleTime = mRecycleTime - 1
+            ' Each pass works on the command list as it was when the pass began.
+            Dim CmdArray() As strScene = Me.CmdArray
             For j = 0 To UBound(CmdArray) - 1
                 If CmdArray(j).CmdType = enumSceneCmdType.DC806Command Then
                     bDataSend1(0) = &HD5
