@@ -1701,7 +1701,7 @@ Partial Class frmAdjustment
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(27, 20)
         Me.Button8.TabIndex = 197
-        Me.Button8.Tag = "&H44,0"
+        Me.Button8.Tag = "&H48,0"
         Me.Button8.TextAlign = System.Drawing.ContentAlignment.TopCenter
         Me.Button8.UseVisualStyleBackColor = True
         '
@@ -1713,7 +1713,7 @@ Partial Class frmAdjustment
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(27, 20)
         Me.Button9.TabIndex = 196
-        Me.Button9.Tag = "&H44,1"
+        Me.Button9.Tag = "&H48,1"
         Me.Button9.TextAlign = System.Drawing.ContentAlignment.TopCenter
         Me.Button9.UseVisualStyleBackColor = True
         '
@@ -1725,7 +1725,7 @@ Partial Class frmAdjustment
         Me.Button10.Name = "Button10"
         Me.Button10.Size = New System.Drawing.Size(27, 20)
         Me.Button10.TabIndex = 198
-        Me.Button10.Tag = "&H36,0"
+        Me.Button10.Tag = "&H3C,0"
         Me.Button10.TextAlign = System.Drawing.ContentAlignment.TopCenter
         Me.Button10.UseVisualStyleBackColor = True
         '
@@ -1737,7 +1737,7 @@ Partial Class frmAdjustment
         Me.Button15.Name = "Button15"
         Me.Button15.Size = New System.Drawing.Size(27, 20)
         Me.Button15.TabIndex = 195
-        Me.Button15.Tag = "&H36,1"
+        Me.Button15.Tag = "&H3C,1"
         Me.Button15.TextAlign = System.Drawing.ContentAlignment.TopCenter
         Me.Button15.UseVisualStyleBackColor = True
         '
