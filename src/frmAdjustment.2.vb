@@ -64,7 +64,7 @@ Partial Public Class frmAdjustment
 
         Dim cmdTag As String = sender.tag
         ' Example: a tag of "X" at value 37 is sent as "X,37".
-        cmdTag &= "," & CStr(CType(sender, ScrollBar).Value)
+        cmdTag &= "," & CStr(e.NewValue)
         ProcessDC806NormalCmd(cmdTag)
         ' Scroll fires repeatedly while dragging. Each event sends one command, then blocks the UI
         ' thread for 50 ms, spacing consecutive sends.
