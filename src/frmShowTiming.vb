@@ -26,7 +26,7 @@ Public Class FrmShowTiming
     End Sub
 
     Private Sub DataGridView1_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellContentClick
-        If e.ColumnIndex >= 3 Then
+        If e.ColumnIndex >= 3 AndAlso e.RowIndex >= 0 Then
             If MsgBox("是否确定删除？", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
 
             My.Forms.FrmMain.PlanOn = False
