@@ -133,6 +133,9 @@ Public Class BoardMatrixTests
         f.RadAll.Checked = True
         f.BtnBackLightP.PerformClick()
         Assert.Equal(New Byte() {&HD5, &H32, 1, &HFF, 1, &HF7}, Splicer.Receive(6))
+        f.TabAdjustment.SelectedTab = f.TabPageAV
+        f.Button8.PerformClick() ' AV contrast down
+        Assert.Equal(New Byte() {&HD5, &H48, 1, &HFF, 0, &HE2}, Splicer.Receive(6))
         f.TabAdjustment.SelectedTab = f.TabPage1
         f.NumHorSize.Value = &H20 : f.NumHorSizeH.Value = 2 ' 32 + 2 << 12 goes out as 20 20
         f.BtnHorSize.PerformClick()

@@ -70,6 +70,9 @@ Public Class FactoryToolsTests
             f.TxtSend.Text = "D5 01 01 FF 01 28"
             f.BtnSend.PerformClick()
             Assert.Equal(New Byte() {&HD5, 1, 1, &HFF, 1, &H28}, Splicer.Receive(6))
+            f.TxtSend.Text = "D5 01  01 FF 01 28" ' two spaces between two bytes
+            f.BtnSend.PerformClick()
+            Assert.Equal(New Byte() {&HD5, 1, 1, &HFF, 1, &H28}, Splicer.Receive(6))
 
             Splicer.Device.Write(Reply(1, &H11), 0, 6)
             Assert.True(WaitFor(Function() f.TxtMessage.Text.EndsWith("D5 01 11 00 00 18 ")), f.TxtMessage.Text)
@@ -197,6 +200,17 @@ Public Class FactoryToolsTests
             Assert.Equal({"建立通信成功", "读取编号(0x11)成功,在信号测试完成前，需要将拨码开关全部拨向下方向",
                           "正在进行信号测试...", "........AV1信号测试通过", "读取编号(0xff)成功,现在可以将拨码开关全部拨向上方向"},
                          f.TxtLog.Text.Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries))
+        End Using
+
+        ' A board whose ID reads 1, as the success code does, fails the ID step.
+        Using Board As New Board(Function(d) If(d(1) = &HF2, Tuple.Create(Reply(&HF2, If(d(4) = &HAA, 1, 0)), 0),
+                                                If(d(1) = 1, Tuple.Create(Reply(1, 1), 0), Nothing))),
+              f As New FrmManufactor
+            f.Show()
+            f.ToolStart.PerformClick()
+            WaitFor(Function() f.TxtLog.Text.Contains("读取编号"), 20)
+            f.Close()
+            Assert.Equal({"建立通信成功", "读取编号失败"}, f.TxtLog.Text.Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries))
         End Using
     End Sub
 

@@ -38,6 +38,7 @@ Public Class WallWindowTests
     <Fact>
     Public Sub IdPool_HoldsFourIdsForEachCellOfTheGroup()
         Assert.Equal(Enumerable.Range(0, 16), Enumerable.Range(0, 16).Select(Function(i) CInt(Wall.GetValidID())))
+        Assert.Equal(255, CInt(Wall.GetValidID())) ' none left, which the callers test for
     End Sub
 
     <Fact>
