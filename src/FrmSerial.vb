@@ -134,7 +134,7 @@ Public Class FrmSerial
         '改为串口控制
         USRMode = 0
         Dim mConfig As Ini = New Ini(Directory.GetCurrentDirectory() & "\USR.ini")
-        mConfig.Writue("TCP", "USRMode", USRMode)
+        mConfig.WriteValue("TCP", "USRMode", USRMode)
         If FrmMain.SetSerial() = True Then
             CurSerial.SaveSerial()
             Me.Close()
@@ -156,13 +156,13 @@ Public Class FrmSerial
         '写保存
         Try
             Dim mConfig As Ini = New Ini(Directory.GetCurrentDirectory() & "\USR.ini")
-            mConfig.Writue("TCP", "USRIP", USRIP)
+            mConfig.WriteValue("TCP", "USRIP", USRIP)
 
             mConfig = New Ini(Directory.GetCurrentDirectory() & "\USR.ini")
-            mConfig.Writue("TCP", "USRPort", USRPort)
+            mConfig.WriteValue("TCP", "USRPort", USRPort)
 
             mConfig = New Ini(Directory.GetCurrentDirectory() & "\USR.ini")
-            mConfig.Writue("TCP", "USRMode", USRMode)
+            mConfig.WriteValue("TCP", "USRMode", USRMode)
 
         Catch ex As Exception
             MsgBox(ex.Message)

@@ -13,7 +13,7 @@ Public Class Ini
     End Sub
 
     '写入INI文件  
-    Public Sub Writue(ByVal section As String, ByVal key As String, ByVal value As String)
+    Public Sub WriteValue(ByVal section As String, ByVal key As String, ByVal value As String)
         ' The API result is discarded, so a failed write goes unnoticed.
         WritePrivateProfileString(section, key, value, sPath)
     End Sub
