@@ -1,4 +1,0 @@
-Partial Class frmAdjustment
-    Inherits System.Windows.Forms.Form
-
-End Class
