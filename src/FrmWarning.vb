@@ -1,5 +1,5 @@
 ''' <summary>
-''' DVR异常: the alarm window. WarningCommand (FrmMain.3.vb) shows it and appends each new alarm
+''' DVR异常: the alarm window. WarningCommand (FrmMain.RemoteLinks.vb) shows it and appends each new alarm
 ''' line to TextUDP, and writes the same line to Warning.log.
 ''' </summary>
 Public Class FrmWarning

@@ -1,5 +1,5 @@
 ''' <summary>
-''' 定时预案设置 (添加定时 TimingSet FrmMain.17.vb:257, 修改 ButtonItem43 :308): the weekday and time
+''' 定时预案设置 (添加定时 TimingSet FrmMain.Schedules.vb:257, 修改 ButtonItem43 :308): the weekday and time
 ''' at which the preset file selected in the 预案文件 tree is recalled, held as a ModuleGlobal.Timing.
 ''' OK adds it to TimingList (修改 changes the chosen entry of that preset instead), brings the list
 ''' up to date for today (LoadTiming) and saves it to TimingFile.ini (WriteList), as FrmShowTiming does

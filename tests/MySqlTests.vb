@@ -15,7 +15,7 @@ Public Class MySqlTests
     Public Sub New()
         CurIPPort = New ClassIPArrayOccupy With {.DevicdeDecodeType = enumIPDecodeType.AsHaiKongDVR}
         CurIPResouece = New ClassIPResource
-        ' As FrmMain_Load builds it (FrmMain.2.vb:297).
+        ' As FrmMain_Load builds it (FrmMain.Startup.vb:297).
         strMySql = "Server=" & SqlIP & ";Port=3306;Database=newmatrix;Uid=matrix;Pwd=YOUR_DB_PASSWORD;Charset=utf8"
     End Sub
 

@@ -168,7 +168,7 @@ Module DeviceStub
     End Sub
 
     ''' <summary>
-    ''' The HTTP decoder. OdinDecoding (FrmMain.13.vb:344-380) counts any response without a
+    ''' The HTTP decoder. OdinDecoding (FrmMain.IPCameraWindows.vb:344-380) counts any response without a
     ''' WebException, that is any 2xx status, as success.
     ''' </summary>
     Private Sub StartHttp(ByVal ep As IPEndPoint)
@@ -273,13 +273,13 @@ Module DeviceStub
                 If Array.IndexOf({0, 2, 4, 5}, CInt(f(3))) >= 0 Then
                     ok = last = 255 - s                 ' FrmDLPAdjust.vb:33,67,98,127
                 ElseIf f(3) = &HD0 AndAlso n = 12 AndAlso f(6) = 0 Then
-                    ok = last = CSa(s)                  ' close PIP, FrmMain.10.vb:55-75
+                    ok = last = CSa(s)                  ' close PIP, FrmMain.WindowList.vb:55-75
                 Else
                     ok = last = CSc(s)                  ' SendDC806MoreData(True) ModuleGlobal.vb:476-486
                 End If
             Case "3A"
-                ' SendDC806MoreData(False) (FrmMain.2.vb:569) and the direct writers leave the last byte 0; the
-                ' source menu reuses a 3A header with a D1 command and SendDC806MoreData(True) (FrmMain.8.vb:260-309).
+                ' SendDC806MoreData(False) (FrmMain.Startup.vb:569) and the direct writers leave the last byte 0; the
+                ' source menu reuses a 3A header with a D1 command and SendDC806MoreData(True) (FrmMain.WindowRouting.vb:260-309).
                 ok = last = If(f(3) = &HD1 AndAlso n = 8, CSc(s), 0)
             Case "FF"
                 ok = last = If(f(3) = 1, s, CSa(s))     ' FrmArray.vb:121-129 plain sum; CSa elsewhere
