@@ -5,7 +5,7 @@ Imports DevComponents.DotNetBar
 Imports MagicTunning
 
 ''' <summary>
-''' The internal splicer board, power and the video matrix (J30-J41) through FrmMain as the program
+''' The internal splicer board, power and the video matrix through FrmMain as the program
 ''' starts it: board frames are read on the splicer port's pseudo-terminal, matrix frames on the
 ''' matrix port's, and the dialogs' files are saved and opened again through their file dialogs.
 ''' </summary>
@@ -63,7 +63,7 @@ Public Class BoardMatrixTests
     End Function
 
     <Fact>
-    Public Sub J30_FirstPipAsksItsSizeThenTheSourceButtonSwitchesIt()
+    Public Sub FirstPipAsksItsSizeThenTheSourceButtonSwitchesIt()
         Dim Prop = Global.MagicTunning.My.MyProject.Forms.FrmProperty
         Using Press As New Timer With {.Interval = 100}
             AddHandler Press.Tick, Sub()
@@ -89,7 +89,7 @@ Public Class BoardMatrixTests
     End Sub
 
     <Fact>
-    Public Sub J31_BoardKeysGoToTheSelectedScreenFromRibbonAndSplitMenu()
+    Public Sub BoardKeysGoToTheSelectedScreenFromRibbonAndSplitMenu()
         Pick(330, 200)
         Btn("BtnMainSourceVGA").PerformClick()
         Assert.Equal(New Byte() {&HD5, &H22, &H22, &H22, 0, &HC4}, Splicer.Receive(6))
@@ -100,7 +100,7 @@ Public Class BoardMatrixTests
     End Sub
 
     <Fact>
-    Public Sub J32_PictureSettingsFromBothEntriesSendFourRegisters()
+    Public Sub PictureSettingsFromBothEntriesSendFourRegisters()
         Btn("BtnPictureSet").PerformClick()
         Dim f = Global.MagicTunning.My.MyProject.Forms.FrmPicture
         Assert.True(f.Visible)
@@ -127,7 +127,7 @@ Public Class BoardMatrixTests
     End Sub
 
     <Fact>
-    Public Sub J33_AdjustmentForAllAndNumberedScreensAndSizeWithItsHighPart()
+    Public Sub AdjustmentForAllAndNumberedScreensAndSizeWithItsHighPart()
         Btn("BtnAdjustWindow").PerformClick()
         Dim f = Global.MagicTunning.My.MyProject.Forms.frmAdjustment
         f.RadAll.Checked = True
@@ -148,7 +148,7 @@ Public Class BoardMatrixTests
     End Sub
 
     <Fact>
-    Public Sub J34_DlpPatternLeftwardPositionAndRotation()
+    Public Sub DlpPatternLeftwardPositionAndRotation()
         Pick(330, 200)
         Main.BtnDLP.PerformClick()
         Dim f = Global.MagicTunning.My.MyProject.Forms.FrmDLPAdjust
@@ -165,7 +165,7 @@ Public Class BoardMatrixTests
     End Sub
 
     <Fact>
-    Public Sub J35_PowerAllDevicesOnAndOff()
+    Public Sub PowerAllDevicesOnAndOff()
         Main.AS_NEW = False
         Main.RibbonTabExternal.Visible = True
         Main.BtnPowerOnAllDevice.PerformClick()
@@ -175,7 +175,7 @@ Public Class BoardMatrixTests
     End Sub
 
     <Fact>
-    Public Sub J36_WeeklyPowerOnIsSavedReopenedAndRunByTimer1()
+    Public Sub WeeklyPowerOnIsSavedReopenedAndRunByTimer1()
         Dim Due = Now.AddSeconds(2)
         Using f As New FrmAutoOnOff
             f.Show()
@@ -202,19 +202,19 @@ Public Class BoardMatrixTests
     End Sub
 
     <Fact>
-    Public Sub J37_FrmArraySavesAndReopensItsFileAndWritesTheMatrixId()
+    Public Sub FrmArraySavesAndReopensItsFileAndWritesTheMatrixId()
         Dim Path = Folder & "j37.ary"
         File.Delete(Path)
         Using f As New FrmArray
             f.Show()
-            C(f, "txtArrayName").Text = "J37" : C(f, "numArrayInput").Value = 3 : C(f, "numArrayID").Value = 9
+            C(f, "txtArrayName").Text = "Hall" : C(f, "numArrayInput").Value = 3 : C(f, "numArrayID").Value = 9
             C(f, "comCommandType").SelectedIndex = 1 : C(f, "txtSwitchCmd").Text = "FF %L %D 03 %I %O %C"
             Answer(Path)
             C(f, "BtnSave").PerformClick()
             C(f, "txtArrayName").Text = "" : C(f, "numArrayID").Value = 0 : C(f, "txtSwitchCmd").Text = ""
             Answer(Path)
             C(f, "BtnOpen").PerformClick()
-            Assert.Equal("J37", C(f, "txtArrayName").Text)
+            Assert.Equal("Hall", C(f, "txtArrayName").Text)
             Assert.Equal("FF %L %D 03 %I %O %C", C(f, "txtSwitchCmd").Text)
             Assert.Equal(9D, C(f, "numArrayID").Value)
             C(f, "BtnWriteID").PerformClick()
@@ -228,7 +228,7 @@ Public Class BoardMatrixTests
     End Sub
 
     <Fact>
-    Public Sub J38_MatrixInputGoesToTheSelectedScreenAndToADroppedWindow()
+    Public Sub MatrixInputGoesToTheSelectedScreenAndToADroppedWindow()
         Dim Tree = UseMatrix()
         Assert.Equal({"1", "2", "会议室", "4"}, Tree.Nodes(0).Nodes.Cast(Of Node).Select(Function(n) n.Cells(1).Text))
         Tree.SelectedNode = Tree.Nodes(0).Nodes(2)
@@ -243,7 +243,7 @@ Public Class BoardMatrixTests
     End Sub
 
     <Fact>
-    Public Sub J39_ChannelAndPresetCyclingOfTheSelectedScreen()
+    Public Sub ChannelAndPresetCyclingOfTheSelectedScreen()
         Dim Tree = UseMatrix()
         Tree.SelectedNode = Tree.Nodes(0).Nodes(0)
         Main.BtnStartAVArrayCycle.PerformClick()
@@ -255,7 +255,7 @@ Public Class BoardMatrixTests
     End Sub
 
     <Fact>
-    Public Sub J39_FrmArrayCycleSendsItsSettingsAndSavesAndReopensTheCycleTable()
+    Public Sub FrmArrayCycleSendsItsSettingsAndSavesAndReopensTheCycleTable()
         UseMatrix()
         Dim Path = Application.StartupPath & "/Cycle/j39.cye"
         File.Delete(Path)
@@ -281,7 +281,7 @@ Public Class BoardMatrixTests
     End Sub
 
     <Fact>
-    Public Sub J40_ChineseChannelLabelGoesOutInGbkAndTheOsdKeys()
+    Public Sub ChineseChannelLabelGoesOutInGbkAndTheOsdKeys()
         Dim Tree = UseMatrix()
         Tree.SelectedNode = Tree.Nodes(0).Nodes(2)
         Main.BtnDownloadSelDes.PerformClick()
@@ -310,7 +310,7 @@ Public Class BoardMatrixTests
     End Sub
 
     <Fact>
-    Public Sub J41_JoystickSendsPtzTextWhileItIsHeld()
+    Public Sub JoystickSendsPtzTextWhileItIsHeld()
         Main.IntYunTai.Value = 45
         Dim Pad = Main.PictureBox1
         Mouse(Pad, "MouseMove", Pad.Width \ 2, Pad.Height \ 2 - 10) ' just above the centre: up

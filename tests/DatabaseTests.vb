@@ -1,7 +1,7 @@
 Imports MagicTunning
 
 ''' <summary>
-''' J10 display layout and J11 screen properties: the dialogs write GroupInfo and PanelInfo of
+''' The display layout and the screen properties: the dialogs write GroupInfo and PanelInfo of
 ''' Configure.mdb (SQLite behind the program's OleDb calls) and a fresh load reads the change back.
 ''' </summary>
 Public Class DatabaseTests

@@ -2,7 +2,7 @@ Imports System.IO.Ports
 Imports MagicTunning
 
 ''' <summary>
-''' J52 service dialogs. Port 1 (mSerial1) is opened on one end of a socat pseudo-terminal pair and
+''' The service dialogs. Port 1 (mSerial1) is opened on one end of a socat pseudo-terminal pair and
 ''' the test reads what WritePortByte sends from the other end. Mono needs libptyshim.so in
 ''' LD_PRELOAD to open a pseudo-terminal.
 ''' </summary>

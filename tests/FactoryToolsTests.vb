@@ -2,8 +2,8 @@ Imports System.Threading
 Imports MagicTunning
 
 ''' <summary>
-''' The factory ribbon (J48 debug console, J49 driver board, J50 authorisation, J51 production test)
-''' and J53 about, on the program as it starts (FrmMain_Load with both ports on pseudo-terminals).
+''' The factory ribbon (debug console, driver board, authorisation, production test) and the
+''' about box, on the program as it starts (FrmMain_Load with both ports on pseudo-terminals).
 ''' Where the code waits for the board's reply, the test answers on the device end of port 1.
 ''' </summary>
 Public Class FactoryToolsTests

@@ -7,7 +7,7 @@ Imports DevComponents.DotNetBar
 Imports MagicTunning
 
 ''' <summary>
-''' The IP resource tree and the IP decoders (J42, J46, J47, IP测试): FrmAddNode, FrmAddResource,
+''' The IP resource tree, the IP decoders, their alarms and IP测试: FrmAddNode, FrmAddResource,
 ''' FrmIPCamera, FrmWarning and FrmIPSourceTest driven through their controls. The decoder is a UDP
 ''' socket of the test on 127.0.0.1:8002, where ClassIPArrayOccupy sends to its first decoder.
 ''' </summary>
@@ -217,7 +217,7 @@ Friend Module ResourceTree
 End Module
 
 ''' <summary>
-''' An IP camera window of the external splicer (J44, J24) on FrmMain as the program starts it, in a
+''' An IP camera window of the external splicer on FrmMain as the program starts it, in a
 ''' process of its own as it changes the 信号 tree; the decoder is a UDP socket of the test on
 ''' 127.0.0.1:8002, where ClassIPArrayOccupy sends to its first decoder.
 ''' </summary>

@@ -5,7 +5,7 @@ Imports Microsoft.Win32
 Imports MagicTunning
 
 ''' <summary>
-''' The device link and the settings (J4 exit, J5 FrmSerial, J6 open/close, J9 FrmSystem) on the
+''' The device link and the settings (exit, FrmSerial, open/close, FrmSystem) on the
 ''' program as it starts; each test puts back the ports, files and registry values it changed.
 ''' </summary>
 Public Class LinkSettingsTests

@@ -3,7 +3,7 @@ Imports DevComponents.AdvTree
 Imports MagicTunning
 
 ''' <summary>
-''' J43 IP resources from the DVR platform's MySQL database: the start's ClassIPResource.MySqlRed and
+''' IP resources from the DVR platform's MySQL database: the start's ClassIPResource.MySqlRed and
 ''' the 网络资源 button read newmatrix from the MariaDB that stubs/MySql/start-mysql.sh starts on
 ''' 127.0.0.1 (as DVRSetting.ini [MySqlInfo] SqlIP names it) into IPResource and the tree.
 ''' </summary>

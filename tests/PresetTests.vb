@@ -4,8 +4,8 @@ Imports DevComponents.DotNetBar
 Imports MagicTunning
 
 ''' <summary>
-''' Presets, scenes, schedules and macros (J23-J29) through FrmMain as the program starts it; the file dialogs
-''' and name boxes are answered as a user answers them (WallParts.Answer).
+''' Presets, scenes, schedules and macros through FrmMain as the program starts it; the file
+''' dialogs and name boxes are answered as a user answers them (WallParts.Answer).
 ''' </summary>
 Public Class PresetTests
     Private ReadOnly Main As FrmMain = OnCleanWall()

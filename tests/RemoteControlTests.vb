@@ -5,7 +5,7 @@ Imports System.Threading
 Imports MagicTunning
 
 ''' <summary>
-''' J8 server mode and J7 client mode of the remote control: FrmMain, started as the program starts
+''' Server mode and client mode of the remote control: FrmMain, started as the program starts
 ''' it (TestLinks.Started), serves or joins a link on 127.0.0.1 whose other end the test holds; the
 ''' device ends of its two ports are the test's pseudo-terminals (port 1 Splicer, port 2 Matrix).
 ''' </summary>

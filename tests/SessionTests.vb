@@ -2,7 +2,7 @@ Imports DevComponents.DotNetBar
 Imports MagicTunning
 
 ''' <summary>
-''' J2 log in, 模式切换 and J3 edit users: FrmLogin and FrmUser against the Users table of the fresh
+''' Log in, 模式切换 and editing users: FrmLogin and FrmUser against the Users table of the fresh
 ''' Configure.mdb (seeded manager admin/admin). The main form is not shown, as during start-up.
 ''' </summary>
 Public Class SessionTests

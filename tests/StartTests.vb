@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports MagicTunning
 
 ''' <summary>
-''' J1 start: FrmMain_Load draws the wall from Configure.mdb, opens the two ports that the Serial
+''' The start: FrmMain_Load draws the wall from Configure.mdb, opens the two ports that the Serial
 ''' table names and clears the device's windows; then a ribbon button and a node of the 信号 tree
 ''' reach FrmMain's own handlers through the UI library.
 ''' </summary>

@@ -4,7 +4,7 @@ Imports System.Reflection
 Imports MagicTunning
 
 ''' <summary>
-''' The dialogs of the wall, the PIP, the LED overlay and the schedule (J12, J21, J27, J30), driven
+''' The dialogs of the wall, the PIP, the LED overlay and the schedule, driven
 ''' through their controls; frames are read on a 127.0.0.1 socket that stands as the USR link.
 ''' </summary>
 Public Class WallDialogTests

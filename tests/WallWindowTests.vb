@@ -3,7 +3,7 @@ Imports DevComponents.DotNetBar
 Imports MagicTunning
 
 ''' <summary>
-''' Windows on the wall (J13-J22) through FrmMain as the program starts it: windows are drawn with
+''' Windows on the wall through FrmMain as the program starts it: windows are drawn with
 ''' the mouse on the wall's own handlers, and the frames are read on the pseudo-terminals of the
 ''' splicer port (Splicer) and the matrix port (Matrix).
 ''' </summary>
