@@ -1,8 +1,9 @@
 ''' <summary>
-''' 外置拼接器设置 (BtnExternal FrmMain.RibbonCommands.vb:696, BtnExternalSet FrmMain.DeviceButtons.vb:284): edits the inputs
-''' that CurExternal holds (number, input port, sub input, connected, source type, description), the
-''' screen-to-real output map and FrmMain.AS_NEW, and saves them to ExternalSplit.dat through
-''' classExternal.SaveExternal. The caller at FrmMain.DeviceButtons.vb:286 then rebuilds the 信号 tree.
+''' 外置拼接器设置 (BtnExternal FrmMain.RibbonCommands.vb:696, BtnExternalSet
+''' FrmMain.DeviceButtons.vb:284): edits the inputs that CurExternal holds (number, input port, sub
+''' input, connected, source type, description), the screen-to-real output map and FrmMain.AS_NEW,
+''' and saves them to ExternalSplit.dat through classExternal.SaveExternal. The caller at
+''' FrmMain.DeviceButtons.vb:286 then rebuilds the 信号 tree.
 ''' </summary>
 Public Class FrmExternal
     ''' <summary>
@@ -16,7 +17,8 @@ Public Class FrmExternal
     ''' </summary>
     Private Sub FrmExternal_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
         If Not Visible Then Exit Sub
-        ' CurExternal is made at startup only while the external tab is visible (FrmMain.Startup.vb:400).
+        ' CurExternal is made at startup only while the external tab is visible
+        ' (FrmMain.Startup.vb:400).
         If CurExternal Is Nothing Then
             CurExternal = New classExternal
             CurExternal.LoadExternal()

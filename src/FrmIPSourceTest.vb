@@ -1,8 +1,8 @@
 Imports DevComponents.AdvTree
 ''' <summary>
-''' 工厂 › IP测试: shows a camera of the resource tree on one decoder channel of an IP input, with
-''' the decoder commands the IP windows send (FrmMain.IPCameraWindows.vb): the single split "3 input 1", the
-''' bind "4 channel input 0" and the source "1 channel url". Each command is listed in TextUDP.
+''' 工厂 › IP测试: shows a camera of the resource tree on one decoder channel of an IP input, with the
+''' decoder commands the IP windows send (FrmMain.IPCameraWindows.vb): the single split "3 input 1",
+''' the bind "4 channel input 0" and the source "1 channel url". Each command is listed in TextUDP.
 ''' </summary>
 Public Class FrmIPSourceTest
     Private mCameras As New List(Of Node)

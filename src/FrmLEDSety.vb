@@ -1,10 +1,11 @@
 ''' <summary>
-''' LED文字叠加设置 (BtnLEDContent FrmMain.DeviceButtons.vb:463-493): the text that the LED card overlays on the
-''' window set as LED by BtnWindowAsLED. The caller sets the card, its channel, the window's range
-''' (LeftTop/RightBottom with 17 or 33 as the first screen) and the wall's Row/Col. 发送 writes one
-''' frame to port 0: the LED frame of BtnWindowAsLED (3A len card 00 70 00 88 channel-mask), then LT RB
-''' Row Col, the character count and two bytes per character as GetFontPsotion codes them (as
-''' DownLoadDescription FrmMain.MatrixControl.vb:13 sends text), and the closing 00 of every 3A frame.
+''' LED文字叠加设置 (BtnLEDContent FrmMain.DeviceButtons.vb:463-493): the text that the LED card overlays
+''' on the window set as LED by BtnWindowAsLED. The caller sets the card, its channel, the window's
+''' range (LeftTop/RightBottom with 17 or 33 as the first screen) and the wall's Row/Col. 发送 writes
+''' one frame to port 0: the LED frame of BtnWindowAsLED (3A len card 00 70 00 88 channel-mask),
+''' then LT RB Row Col, the character count and two bytes per character as GetFontPsotion codes them
+''' (as DownLoadDescription FrmMain.MatrixControl.vb:13 sends text), and the closing 00 of every 3A
+''' frame.
 ''' </summary>
 Public Class FrmLEDSety
     Public LEDCardAddr As Integer

@@ -1,8 +1,8 @@
 ''' <summary>
 ''' 画中画属性: shown at the press point when the first internal PIP window has been drawn
-''' (FrmMain.WallEvents.vb:207-216). OK sets that window's SizeX/SizeY, in percent of the screens it covers as
-''' PanelBackground.SetSubWindowSizePos computes them, and SetInputSource then sends them in its
-''' E0 D0 and E0 D4 frames. Cancel keeps the drawn size.
+''' (FrmMain.WallEvents.vb:207-216). OK sets that window's SizeX/SizeY, in percent of the screens it
+''' covers as PanelBackground.SetSubWindowSizePos computes them, and SetInputSource then sends them
+''' in its E0 D0 and E0 D4 frames. Cancel keeps the drawn size.
 ''' </summary>
 Public Class FrmProperty
     Private mWindow As UserWindow

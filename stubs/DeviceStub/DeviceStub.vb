@@ -168,8 +168,8 @@ Module DeviceStub
     End Sub
 
     ''' <summary>
-    ''' The HTTP decoder. OdinDecoding (FrmMain.IPCameraWindows.vb:344-380) counts any response without a
-    ''' WebException, that is any 2xx status, as success.
+    ''' The HTTP decoder. OdinDecoding (FrmMain.IPCameraWindows.vb:344-380) counts any response
+    ''' without a WebException, that is any 2xx status, as success.
     ''' </summary>
     Private Sub StartHttp(ByVal ep As IPEndPoint)
         Dim h As New HttpListener()
@@ -278,8 +278,9 @@ Module DeviceStub
                     ok = last = CSc(s)                  ' SendDC806MoreData(True) ModuleGlobal.vb:476-486
                 End If
             Case "3A"
-                ' SendDC806MoreData(False) (FrmMain.Startup.vb:569) and the direct writers leave the last byte 0; the
-                ' source menu reuses a 3A header with a D1 command and SendDC806MoreData(True) (FrmMain.WindowRouting.vb:260-309).
+                ' SendDC806MoreData(False) (FrmMain.Startup.vb:569) and the direct writers leave the last
+                ' byte 0; the source menu reuses a 3A header with a D1 command and SendDC806MoreData(True)
+                ' (FrmMain.WindowRouting.vb:260-309).
                 ok = last = If(f(3) = &HD1 AndAlso n = 8, CSc(s), 0)
             Case "FF"
                 ok = last = If(f(3) = 1, s, CSa(s))     ' FrmArray.vb:121-129 plain sum; CSa elsewhere
