@@ -89,7 +89,7 @@ Public Class ClassIPResource
         Dim StrResult As String
         ' Resized and cleared for each DVR to its channel count, and grows when more channel rows
         ' are read. Channels beyond the rows read get an empty name.
-        Dim ChannelName(16) As String
+        Dim ChannelName() As String
 
         MySqlConnect = New MySqlConnection(strMySql)
         myMySqlCmd = MySqlConnect.CreateCommand

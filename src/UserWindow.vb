@@ -385,11 +385,10 @@ Public Class UserWindow
                     ' ReDim Preserve keeps the existing channels and sizes the array to mIPCount +
                     ' 1 elements. For example, 16 cameras gives indices 0 to 16.
                     ReDim Preserve mIPDecodeChannel(mIPCount)
-                    Refresh()
                 Else
                     mIPCount = 0
-                    Refresh()
                 End If
+                Refresh()
             End If
 
         End Set
