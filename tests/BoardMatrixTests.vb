@@ -176,7 +176,7 @@ Public Class BoardMatrixTests
 
     <Fact>
     Public Sub WeeklyPowerOnIsSavedReopenedAndRunByTimer1()
-        Dim Due = Now.AddSeconds(2)
+        Dim Due = Now.AddSeconds(6) ' Timer1 ticks every 2 s and fires in the 3 s before the time
         Using f As New FrmAutoOnOff
             f.Show()
             C(f, "chePowerON1").Checked = True
@@ -191,7 +191,7 @@ Public Class BoardMatrixTests
             Assert.True(C(f, "chePowerON1").Checked)
             Assert.Equal(Due.ToString("HH:mm:ss"), CDate(C(f, "dTPowerON1").Value).ToString("HH:mm:ss"))
         End Using
-        Dim Until = Now.AddSeconds(5)
+        Dim Until = Due.AddSeconds(2)
         While Splicer.Device.BytesToRead < 6 AndAlso Now < Until
             Application.DoEvents()
             Threading.Thread.Sleep(50)
