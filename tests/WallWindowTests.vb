@@ -115,8 +115,10 @@ Public Class WallWindowTests
         CurExternal.ExternalData(0).SourceType = enumInputType.AsDP ' input 1, the one a new window takes
         Try
             Dim Win = Draw(10, 10, 200, 150)
-            Assert.Equal(New Byte() {&H3A, 11, 1, &HD0, &H11, &H11}, Frame(Splicer).Take(6)) ' the twin, ID 1, first
-            Assert.Equal(New Byte() {&H3A, 11, 0, &HD0, &H11, &H11}, Frame(Splicer).Take(6))
+            ' The twin's frame (ID 1) goes out from the handler, the window's own from the send
+            ' thread, so either may come first.
+            Dim Both = {Frame(Splicer).Take(6).ToArray(), Frame(Splicer).Take(6).ToArray()}.OrderBy(Function(f) f(2))
+            Assert.Equal({New Byte() {&H3A, 11, 0, &HD0, &H11, &H11}, New Byte() {&H3A, 11, 1, &HD0, &H11, &H11}}, Both)
             Win.PicClose_Click(Win, EventArgs.Empty)
             Assert.Equal(New Byte() {&H3A, 11, 1, &HD0, &H11, &H11, 8, 25, 0, 0, 0}, Frame(Splicer)) ' the twin's, sized 0
 
