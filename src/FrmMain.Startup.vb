@@ -307,7 +307,7 @@ wrong:
             WarningPort = inf2.ReadValue("UDPInfo", "Port")
             Dim inf3 As New Ini(System.IO.Directory.GetCurrentDirectory & "\DVRSetting.ini")
             MySqlServerIP = inf3.ReadValue("MySqlInfo", "SqlIP")
-            strMySql = "Server=" & MySqlServerIP & ";Port=3306;Database=newmatrix;Uid=matrix;Pwd=YOUR_DB_PASSWORD;Charset=utf8"
+            strMySql = "Server=" & MySqlServerIP & ";Port=3306;Database=newmatrix;Uid=" & inf3.ReadValue("MySqlInfo", "SqlUser") & ";Pwd=" & inf3.ReadValue("MySqlInfo", "SqlPwd") & ";Charset=utf8"
             mLoadFinished = False
         Catch ex As Exception
             MsgBox(ex.Message)

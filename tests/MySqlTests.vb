@@ -9,14 +9,15 @@ Imports MagicTunning
 ''' </summary>
 Public Class MySqlTests
     Private ReadOnly Main As FrmMain = Global.MagicTunning.My.MyProject.Forms.FrmMain
-    Private ReadOnly SqlIP As String = New Ini(Directory.GetCurrentDirectory & "\DVRSetting.ini").ReadValue("MySqlInfo", "SqlIP")
+    Private Shared ReadOnly Settings As New Ini(Directory.GetCurrentDirectory & "\DVRSetting.ini")
+    Private ReadOnly SqlIP As String = Settings.ReadValue("MySqlInfo", "SqlIP")
     Private ReadOnly Platform As String() = {"Gate DVR:Gate in,Gate out", "Hall DVR:Hall east,Hall west,Stairs"}
 
     Public Sub New()
         CurIPPort = New ClassIPArrayOccupy With {.DevicdeDecodeType = enumIPDecodeType.AsHaiKongDVR}
         CurIPResouece = New ClassIPResource
-        ' As FrmMain_Load builds it (FrmMain.Startup.vb:297).
-        strMySql = "Server=" & SqlIP & ";Port=3306;Database=newmatrix;Uid=matrix;Pwd=YOUR_DB_PASSWORD;Charset=utf8"
+        ' As FrmMain_Load builds it from DVRSetting.ini (FrmMain.Startup.vb).
+        strMySql = "Server=" & SqlIP & ";Port=3306;Database=newmatrix;Uid=" & Settings.ReadValue("MySqlInfo", "SqlUser") & ";Pwd=" & Settings.ReadValue("MySqlInfo", "SqlPwd") & ";Charset=utf8"
     End Sub
 
     ''' <summary>Runs a program in the test output folder and returns what it prints.</summary>

@@ -20,7 +20,7 @@ CREATE TABLE Channel (
 );
 INSERT INTO DVR VALUES (1, '127.0.0.2', 'admin', '12345', 'Gate DVR', 2), (2, '127.0.0.3', 'guard', 'g2', 'Hall DVR', 3);
 INSERT INTO Channel VALUES (1, 1, 'Gate in'), (1, 2, 'Gate out'), (2, 1, 'Hall east'), (2, 2, 'Hall west'), (2, 3, 'Stairs');
--- The start (FrmMain.Startup.vb) and the 网络资源 button (FrmMain.RecordPresets.vb) name different passwords for matrix: either signs in.
+-- The start (FrmMain.Startup.vb, with the user and password of DVRSetting.ini) and the 网络资源 button (FrmMain.RecordPresets.vb) name different passwords for matrix: either signs in.
 CREATE OR REPLACE USER 'matrix'@'%' IDENTIFIED VIA mysql_native_password USING PASSWORD('YOUR_DB_PASSWORD')
   OR mysql_native_password USING PASSWORD('<password>');
 GRANT SELECT ON newmatrix.* TO 'matrix'@'%';
