@@ -167,6 +167,7 @@ Partial Public Class FrmMain
                     sError = ex
                     MsgBox(sError.Message)
                     mPortOpened = False
+                    Exit Sub
                 End Try
             End If
             BtnConnect.Text = "断开"

@@ -30,8 +30,7 @@ Partial Public Class FrmMain
         While Not mClosed
             soketbyte = WarningUDP.Available()
             If soketbyte > 0 Then
-                Receivedbytes = WarningUDP.Receive(Remote) ' wait to receive from the other side
-                BeginInvoke(New EventHandler(AddressOf WarningCommand), soketbyte)
+                BeginInvoke(New EventHandler(AddressOf WarningCommand), WarningUDP.Receive(Remote)) ' the datagram goes with its handler
             End If
             Threading.Thread.Sleep(10)
         End While
@@ -40,7 +39,7 @@ Partial Public Class FrmMain
 
     Private Sub WarningCommand(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim WarningFilePath As String = Application.StartupPath + "\Warning.log"
-        Dim strTemp As String = Encoding.ASCII.GetString(Receivedbytes)
+        Dim strTemp As String = Encoding.ASCII.GetString(CType(sender, Byte()))
         Dim strIPAdress As String
         Dim strWarning As String
         Dim strLost As String
@@ -131,15 +130,15 @@ Partial Public Class FrmMain
                 If Receivedbytes(0) = 0 Then
                     If Receivedbytes(7) = 1 Then
                         BeginInvoke(New EventHandler(AddressOf AddInfo), "0")
-                        Return
+                        Continue While
                     ElseIf Receivedbytes(7) = 2 Then
                         BeginInvoke(New EventHandler(AddressOf AddInfo), "1")
-                        Return
+                        Continue While
                     ElseIf Receivedbytes(7) = 3 Then
                         BeginInvoke(New EventHandler(AddressOf AddInfo), "2")
-                        Return
+                        Continue While
                     Else
-                        Return
+                        Continue While
                     End If
                 ElseIf Receivedbytes(0) > 16 Then
                     If soketbyte = Receivedbytes(1) Then

@@ -152,11 +152,22 @@ Public Class IPResourceTests
                 Threading.Thread.Sleep(100)
                 Application.DoEvents()
             End While
+            Assert.StartsWith(line & "   --", File.ReadAllText(logFile))
+            ' Two alarms that come before the form runs the first: each is listed.
+            AddDevice(Main.NodeRoot, "DVR-B", "127.0.0.32", 2)
+            For Each Alarm In {"127.0.0.31 cover 01", "127.0.0.32 cover 01"}
+                sender.Send(Encoding.ASCII.GetBytes(Alarm), Alarm.Length, "127.0.0.1", port)
+            Next
+            Threading.Thread.Sleep(500)
+            Dim lines As String = line & vbCrLf & "Warning: DVR-A 通道2 信号异常" & vbCrLf & "Warning: DVR-B 通道2 信号异常" & vbCrLf
+            timeout = Now.AddSeconds(3)
+            While warning.TextUDP.Text <> lines AndAlso Now < timeout
+                Application.DoEvents()
+            End While
+            Assert.Equal(lines, warning.TextUDP.Text)
         End Using
         SetPrivate("mClosed", True)
         listener.Join(3000)
-        Assert.Equal(line & vbCrLf, warning.TextUDP.Text)
-        Assert.StartsWith(line & "   --", File.ReadAllText(logFile))
         warning.Close()
     End Sub
 

@@ -135,14 +135,15 @@ Public Class RemoteControlTests
             Try
                 Sender.Connect(IPAddress.Loopback, CurSystem.IPPort)
                 Assert.True(Until(Function() Field(Main, "UDPListener") IsNot Nothing))
+                ' A status packet (state 1, connected) is shown, and the listener goes on.
+                Sender.Send(New Byte() {0, 0, 0, 0, 0, 0, 0, 1}, 8)
+                Assert.True(Until(Function() Part(Of DevComponents.DotNetBar.LabelItem)(Main, "LabelStatus").Text = "已经连接"))
                 ' 3B 03 C2 (read the window state) is shorter than the close-all frame it is checked against.
                 Sender.Send(New Byte() {&H11, 6, 1, &H3B, 3, &HC2}, 6)
                 Assert.True(Until(Function() Splicer.Device.BytesToRead >= 3))
                 Assert.Equal(New Byte() {&H3B, 3, &HC2}, Splicer.Receive(3))
             Finally
-                ' A status packet (state 2, disconnected) ends the listener.
-                Sender.Send(New Byte() {0, 0, 0, 0, 0, 0, 0, 2}, 8)
-                Listener.Join(5000)
+                Listener.IsBackground = True ' it listens until the program closes
                 Reset(Main)
             End Try
         End Using
@@ -193,6 +194,14 @@ Public Class RemoteControlTests
         Using Server As New UdpClient(New IPEndPoint(IPAddress.Loopback, 0))
             Server.Client.ReceiveTimeout = 5000
             Settle(enumWorkMode.AsClient, enumRemoteControlMode.AsUDP, CType(Server.Client.LocalEndPoint, IPEndPoint).Port)
+            ' An address that doesn't parse: the error is shown and the client stays disconnected.
+            CurSystem.IPAddress = "localhost"
+            Using AnswerBoxes({Nothing, "OK"})
+                Main.BtnConnect.PerformClick()
+            End Using
+            Assert.False(mClient)
+            Assert.Equal("连接", Main.BtnConnect.Text)
+            CurSystem.IPAddress = "127.0.0.1"
             ' 连接, 关闭电源, 断开, 连接 and 关闭电源 again: each time the device frames arrive wrapped as 11 .. 01.
             For Each Round In {1, 2}
                 Main.BtnConnect.PerformClick()
