@@ -493,7 +493,7 @@ Partial Public Class FrmMain
             End If
         Next
     End Sub
-    Private Sub EnumScene()
+    Private Sub EnumScene(ByVal soket As Socket) ' the client that asked
         Dim i, k As Integer
         Dim StrPackage As String
         Dim FileCount As Integer
@@ -504,17 +504,18 @@ Partial Public Class FrmMain
         Receivedbytes(3) = (FileCount >> 8) And &HFF
         Receivedbytes(4) = FileCount And &HFF
         Receivedbytes(5) = 0 : Receivedbytes(6) = 0 : Receivedbytes(7) = 0
-        Receivedbytes(9) = FileCount
+        Receivedbytes(9) = FileCount And &HFF
         For i = 0 To FileCount - 1
             StrPackage = AdvTreeBatch.Nodes.Item(i).Cells(1).Text
-            Receivedbytes(8) = Len(StrPackage)
-            Receivedbytes(10) = i + 1
+            Dim Name As Byte() = Encoding.Default.GetBytes(StrPackage) ' one byte a character in ASCII, two in GBK
+            Receivedbytes(8) = Name.Length And &HFF
+            Receivedbytes(10) = (i + 1) And &HFF
             Receivedbytes(11) = 0 : Receivedbytes(12) = 0 : Receivedbytes(13) = 0
             Receivedbytes(14) = Receivedbytes(8)
-            For k = 0 To StrPackage.Length - 1
-                Receivedbytes(15 + k) = Asc(StrPackage(k))
+            For k = 0 To Name.Length - 1
+                Receivedbytes(15 + k) = Name(k)
             Next
-            TCPListerSocket.Send(Receivedbytes, 15 + k, SocketFlags.None)
+            soket.Send(Receivedbytes, 15 + k, SocketFlags.None)
         Next
     End Sub
     Private Function AnalysisPackage(ByVal Para() As Byte, ByRef strFileName As String, ByRef WindowCount As Byte,
