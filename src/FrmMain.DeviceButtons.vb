@@ -422,7 +422,7 @@ Partial Public Class FrmMain
         End If
         Dim pNode As Node = AdvTreeArray.SelectedNode
 
-        If pNode Is Nothing Then
+        If pNode Is Nothing OrElse pNode.Parent Is Nothing Then ' no array's scene: nothing to run
             m_ProcessArrayFinished = True
 
             Exit Sub
@@ -447,7 +447,7 @@ Partial Public Class FrmMain
         End If
         Dim pNode As Node = AdvTreeArray.SelectedNode
 
-        If pNode Is Nothing Then
+        If pNode Is Nothing OrElse pNode.Parent Is Nothing Then ' no array's scene: nothing to run
             m_ProcessArrayFinished = True
             Exit Sub
         End If

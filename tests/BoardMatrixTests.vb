@@ -250,6 +250,10 @@ Public Class BoardMatrixTests
         Assert.Equal(New Byte() {&HFF, 7, 5, &HA, 1, 2, &HE8}, Matrix.Receive(7))
         Main.BtnStopCycle.PerformClick()
         Assert.Equal(New Byte() {&HFF, 7, 5, &HA, 0, 2, &HE9}, Matrix.Receive(7))
+        ' 停止场景 on the array itself runs nothing, and the scene buttons still answer.
+        Tree.SelectedNode = Tree.Nodes(0)
+        Main.BtnStopScene.PerformClick()
+        Tree.SelectedNode = Tree.Nodes(0).Nodes(0)
         Main.BtnStartScene.PerformClick()
         Assert.Equal(New Byte() {&HFF, 6, 5, 7, 1, &HEE}, Matrix.Receive(6))
     End Sub
