@@ -17,6 +17,7 @@ Public Class FrmPanelProperty
   Private Sub CmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdCancel.Click
     If bModify Then
       If MsgBox("确定要不保存退出吗？", MsgBoxStyle.YesNo Or MsgBoxStyle.Information, "确认") = MsgBoxResult.Yes Then
+        CurPanel.LoadPanel() ' drops the edits: the saved panels stand again
         Me.Close()
       End If
     Else

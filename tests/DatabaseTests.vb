@@ -58,5 +58,16 @@ Public Class DatabaseTests
         Assert.Equal("大厅", Panels.mPanels(1).Description)
         Assert.Equal(7, Panels.mPanels(1).DVIOutput)
         Assert.Equal("1(11)", Panels.mPanels(0).Description)
+        ' An edit left by 取消 and 是 is dropped.
+        Using f As New FrmPanelProperty
+            f.Show()
+            Dim Tree = Part(Of TreeView)(f, "treeGroup")
+            Tree.SelectedNode = Tree.Nodes(0).Nodes(0)
+            f.TxtDescription.Text = "门厅"
+            Using AnswerBoxes({Nothing, "Yes"})
+                Part(Of Button)(f, "CmdCancel").PerformClick()
+            End Using
+        End Using
+        Assert.Equal("1(11)", CurPanel.mPanels(0).Description)
     End Sub
 End Class
