@@ -499,7 +499,7 @@ Public Class FrmDebug
         Buffer(1) = 5
         Buffer(2) = 16
         Buffer(3) = 253
-        Buffer(4) = 248
+        Buffer(4) = 239 ' checksum: the five bytes sum to 0 mod 256, as in the other frames
         Buffer(5) = 0
         WritePortByte(0, Buffer, 0, 5)
     End Sub

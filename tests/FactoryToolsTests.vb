@@ -116,6 +116,11 @@ Public Class FactoryToolsTests
             Assert.True(WaitFor(Function() f.NumValue.Value = &H5A))
             Assert.True(f.CheBit6.Checked)
             Assert.False(f.CheBit0.Checked)
+            ' 阵列复位: a fixed frame whose bytes sum to 0 mod 256, as the others.
+            Splicer.Device.DiscardInBuffer()
+            f.TabControl1.SelectedTab = f.TabPage4
+            f.BtnArrayReset.PerformClick()
+            Assert.Equal(0, Splicer.Receive(5).Sum(Function(b) CInt(b)) Mod 256)
         Finally
             f.Close()
         End Try
