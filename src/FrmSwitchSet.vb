@@ -188,14 +188,13 @@ Public Class FrmSwitchSet
             MsgBox("请输入正确配置")
             Return
         End If
-        temp_sourstr = source
+        temp_sourstr = String.Join("%", Split(source, "%").Where(Function(s) s <> "")) & "%" ' empty entries are skipped, as the check above skips them
         SourID = Len(temp_sourstr) - Len(Replace(temp_sourstr, "%", ""))
         ' SourID counts the % marks, and ReDim makes SourID + 1 slots. For example, "3%5%" gives
         ' slots 0 to 2, and the last slot is left unfilled.
         ReDim FrmMain.expoll(win_p.WindowID).Source(SourID)
         i = InStr(temp_sourstr, "%")
-        ' The loop stops when % is the first character of the remaining text, so an empty entry
-        ' such as the middle of "3%%5%" ends parsing there.
+        ' The loop stops when % is the first character of the remaining text.
         While i > 1
             pre_name = Mid(temp_sourstr, 1, i - 1)
             temp_sourstr = Mid(temp_sourstr, i + 1, temp_sourstr.Length - i + 1)

@@ -202,7 +202,7 @@ Public Class WallWindowTests
     Public Sub WindowPolling_SwitchesThroughTheSetInputsUntilStopped()
         Main.one_win = Draw(10, 10, 200, 150)
         Drain()
-        SetPolling()
+        SetPolling("3%%5%") ' an empty entry is skipped
         Main.ButtonItem27.PerformClick()
         Assert.Equal(New Byte() {&HFF, 7, 0, 3, 3}, Frame(Matrix).Take(5))
         Assert.Equal(New Byte() {&HFF, 7, 0, 3, 5}, Frame(Matrix).Take(5))
@@ -293,11 +293,11 @@ Friend Module WallParts
     ''' <summary>
     ''' 轮切 › 设置 for the window pressed last (one_win): one second a step, inputs 3 and 5.
     ''' </summary>
-    Public Sub SetPolling()
+    Public Sub SetPolling(Optional ByVal Inputs As String = "3%5%")
         Started().ButtonItem28.PerformClick()
         Dim Settings = Global.MagicTunning.My.MyProject.Forms.FrmSwitchSet
         Settings.TextBoxX1.Text = "1"
-        Settings.TextBoxX2.Text = "3%5%"
+        Settings.TextBoxX2.Text = Inputs
         Settings.ButtonX1.PerformClick()
     End Sub
 
