@@ -596,7 +596,8 @@ wrong:
             ' IP port object exists.
             CurIPPort.InitmDecodeChannel()
         End If
-        LoadBatchFile(mFileName)
+        Try : LoadBatchFile(mFileName)
+        Catch ex As Exception : MsgBox(ex.Message) : End Try
     End Sub
     Private Sub SetRecycleBtn(ByVal sender As Object, ByVal e As System.EventArgs)
         BtnStopInternalRecycle.Enabled = False

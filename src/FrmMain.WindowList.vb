@@ -295,7 +295,8 @@ Partial Public Class FrmMain
         If CurIPPort.DevicdeDecodeType <> enumIPDecodeType.AsClose AndAlso CurIPPort IsNot Nothing Then CurIPPort.InitmDecodeChannel()
         ComboActiveWindow.Items.Clear()
 
-        LoadBatchFile(filename)
+        Try : LoadBatchFile(filename)
+        Catch LoadError As Exception : MsgBox(LoadError.Message) : Return : End Try ' a lost link: the scene isn't loaded
         ' Poll intervals are cleared after the scene loads and before its switching plan loads.
         For i As Integer = 0 To 254
             expoll(i).Interval = 0

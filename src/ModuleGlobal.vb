@@ -85,6 +85,7 @@ Module ModuleGlobal
                 iStream = New FileStream(TimingFile, FileMode.Open, FileAccess.ReadWrite)
             Catch ex As Exception
                 MsgBox(ex.Message & ":" & ex.StackTrace)
+                Exit Sub
             End Try
 
             Try

@@ -34,6 +34,13 @@ Public Class PresetTests
         Next
         Main.ButtonItem33.PerformClick()
         Drain()
+        ' A link lost as the recall starts: its error is shown and the program goes on.
+        Using Usr As New UsrLink
+            USRSocket.Shutdown(Net.Sockets.SocketShutdown.Send)
+            Using AnswerBoxes({Nothing, "OK"})
+                Part(Of ButtonItem)(Main, "BtnRunBatch").PerformClick()
+            End Using
+        End Using
     End Sub
 
     <Fact>
@@ -64,6 +71,11 @@ Public Class PresetTests
                 TimingOnOff.PerformClick()
             End Try
         End Using
+        ' A timing file that another program holds as the program starts: the error is shown.
+        Using Lock As New FileStream(TimingFile, FileMode.Open, FileAccess.ReadWrite, FileShare.None), Boxes = AnswerBoxes({Nothing, "OK"})
+            TimingInit()
+        End Using
+        Assert.Equal(1, TimingList.Count)
     End Sub
 
     <Fact>
