@@ -199,7 +199,7 @@ Partial Public Class FrmMain
                     If MWin2.WindowID <> winTDclick Then
                         mWin = MWin2
                         mCurPanelBack = mWin.Parent
-                        mWin.Refresh()
+                        BeginInvoke(New MethodInvoker(AddressOf mWin.Refresh)) ' controls are drawn on the UI thread
                         If mWin.WindowStyle = enumWindowStyle.PIPWindow Then
                             ' The NewModeData flags are only ever set here, so once one is set,
                             ' later windows skip building this frame.
@@ -256,8 +256,10 @@ Partial Public Class FrmMain
                                                 strtxt &= Hex(mData(Index)) & " "
                                             End If
                                         Next
-                                        FrmDebug.ListReceive.Items.Add(strtxt)
-                                        FrmDebug.TxtSend.Text = strtxt & "a"
+                                        BeginInvoke(New MethodInvoker(Sub()
+                                                                     FrmDebug.ListReceive.Items.Add(strtxt)
+                                                                     FrmDebug.TxtSend.Text = strtxt & "a"
+                                                                 End Sub))
 
                                     End If
                                 End If
@@ -451,16 +453,15 @@ Partial Public Class FrmMain
                         Serdehor2 = (mWin.LeftTop And &HE0) >> 5
                         Serdehor3 = mWin.RightBottom And &H1F
                         Serdehor4 = (mWin.RightBottom And &HE0) >> 5
-                        WindowStartCode = mCurPanelBack.StartCode - &H21
+                        WindowStartCode = mPanelBack(flagIndex).StartCode - &H21
                     Else
                         Serdehor1 = mWin.LeftTop And &HF
                         Serdehor2 = (mWin.LeftTop And &HF0) >> 4
                         Serdehor3 = mWin.RightBottom And &HF
                         Serdehor4 = (mWin.RightBottom And &HF0) >> 4
-                        WindowStartCode = mCurPanelBack.StartCode - &H11
+                        WindowStartCode = mPanelBack(flagIndex).StartCode - &H11
                     End If
-                    ' The panel count of the panel holding the window picks the layout, while
-                    ' rows, columns and StartCode come from mCurPanelBack.
+                    ' The panel holding the window gives the layout, rows, columns and StartCode.
                     If mPanelBack(flagIndex).PanelCount > 64 Then
                         isDVI160 = True
                     Else
@@ -479,8 +480,8 @@ Partial Public Class FrmMain
                     Else
                         bDataSend1(3) = 3
                     End If
-                    PanelCount = mCurPanelBack.Rows
-                    SerdesCount = mCurPanelBack.Cols
+                    PanelCount = mPanelBack(flagIndex).Rows
+                    SerdesCount = mPanelBack(flagIndex).Cols
                     For DataSort = Serdehor2 To Serdehor4
                         For SerdesID = Serdehor1 To Serdehor3
                             ' Maps a grid position to a panel index. Subtracting &H21 or &H11
@@ -515,7 +516,7 @@ Partial Public Class FrmMain
                                         j1 = j1 Or (PanelCode << j) : j += 1
                                         If j = 8 Then
                                             bDataSend1(j2) = j1 : j2 = j2 + 9
-                                            j = 0 : k += 1
+                                            j = 0 : j1 = 0 : k += 1
                                         End If
                                     Else
                                         bDataSend1(k) = PanelCode : k += 1
