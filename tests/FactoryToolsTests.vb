@@ -9,16 +9,6 @@ Imports MagicTunning
 Public Class FactoryToolsTests
     Private ReadOnly Main As FrmMain = Started()
 
-    ''' <summary>Pumps the UI until Done holds (False after Seconds).</summary>
-    Private Shared Function WaitFor(ByVal Done As Func(Of Boolean), Optional ByVal Seconds As Integer = 10) As Boolean
-        Dim Timeout As Date = Now.AddSeconds(Seconds)
-        While Not Done() AndAlso Now < Timeout
-            Application.DoEvents()
-            Thread.Sleep(20)
-        End While
-        Return Done()
-    End Function
-
     ''' <summary>A D5 reply as the board sends it: D5 cmd value 0 0 checksum (all six sum to FF).</summary>
     Private Shared Function Reply(ByVal Cmd As Byte, ByVal Value As Byte) As Byte()
         Dim r As Byte() = {&HD5, Cmd, Value, 0, 0, 0}

@@ -160,10 +160,7 @@ Public Class IPResourceTests
             Next
             Threading.Thread.Sleep(500)
             Dim lines As String = line & vbCrLf & "Warning: DVR-A 通道2 信号异常" & vbCrLf & "Warning: DVR-B 通道2 信号异常" & vbCrLf
-            timeout = Now.AddSeconds(3)
-            While warning.TextUDP.Text <> lines AndAlso Now < timeout
-                Application.DoEvents()
-            End While
+            WaitFor(Function() warning.TextUDP.Text = lines, 3)
             Assert.Equal(lines, warning.TextUDP.Text)
         End Using
         SetPrivate("mClosed", True)

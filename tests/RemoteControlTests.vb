@@ -12,18 +12,6 @@ Imports MagicTunning
 Public Class RemoteControlTests
     Private Const Hidden As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
 
-    ''' <summary>
-    ''' Lets the UI thread run what the link threads hand it until Done holds (5 s at most).
-    ''' </summary>
-    Private Shared Function Until(ByVal Done As Func(Of Boolean)) As Boolean
-        Dim Timeout As Date = Now.AddSeconds(5)
-        While Not Done() AndAlso Now < Timeout
-            Application.DoEvents()
-            Thread.Sleep(10)
-        End While
-        Return Done()
-    End Function
-
     Private Shared Function Window(ByVal Main As FrmMain, ByVal ID As Byte) As UserWindow
         Return Main.mPanelBack(0).Controls.OfType(Of UserWindow)().FirstOrDefault(Function(w) w.WindowID = ID)
     End Function
@@ -90,22 +78,22 @@ Public Class RemoteControlTests
         Dim A As New Socket(AddressFamily.InterNetwork, SocketType.Stream, ProtocolType.Tcp)
         Dim B As New Socket(AddressFamily.InterNetwork, SocketType.Stream, ProtocolType.Tcp)
         Try
-            Assert.True(Until(Function()
+            Assert.True(WaitFor(Function()
                                   Try
                                       A.Connect(IPAddress.Loopback, CurSystem.IPPort)
                                   Catch ex As SocketException
                                   End Try
                                   Return A.Connected
-                              End Function))
+                              End Function, 5))
             B.Connect(IPAddress.Loopback, CurSystem.IPPort)
-            Assert.True(Until(Function() CInt(Field(Main, "threadnum")) = Accepted + 2))
+            Assert.True(WaitFor(Function() CInt(Field(Main, "threadnum")) = Accepted + 2, 5))
 
             ' Client A opens window 5 of input 1 on the top-left screen: its 3A frame wrapped as 11 .. 01
             ' goes to port 1 and, with the link in 网口 (USR) mode, whole to the USR module.
             Dim Frame As Byte() = {&H11, &HE, 1, &H3A, &HB, 5, &HD0, &H11, &H11, 0, 0, 100, 100, 0}
             Using Usr As New UsrLink
                 A.Send(Frame)
-                Assert.True(Until(Function() Window(Main, 5) IsNot Nothing))
+                Assert.True(WaitFor(Function() Window(Main, 5) IsNot Nothing, 5))
                 Assert.Equal(Frame.Skip(3).ToArray(), Splicer.Receive(11))
                 Assert.Equal(Frame.Skip(3).ToArray(), Usr.Read(11))
             End Using
@@ -113,7 +101,7 @@ Public Class RemoteControlTests
 
             ' 12 03, close all, runs on the server; B hears of it as the device frame, not as 12.
             A.Send(New Byte() {&H12, 3, 3})
-            Assert.True(Until(Function() Window(Main, 5) Is Nothing))
+            Assert.True(WaitFor(Function() Window(Main, 5) Is Nothing, 5))
             Assert.Equal(New Byte() {&H3B, 5, 0, 0, &HC0}, Splicer.Receive(5))
             Assert.Equal(New Byte() {&H11, 8, 1, &H3B, 5, 0, 0, &HC0}, Read(B, 8))
         Finally
@@ -134,13 +122,13 @@ Public Class RemoteControlTests
         Using Sender As New UdpClient()
             Try
                 Sender.Connect(IPAddress.Loopback, CurSystem.IPPort)
-                Assert.True(Until(Function() Field(Main, "UDPListener") IsNot Nothing))
+                Assert.True(WaitFor(Function() Field(Main, "UDPListener") IsNot Nothing, 5))
                 ' A status packet (state 1, connected) is shown, and the listener goes on.
                 Sender.Send(New Byte() {0, 0, 0, 0, 0, 0, 0, 1}, 8)
-                Assert.True(Until(Function() Part(Of DevComponents.DotNetBar.LabelItem)(Main, "LabelStatus").Text = "已经连接"))
+                Assert.True(WaitFor(Function() Part(Of DevComponents.DotNetBar.LabelItem)(Main, "LabelStatus").Text = "已经连接", 5))
                 ' 3B 03 C2 (read the window state) is shorter than the close-all frame it is checked against.
                 Sender.Send(New Byte() {&H11, 6, 1, &H3B, 3, &HC2}, 6)
-                Assert.True(Until(Function() Splicer.Device.BytesToRead >= 3))
+                Assert.True(WaitFor(Function() Splicer.Device.BytesToRead >= 3, 5))
                 Assert.Equal(New Byte() {&H3B, 3, &HC2}, Splicer.Receive(3))
             Finally
                 Listener.IsBackground = True ' it listens until the program closes
@@ -169,7 +157,7 @@ Public Class RemoteControlTests
             ' (input 2), then the 3A frame of window 3.
             Link.Send(New Byte() {&H11, 10, 2, &HFF, 7, 0, 3, 2, 0, &HF5, _
                                   &H11, &HE, 1, &H3A, &HB, 3, &HD0, &H11, &H11, 20, 51, 72, 71, 0})
-            Assert.True(Until(Function() Window(Main, 3) IsNot Nothing))
+            Assert.True(WaitFor(Function() Window(Main, 3) IsNot Nothing, 5))
             Assert.Equal(2, Window(Main, 3).InputIndex)
 
             ' 全局控制 › 电源 › 关闭电源: the device frames go to the server wrapped as 11 .. 01.

@@ -53,6 +53,16 @@ Friend Module FormParts
     Public Function Part(Of T)(ByVal Owner As Object, ByVal Name As String) As T
         Return CType(Owner.GetType().GetProperty(Name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(Owner), T)
     End Function
+
+    ''' <summary>Pumps the UI until Done holds (False after Seconds).</summary>
+    Public Function WaitFor(ByVal Done As Func(Of Boolean), Optional ByVal Seconds As Integer = 10) As Boolean
+        Dim Timeout As Date = Now.AddSeconds(Seconds)
+        While Not Done() AndAlso Now < Timeout
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+        Return Done()
+    End Function
 End Module
 
 ''' <summary>

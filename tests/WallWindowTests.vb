@@ -291,7 +291,7 @@ Friend Module WallParts
     End Function
 
     ''' <summary>
-    ''' 轮切 › 设置 for the window pressed last (one_win): one second a step, inputs 3 and 5.
+    ''' 轮切 › 设置 for the window pressed last (one_win): one second a step, the inputs of Inputs (3 and 5).
     ''' </summary>
     Public Sub SetPolling(Optional ByVal Inputs As String = "3%5%")
         Started().ButtonItem28.PerformClick()
